@@ -1,0 +1,53 @@
+Partial Class FmKiosk
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelUtama As Panel
+    Friend WithEvents pnlKibod As Panel
+    Friend WithEvents bt9 As Button
+    Friend WithEvents bt8 As Button
+    Friend WithEvents btV As Button
+    Friend WithEvents bt7 As Button
+    Friend WithEvents btA As Button
+    Friend WithEvents bt6 As Button
+    Friend WithEvents btB As Button
+    Friend WithEvents bt5 As Button
+    Friend WithEvents btC As Button
+    Friend WithEvents bt4 As Button
+    Friend WithEvents btD As Button
+    Friend WithEvents bt3 As Button
+    Friend WithEvents btE As Button
+    Friend WithEvents bt2 As Button
+    Friend WithEvents btF As Button
+    Friend WithEvents bt1 As Button
+    Friend WithEvents btG As Button
+    Friend WithEvents bt0 As Button
+    Friend WithEvents btH As Button
+    Friend WithEvents btZ As Button
+    Friend WithEvents btI As Button
+    Friend WithEvents btY As Button
+    Friend WithEvents btJ As Button
+    Friend WithEvents btX As Button
+    Friend WithEvents btK As Button
+    Friend WithEvents btW As Button
+    Friend WithEvents btL As Button
+    Friend WithEvents btM As Button
+    Friend WithEvents btU As Button
+    Friend WithEvents btGaris As Button
+    Friend WithEvents btT As Button
+    Friend WithEvents btKutip As Button
+    Friend WithEvents btS As Button
+    Friend WithEvents btSpasi As Button
+    Friend WithEvents btR As Button
+    Friend WithEvents btBackspace As Button
+    Friend WithEvents btQ As Button
+    Friend WithEvents btN As Button
+    Friend WithEvents btP As Button
+    Friend WithEvents btO As Button
+    Friend WithEvents btnClear As Button
+    Friend WithEvents btnCaps As Button
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents lblDefault As Label
+    Friend WithEvents tbPassword As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Panel2 As Panel
+End Class

@@ -1,0 +1,116 @@
+Public Class FmOke86ClassicMode
+    Friend OkeLevel As Integer = 0
+    Friend FmView As String = "HOME"
+
+    ''' <summary>
+    ''' Starts fully transparent and takes the player's bounds; the timer then fades it in.
+    ''' </summary>
+    Private Sub FmOke86ClassicMode_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Me.Opacity = 0
+        Me.Bounds = FmPlayer.Bounds
+        Dim bgpath As String = Application.StartupPath & "\JaldaLia\tools\resources\oke86\bg_01.png"
+        If IO.File.Exists(bgpath) Then
+            Try
+                Me.BackgroundImage = Image.FromFile(bgpath)
+            Catch
+
+            End Try
+        End If
+        ' Close any menu forms still open from an earlier session, so only a fresh home screen is
+        ' shown.
+        If FmOke86Lv1.Visible Then
+            FmOke86Lv1.Close()
+        End If
+        If FmOke86Lv0.Visible Then
+            FmOke86Lv0.Close()
+        End If
+        If FmOkeHome.Visible Then
+            FmOkeHome.Close()
+        End If
+        FmView = "HOME"
+        ' TopMost is set before the home form is shown as an owned form, so both stay above the
+        ' player.
+        Me.TopMost = True
+        FmOkeHome.Show(Me)
+        TimerNongol.Start()
+    End Sub
+
+    Private Sub TimerNongol_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerNongol.Tick
+        ' Steps of 0.1 may not land exactly on 0.9 in floating point, so the last tick snaps to 1.
+        ' This takes about ten ticks.
+        If Me.Opacity < 0.9 Then
+            Me.Opacity = Me.Opacity + 0.1
+        Else
+            Me.Opacity = 1
+            TimerNongol.Stop()
+        End If
+    End Sub
+
+    Private Sub FmOke86ClassicMode_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A key first runs its player action, if it has one. It is then always passed on to the active
+    ''' screen as well.
+    ''' </summary>
+    Friend Sub ProsesKbod(ByVal tidx As Integer)
+        If tidx = 175 Then
+            FmPlayer.VolUP()
+            FmShortCut.SetShorcutView(1)
+        ElseIf tidx = 173 Then
+            FmPlayer.SetMute()
+            FmShortCut.SetShorcutView(1)
+        ElseIf tidx = 174 Then
+            FmPlayer.VolMin()
+            FmShortCut.SetShorcutView(1)
+        ElseIf tidx = 179 Then
+            FmPlayer.SetPlayPause()
+            FmShortCut.SetShorcutView(3)
+        ElseIf tidx = 176 Then
+            FmPlaylist.NextVideo()
+            FmShortCut.SetShorcutView(4)
+        ElseIf tidx = 177 Then
+            FmPlayer.SetRewind()
+            FmShortCut.SetShorcutView(2)
+        ElseIf tidx = 181 Then
+            FmPlayer.SetPitchPlus()
+            FmShortCut.SetShorcutView(5)
+        ElseIf tidx = 180 Then
+            FmPlayer.SetPitch0()
+            FmShortCut.SetShorcutView(5)
+        ElseIf tidx = 113 Then
+            FmPlayer.SetPitchMin()
+            FmShortCut.SetShorcutView(5)
+        ElseIf tidx = 93 Then
+            FmPlayer.SwitchVokal()
+            FmShortCut.SetShorcutView(6)
+        End If
+
+        ' An open FmOke86Lv1 gets every key. Otherwise FmView picks the screen, and a value other
+        ' than these five drops the key.
+        If FmOke86Lv1.Visible Then
+            FmOke86Lv1.ProsesIndeks(tidx)
+        Else
+            If FmView = "HOME" Then
+                FmOkeHome.proses_sub(tidx)
+            ElseIf FmView = "NEGARA" Then
+                FmOkeNegara.ProsesIndeks(tidx)
+            ElseIf FmView = "INDEKS" Then
+                FmOkeIndeks.ProsesIndeks(tidx)
+            ElseIf FmView = "JLHHURUF" Then
+                FmOkeJlhHuruf.ProsesIndeks(tidx)
+            ElseIf FmView = "NAMA ARTIS" Then
+                FmOkeNamaArtis.ProsesIndeks(tidx)
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Closes the owned home form together with this mode.
+    ''' </summary>
+    Private Sub FmOke86ClassicMode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        FmOkeHome.Close()
+    End Sub
+End Class

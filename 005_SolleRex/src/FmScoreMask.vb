@@ -1,0 +1,6 @@
+''' <summary>
+''' Overlay only. TransparencyKey equals BackColor, so only the labels show over the video.
+''' </summary>
+Public Class FmScoreMask
+
+End Class

@@ -1,0 +1,32 @@
+Public Class FmTutupFilter
+
+    Private Sub FmTutupFilter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Opacity = 0
+        ' Covers the song list panel on screen by adding the panel's offset to FmFilter's own
+        ' position.
+        Me.Left = FmFilter.Left + FmFilter.PanelTabelLagu.Left
+        Me.Top = FmFilter.Top + FmFilter.PanelTabelLagu.Top
+        Me.Width = FmFilter.PanelTabelLagu.Width
+        Me.Height = FmFilter.PanelTabelLagu.Height
+
+        PBMutar.Width = 300
+        PBMutar.Height = 300
+        PBMutar.Left = CInt((Me.Width - PBMutar.Width) / 2)
+        PBMutar.Top = CInt((Me.Height - PBMutar.Height) / 2)
+        PBMutar.Image = My.Resources.Loading
+        Me.BringToFront()
+
+        TmrNongol.Start()
+    End Sub
+
+    Private Sub TmrNongol_Tick(sender As Object, e As EventArgs) Handles TmrNongol.Tick
+
+        ' Fades up in 0.05 steps and stops near 0.3 after about six ticks, so the list stays
+        ' faintly visible.
+        If Me.Opacity < 0.3 Then
+            Me.Opacity += 0.05
+        Else
+            TmrNongol.Stop()
+        End If
+    End Sub
+End Class

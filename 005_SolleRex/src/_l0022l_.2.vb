@@ -1,0 +1,337 @@
+Imports System.Data.OleDb
+Imports System.Net.Sockets
+Imports System.Drawing.Drawing2D
+Imports System.Timers
+Imports Protokolku 'LIBRARY bikinan sendiri
+
+
+Partial Public Class _l0022l_
+    Inherits System.Windows.Forms.Form
+
+    Sub AturValhallaView()
+        _l0020l_.PnlTransparan.Left = 0
+        _l0020l_.PnlTransparan.Top = 0
+        _l0020l_.PnlTransparan.Width = _l0020l_.Width
+        _l0020l_.PnlTransparan.Height = _l0020l_.Height
+        ' The panel covers the whole form, so it is sent to the back to leave the other controls
+        ' drawn over it.
+        _l0020l_.PnlTransparan.SendToBack()
+        _l0020l_.PnlTransparan.Visible = True
+
+        ' Filling a panel with its form's TransparencyKey makes it see-through, so whatever is
+        ' behind that form shows in the preview area.
+        _l0023l_.PanelPreview.BackColor = _l0023l_.TransparencyKey
+        _l0020l_.PanelPreview.BackColor = _l0020l_.TransparencyKey
+        Me.PanelPreview.BackColor = Me.TransparencyKey
+
+        Me.PanelTblMenu.Visible = True
+        Me.PanelHelp.Visible = True
+
+        Me.PanelTblMenu.BackgroundImage = ButtonMenu_Rsc
+        Me.PanelTblMenu.Left = 10
+        Me.PanelTblMenu.Top = 10
+        ' VB "/" gives a Double, and it is rounded to the nearest integer (ties to even) on
+        ' assignment. For example, a width of 1366 gives 40.98, so 41 px. The panel is square
+        ' because Height copies this width.
+        Me.PanelTblMenu.Width = Me.Width * 3 / 100
+        Me.PanelTblMenu.Height = Me.PanelTblMenu.Width
+
+        ' This copies size and Top from the menu button, then moves only Left.
+        Me.PanelHelp.Bounds = Me.PanelTblMenu.Bounds
+        Me.PanelHelp.Left = Me.Width * 45 / 100
+        Me.PanelHelp.BackgroundImage = _l0023l_.PanelHelp.BackgroundImage
+
+        Me.PanelPreview.Left = Me.PanelTblMenu.Left
+        Me.PanelPreview.Top = Me.PanelTblMenu.Bottom + 5
+        ' The preview spans from the menu button's left edge to the help button's right edge.
+        Me.PanelPreview.Width = Me.PanelHelp.Right - Me.PanelTblMenu.Left
+        Me.PanelPreview.Height = Me.Height * 27 / 100
+
+        Me.PanelTabelLagu.Left = Me.PanelPreview.Left
+        Me.PanelTabelLagu.Top = Me.PanelPreview.Bottom + 5
+        Me.PanelTabelLagu.Width = Me.PanelPreview.Width
+        Me.PanelTabelLagu.Height = Me.Height * 27 / 100
+
+
+        JumlahBarisData = 3
+        JumlahBarisPlaylist = 9
+
+        'HITUNG TINGGI KOTAK UNTUK SETIAP BARIS LAGU
+        Dim Spasi As Integer = 4 ' SPASI ANTAR KOTAK ADALAH 4 PIXEL
+        Dim TotalSpasi As Integer = (JumlahBarisData - 1) * Spasi
+        ' Row height is the table height minus 20 px and the gaps between rows, shared across
+        ' JumlahBarisData rows. For example, a table height of 292 gives (292 - 20 - 8) / 3 = 88
+        ' px. JumlahBarisData must be set before this line.
+        TinggiBarisLagu = (Me.PanelTabelLagu.Height - 20 - TotalSpasi) / JumlahBarisData
+
+        Me.PanelPencarian.Top = Me.PanelTabelLagu.Bottom
+        Me.PanelPencarian.Width = Me.PanelTabelLagu.Width + 10
+        ' PanelPencarian.Left is never set here, so the existing Left is kept. The other form's
+        ' search bar must get these bounds before PanelCariTB is sized from it below.
+        _l0023l_.PanelPencarian.Bounds = Me.PanelPencarian.Bounds
+
+        _l0023l_.BtnCLR.Text = "CLEAR"
+
+        _l0023l_.BtnSmart.Visible = False
+        _l0023l_.BtnTitle.Visible = False
+        _l0023l_.BtnArtist.Visible = False
+        _l0023l_.BtnCLR.Width = 140
+        _l0023l_.PanelCariTB.Left = _l0023l_.BtnCLR.Right + 4
+        ' The search box fills the bar after the CLEAR button, with a 4 px gap and a 2 px right
+        ' margin.
+        _l0023l_.PanelCariTB.Width = _l0023l_.PanelPencarian.Width - _l0023l_.PanelCariTB.Left - 2
+        _l0023l_.TBCari.Left = 2
+        _l0023l_.TBCari.Width = _l0023l_.PanelCariTB.Width - 4
+
+
+        _l0020l_.PanelPencarian.Bounds = Me.PanelPencarian.Bounds
+        _l0020l_.PanelPencarian.Visible = True
+        ' These copies must come after the sizes above are set, or they take stale bounds.
+        _l0020l_.BtnCLR.Bounds = _l0023l_.BtnCLR.Bounds
+        _l0020l_.PanelCariTB.Bounds = _l0023l_.PanelCariTB.Bounds
+        _l0023l_.PanelCariTB.BorderStyle = Windows.Forms.BorderStyle.None
+
+        _l0023l_.BtnCLR.BackgroundImage = Nothing
+        _l0020l_.BtnCLR.BackgroundImage = My.Resources.BtnClearVhl
+        _l0020l_.PanelCariTB.BackgroundImage = My.Resources.PnlCariVhl
+
+
+        _l0023l_.PanelPreview.Bounds = Me.PanelPreview.Bounds
+        ' This leaves a 1 px border around the inner preview on every side.
+        _l0023l_.PanelInnerPreview.Left = 1
+        _l0023l_.PanelInnerPreview.Top = 1
+        _l0023l_.PanelInnerPreview.Height = _l0023l_.PanelPreview.Height - 2
+        _l0023l_.PanelInnerPreview.Width = _l0023l_.PanelPreview.Width - 2
+
+
+        _l0023l_.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
+        _l0020l_.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
+        _l0020l_.PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
+
+        _l0020l_.PnlLogoValhalla.Visible = True
+        _l0020l_.PnlLogoValhalla.BackgroundImage = PanelLOGOValhalla_Rsc
+        _l0020l_.PnlLogoValhalla.Left = Me.PanelHelp.Right + 10
+        _l0020l_.PnlLogoValhalla.Top = 0
+        ' The logo spans from 10 px right of the help button to 10 px from the form's right edge.
+        _l0020l_.PnlLogoValhalla.Width = Me.Width - _l0020l_.PnlLogoValhalla.Left - 10
+        _l0020l_.PnlLogoValhalla.Height = Me.Height * 15 / 100
+
+        Me.PanelTombolPlayList.Width = Me.Width * 32 / 100
+        ' Right-aligned with a 10 px margin.
+        Me.PanelTombolPlayList.Left = Me.Width - Me.PanelTombolPlayList.Width - 10
+        Me.PanelTombolPlayList.Top = _l0020l_.PnlLogoValhalla.Bottom + 10
+        Me.PanelTombolPlayList.Height = Me.Height * 6 / 100
+
+        _l0020l_.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
+        _l0023l_.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
+
+        _l0020l_.PanelPreview.Bounds = _l0023l_.PanelPreview.Bounds
+        _l0020l_.PanelInnerPreview.Bounds = _l0023l_.PanelInnerPreview.Bounds
+
+
+        _l0020l_.PanelPreview.BackgroundImage = TabelFrame_Rsc
+
+        ' Both calls read PnlLogoValhalla and PanelTombolPlayList, so those two must be placed
+        ' first. They also read PanelControl.Top as it stands at this point.
+        ValhalaPanelAtas()
+        ValhalaPLLayout()
+
+        ResetKibodValhalla()
+        LayoutPanelControlValhalla()
+
+        _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
+        _l0018l_.AturTampilan()
+        _l0008l_.AturTampilan()
+        _l0020l_.PanelShadingLagu.BackgroundImage = TabelGridSelect_Rsc
+        ' The highlight is placed from the first song row as it stands after the calls above. It
+        ' extends 5 px beyond the row on every side.
+        _l0020l_.PanelShadingLagu.Left = _l0023l_.ListGridLagu(0).Left - 5
+        _l0020l_.PanelShadingLagu.Width = _l0023l_.ListGridLagu(0).Width + 10
+        _l0020l_.PanelShadingLagu.Top = _l0023l_.ListGridLagu(0).Top - 5
+        _l0020l_.PanelShadingLagu.Height = _l0023l_.ListGridLagu(0).Height + 10
+        _l0020l_.PanelShadingLagu.BringToFront()
+
+        ' This must follow _l0018l_.AturTampilan so the bounds copied here are the ones it set.
+        PnlScrollAll.Bounds = _l0018l_.PnlScrollAll.Bounds
+
+    End Sub
+    Sub ValhalaPLLayout()
+        'PANEL LIST PLAYLIST
+        PanelTabelPlayList.Left = PanelTombolPlayList.Left
+        PanelTabelPlayList.Width = PanelTombolPlayList.Width
+        PanelTabelPlayList.Top = PanelTombolPlayList.Bottom + 5
+        PanelTabelPlayList.Height = PanelControl.Top - PanelTabelPlayList.Top - 10
+
+        '-----------------------------------------------------------------------
+        'HITUNG TINGGI KOTAK UNTUK SETIAP BARIS PLAYLIST
+        Dim Spasi As Integer = 4 ' SPASI ANTAR KOTAK ADALAH 4 PIXEL
+        Dim TotalSpasi As Integer = (JumlahBarisPlaylist - 1) * Spasi
+        ' Same rule as the song rows, but with nine rows. For example, a height of 600 gives (600
+        ' - 20 - 32) / 9 = 60.9, so 61 px.
+        TinggiBarisPlayList = (PanelTabelPlayList.Height - 20 - TotalSpasi) / JumlahBarisPlaylist
+
+
+        ' VALHALLA - PLAYLIST LAYOUT
+
+
+        _l0023l_.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
+        _l0020l_.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
+
+
+        _l0020l_.AturTampilan()
+        _l0023l_.AturGridTabel()
+        _l0020l_.PanelTabelPlayList.BackgroundImage = My.Resources.PLFrame_Rsc
+        _l0020l_.PanelTombolPlayList.BackgroundImage = My.Resources.PLTombolFrameRsc
+        _l0020l_.PanelShadingPL.BackgroundImage = TabelGridSelect_Rsc
+        _l0020l_.PanelShadingPL.Left = _l0023l_.ListGridPlayList(0).Left - 5
+        _l0020l_.PanelShadingPL.Width = _l0023l_.ListGridPlayList(0).Width + 10
+        _l0020l_.PanelShadingPL.Top = _l0023l_.ListGridPlayList(0).Top - 5
+        _l0020l_.PanelShadingPL.Height = _l0023l_.ListGridPlayList(0).Height + 10
+        _l0020l_.PanelShadingPL.SendToBack()
+        _l0023l_.AturTombolPL()
+
+
+        _l0020l_.PnlClrPL.BackgroundImage = Nothing
+        _l0020l_.PnlDelPL.BackgroundImage = Nothing
+        _l0020l_.PnlTopPL.BackgroundImage = Nothing
+        _l0020l_.PnlUPPL.BackgroundImage = Nothing
+        _l0020l_.PnlDownPL.BackgroundImage = Nothing
+    End Sub
+    Sub ValhalaPanelAtas()
+
+        PanelAtas.Left = _l0020l_.PnlLogoValhalla.Left
+        PanelAtas.Top = _l0020l_.PnlLogoValhalla.Bottom + 10
+        ' Fills the gap between the logo's left edge and the playlist buttons, less 10 px. Height
+        ' is replaced below by the fitted height.
+        PanelAtas.Width = Me.PanelTombolPlayList.Left - PanelAtas.Left - 10
+        PanelAtas.Height = Me.PanelControl.Top - PanelAtas.Top - 10
+        _l0023l_.PanelAtas.Bounds = PanelAtas.Bounds
+
+
+        _l0023l_.PanelTblMenu.Visible = False
+
+
+        _l0023l_.PanelTblFav.Top = 5
+        _l0023l_.PanelTblFav.Left = 0
+        _l0023l_.PanelTblFav.Width = PanelAtas.Width
+        _l0023l_.PanelTblFav.Height = PanelTombolPlayList.Height
+
+        _l0023l_.PanelTblNewEntry.Bounds = _l0023l_.PanelTblFav.Bounds
+        _l0023l_.PanelTblNewEntry.Top = _l0023l_.PanelTblFav.Bottom + 10
+
+        _l0023l_.PanelTblTag.Bounds = _l0023l_.PanelTblNewEntry.Bounds
+        _l0023l_.PanelTblTag.Top = _l0023l_.PanelTblNewEntry.Bottom + 10
+
+        _l0023l_.PanelTblFlag.Bounds = _l0023l_.PanelTblTag.Bounds
+        _l0023l_.PanelTblFlag.Top = _l0023l_.PanelTblTag.Bottom + 5
+        ' PanelAtas shrinks to end 5 px below the last of the four stacked buttons.
+        _l0023l_.PanelAtas.Height = _l0023l_.PanelTblFlag.Bottom + 5
+
+        ' PanelTombol is placed from this height, so this must come before it.
+        PanelAtas.Height = _l0023l_.PanelAtas.Height
+        _l0020l_.PanelAtas.Bounds = PanelAtas.Bounds
+
+
+        _l0020l_.BackColor = _l0020l_.TransparencyKey
+
+        PanelTombol.Left = PanelAtas.Left
+        PanelTombol.Width = PanelAtas.Width
+        PanelTombol.Top = PanelAtas.Bottom
+        _l0023l_.PanelTombol.Bounds = PanelTombol.Bounds
+
+        _l0023l_.PanelBtnPC.Bounds = _l0023l_.PanelTblFav.Bounds
+        _l0023l_.PanelBtnYT.Bounds = _l0023l_.PanelBtnPC.Bounds
+        _l0023l_.PanelBtnYT.Top = _l0023l_.PanelBtnPC.Bottom + 10
+        _l0023l_.BtnCW.Visible = False
+        ' Fitted to its two buttons plus 5 px.
+        _l0023l_.PanelTombol.Height = _l0023l_.PanelBtnYT.Bottom + 5
+
+        ' Copied back so all three forms share the fitted bounds.
+        PanelTombol.Bounds = _l0023l_.PanelTombol.Bounds
+        _l0020l_.PanelTombol.Bounds = PanelTombol.Bounds
+
+        _l0020l_.PnlAtasVhl.Top = 0
+        _l0020l_.PnlAtasVhl.Left = 0
+        _l0020l_.PnlAtasVhl.Width = _l0020l_.PanelAtas.Width
+        _l0020l_.PnlAtasVhl.Height = _l0020l_.PanelAtas.Height
+        _l0020l_.PnlAtasVhl.Visible = True
+
+
+        _l0020l_.PnlFav.Bounds = _l0023l_.PanelTblFav.Bounds
+        _l0020l_.PnlFav.BackgroundImage = TombolFavOFF_Rsc
+
+        _l0020l_.PnlNewEntry.Bounds = _l0023l_.PanelTblNewEntry.Bounds
+        _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+
+        _l0020l_.PnlTag.Bounds = _l0023l_.PanelTblTag.Bounds
+        _l0020l_.PnlTag.BackgroundImage = TombolTagOFF_Rsc
+        _l0020l_.PnlFlag.Bounds = _l0023l_.PanelTblFlag.Bounds
+        _l0020l_.PnlFlag.BackgroundImage = TombolFlagOFF_Rsc
+
+        ' Only _l0020l_ carries the button images. These panels keep matching bounds with no
+        ' image.
+        _l0023l_.PanelTblFav.BackgroundImage = Nothing
+        _l0023l_.PanelTblNewEntry.BackgroundImage = Nothing
+        _l0023l_.PanelTblTag.BackgroundImage = Nothing
+        _l0023l_.PanelTblFlag.BackgroundImage = Nothing
+
+        _l0020l_.PanelBtnPC.Bounds = _l0023l_.PanelBtnPC.Bounds
+        _l0020l_.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputerON
+        _l0020l_.PanelBtnPC.BackColor = Color.Transparent
+        _l0020l_.PanelBtnYT.Bounds = _l0023l_.PanelBtnYT.Bounds
+        _l0020l_.PanelBtnYT.BackgroundImage = My.Resources.TombolCloud
+
+        _l0023l_.PanelBtnPC.BackgroundImage = Nothing
+        _l0023l_.PanelBtnYT.BackgroundImage = Nothing
+
+        _l0023l_.PnlUserVhl.Top = _l0023l_.PanelTombol.Bottom + 5
+        _l0023l_.PnlUserVhl.Left = _l0023l_.PanelTombol.Left
+        _l0023l_.PnlUserVhl.Width = _l0023l_.PanelTombol.Width
+        _l0023l_.PnlUserVhl.Height = _l0023l_.PanelControl.Top - _l0023l_.PnlUserVhl.Top - 10
+        _l0023l_.PnlUserVhl.Visible = True
+
+        _l0023l_.LblSearchVhl.Font = _l0023l_.PanelBtnPC.Font
+        _l0023l_.LblSearchVhl.Left = 0
+        ' Two labels split the width with a 10 px gap. For example, a width of 410 gives 200 px
+        ' each, and the Karaoke label's Left is 210.
+        _l0023l_.LblSearchVhl.Width = (_l0023l_.PnlUserVhl.Width - 10) / 2
+        _l0023l_.LblSearchVhl.Height = _l0023l_.PanelBtnPC.Height
+        ' Both labels sit on the bottom edge of PnlUserVhl.
+        _l0023l_.LblSearchVhl.Top = _l0023l_.PnlUserVhl.Height - _l0023l_.LblSearchVhl.Height
+        _l0023l_.LblKaraokeVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
+        _l0023l_.LblKaraokeVhl.Left = _l0023l_.PnlUserVhl.Width - _l0023l_.LblKaraokeVhl.Width
+        _l0023l_.LblUserVhl.Left = 0
+        _l0023l_.LblUserVhl.Width = _l0023l_.PnlUserVhl.Width
+
+        _l0023l_.LblUserVhl.Top = 0
+        ' The user label fills the space above them, leaving 5 px.
+        _l0023l_.LblUserVhl.Height = _l0023l_.LblKaraokeVhl.Top - _l0023l_.LblUserVhl.Top - 5
+
+        _l0023l_.LblKaraokeVhl.Font = _l0023l_.LblSearchVhl.Font
+        _l0023l_.LblUserVhl.Font = _l0023l_.LblSearchVhl.Font
+
+
+        _l0020l_.PnlUserVhl.Visible = True
+        _l0020l_.PnlUserVhl.Bounds = _l0023l_.PnlUserVhl.Bounds
+        _l0020l_.PnlLblUserVhl.Bounds = _l0023l_.LblUserVhl.Bounds
+        _l0020l_.PnlLblSearchVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
+        _l0020l_.PnlLblKaraokeVhl.Bounds = _l0023l_.LblKaraokeVhl.Bounds
+
+        ' The shader sits exactly over the search label and is brought in front of it.
+        _l0020l_.PnlUserShading.Bounds = _l0020l_.PnlLblSearchVhl.Bounds
+        _l0020l_.PnlUserShading.BackgroundImage = My.Resources.VhlShader
+        _l0020l_.PnlUserShading.BringToFront()
+
+        PnlUserVhl.Visible = True
+        PnlUserVhl.Bounds = _l0023l_.PnlUserVhl.Bounds
+        PnlLblSearchVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
+        PnlLblKaraokeVhl.Bounds = _l0023l_.LblKaraokeVhl.Bounds
+
+        _l0020l_.PnlLblUserVhl.BackgroundImage = My.Resources.TombolUser
+        _l0020l_.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl
+        _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,296 @@
+Partial Public Class _l0022l_
+    Inherits System.Windows.Forms.Form
+
+#Region "PILIHAN SERVER"
+    Private Sub SetYTView()
+        If VALHALLA_MODE Then
+            _l0020l_.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputer
+            _l0020l_.PanelBtnYT.BackgroundImage = My.Resources.TombolCloudON
+            _l0020l_.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhlON
+            If KaraokeKeyword Then
+                _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhlON
+            Else
+                _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
+            End If
+            ' The first switch to online runs a fresh search. Later switches rebuild the grid from
+            ' the existing list and select its first row.
+            If AwalNyariYT Then
+                AwalNyariYT = False
+                CariYT()
+            Else
+                SetListYT()
+                IndeksAwalTabelLagu = 0
+                _l0023l_.SetIsiGridViewLagu()
+                _l0023l_.SelectBarisLagu(0)
+            End If
+        ElseIf VIPZensavik Then
+            ' In this mode the button toggles the QR panel instead of opening an online view, and
+            ' both online modes are forced off.
+            _l0023l_.PnlQRZensavik.Visible = Not _l0023l_.PnlQRZensavik.Visible
+            YTMode = False
+            DorrezaMode = False
+        Else
+            _l0023l_.PanelBtnPC.BackgroundImage = TombolPause_Rsc
+            _l0023l_.PanelBtnYT.BackgroundImage = TombolPlay_Rsc
+            _l0023l_.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
+
+            _l0020l_.PanelBtnPC.BackColor = Color.Transparent
+            _l0020l_.PanelBtnYT.BackColor = Color.Blue
+            _l0020l_.PanelBtnWeb.BackColor = Color.Transparent
+
+            _l0023l_.BtnTitle.Visible = False
+            _l0023l_.BtnArtist.Visible = False
+            _l0023l_.BtnSmart.Text = "SEARCH"
+            If Rsl = "Circle Multimedia" Then
+                Try
+                    BtnLokal.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnLokalUnSelect.png")
+                    BtnCloud.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnCloudSelect.png")
+                Catch
+
+                End Try
+                ' BtnCLR is right-aligned with a 10 px margin. The search box then fills the space
+                ' up to 10 px before it.
+                _l0023l_.BtnCLR.Left = _l0023l_.PanelPencarian.Width - _l0023l_.BtnCLR.Width - 10
+                _l0023l_.PanelCariTB.Width = _l0023l_.BtnCLR.Left - _l0023l_.PanelCariTB.Left - 10
+
+                _l0020l_.PanelBtnPC.BackColor = Color.Transparent
+                _l0020l_.PanelBtnYT.BackColor = Color.Transparent
+            Else
+                _l0023l_.BtnKaraokeSearch.Visible = True
+                ' BtnSmart is 140% of BtnTitle's width, so a 100 px title button gives 140.
+                _l0023l_.BtnSmart.Width = _l0023l_.BtnTitle.Width * 140 / 100
+                _l0023l_.BtnSmart.Left = _l0023l_.PanelPencarian.Width - _l0023l_.BtnSmart.Width - 10
+                _l0023l_.BtnKaraokeSearch.Left = _l0023l_.BtnSmart.Left - _l0023l_.BtnKaraokeSearch.Width - 2
+                _l0023l_.PanelCariTB.Left = _l0023l_.BtnCLR.Right
+                ' This must follow the placement of BtnSmart and BtnKaraokeSearch, because the box
+                ' width is measured up to BtnKaraokeSearch's left edge minus a 2 px gap.
+                _l0023l_.PanelCariTB.Width = _l0023l_.BtnKaraokeSearch.Left - _l0023l_.PanelCariTB.Left - 2
+
+                If KaraokeKeyword Then
+                    _l0023l_.BtnKaraokeSearch.BackgroundImage = TombolTitleON_Rsc
+                    _l0023l_.BtnKaraokeSearch.ForeColor = Color.White
+                Else
+                    _l0023l_.BtnKaraokeSearch.BackgroundImage = TombolTitleOFF_Rsc
+                    _l0023l_.BtnKaraokeSearch.ForeColor = Color.DimGray
+                End If
+
+                _l0023l_.BtnSmart.BackgroundImage = TombolSmartON_Rsc
+            End If
+            ' TBCari is sized only after PanelCariTB has its final width in either branch.
+            _l0023l_.TBCari.Width = _l0023l_.PanelCariTB.Width
+            ' The favourite, new-entry, tag and flag panels are disabled in the online view.
+            _l0023l_.PanelTblFav.Enabled = False
+            _l0023l_.PanelTblNewEntry.Enabled = False
+            _l0023l_.PanelTblTag.Enabled = False
+            _l0023l_.PanelTblFlag.Enabled = False
+
+            If AwalNyariYT Then
+                AwalNyariYT = False
+                CariYT()
+            Else
+                SetListYT()
+                IndeksAwalTabelLagu = 0
+                _l0023l_.SetIsiGridViewLagu()
+                _l0023l_.SelectBarisLagu(0)
+            End If
+        End If
+
+    End Sub
+
+    Private Sub SetPCView()
+        If VALHALLA_MODE Then
+            _l0020l_.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputerON
+            _l0020l_.PanelBtnYT.BackgroundImage = My.Resources.TombolCloud
+            _l0020l_.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl
+            _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
+        Else
+            _l0023l_.BtnKaraokeSearch.Visible = False
+            If _l0023l_.PnlQRZensavik.Visible Then
+                _l0023l_.PnlQRZensavik.Visible = False
+            End If
+
+            _l0023l_.BtnTitle.Visible = True
+            _l0023l_.BtnArtist.Visible = True
+            _l0023l_.BtnSmart.Text = "SMART"
+            If Rsl = "Circle Multimedia" Then
+                Try
+                    BtnLokal.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnLokalSelect.png")
+                    BtnCloud.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnCloudUnselect.png")
+                Catch
+
+                End Try
+                ' This puts BtnCLR 10 px to the left of BtnTitle, which is visible again in the
+                ' local view.
+                _l0023l_.BtnCLR.Left = _l0023l_.BtnTitle.Left - _l0023l_.BtnCLR.Width - 10
+                _l0023l_.PanelCariTB.Width = _l0023l_.BtnCLR.Left - _l0023l_.PanelCariTB.Left - 10
+                If ModeJudul Then
+                    _l0023l_.BtnSmart.Text = "Title"
+                ElseIf ModePenyanyi Then
+                    _l0023l_.BtnSmart.Text = "Artist"
+                Else
+                    _l0023l_.BtnSmart.Text = "Smart"
+                End If
+            Else
+                _l0023l_.BtnSmart.Width = _l0023l_.BtnTitle.Width
+                _l0023l_.BtnSmart.Left = _l0023l_.PanelPencarian.Width - _l0023l_.BtnSmart.Width - 10
+                _l0023l_.PanelBtnPC.BackgroundImage = TombolPlay_Rsc
+                _l0023l_.PanelBtnYT.BackgroundImage = TombolPause_Rsc
+                _l0023l_.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
+
+                _l0020l_.PanelBtnPC.BackColor = Color.Blue
+                _l0020l_.PanelBtnYT.BackColor = Color.Transparent
+                _l0020l_.PanelBtnWeb.BackColor = Color.Transparent
+
+                _l0023l_.PanelCariTB.Left = _l0023l_.BtnCLR.Right
+                _l0023l_.PanelCariTB.Width = _l0023l_.BtnArtist.Left - _l0023l_.PanelCariTB.Left
+                _l0023l_.PanelTblFav.Enabled = True
+                _l0023l_.PanelTblNewEntry.Enabled = True
+                _l0023l_.PanelTblTag.Enabled = True
+                _l0023l_.PanelTblFlag.Enabled = True
+                If ModeJudul Then
+                    _l0023l_.BtnTitle.BackgroundImage = TombolTitleON_Rsc
+                    _l0023l_.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
+                    _l0023l_.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
+                ElseIf ModePenyanyi Then
+                    _l0023l_.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
+                    _l0023l_.BtnArtist.BackgroundImage = TombolArtistON_Rsc
+                    _l0023l_.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
+                Else
+                    _l0023l_.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
+                    _l0023l_.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
+                    _l0023l_.BtnSmart.BackgroundImage = TombolSmartON_Rsc
+                End If
+            End If
+
+            _l0023l_.TBCari.Width = _l0023l_.PanelCariTB.Width
+        End If
+        ' The grid is reloaded from the local song table after every switch back, in all branches.
+        FilterTabelLagu()
+    End Sub
+#End Region
+
+    Private Sub PanelTombol_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTombol.MouseEnter
+        _l0020l_.PanelShadingTombol.Visible = True
+    End Sub
+
+    Private Sub PanelTombol_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTombol.MouseLeave
+        _l0020l_.PanelShadingTombol.Visible = False
+    End Sub
+
+    Private Sub PanelTombol_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PanelTombol.MouseUp
+        _l0020l_.PanelShadingTombol.BackgroundImage = My.Resources.shading2
+    End Sub
+
+    Private Sub PanelTombol_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTombol.MouseMove
+
+        ' Any mouse movement over the button strip counts as activity and restarts the idle count.
+        WIdle = Now
+        JmlhIdleB1 = 0
+
+        ' With several screens the source buttons are stacked vertically, so hit testing uses Y
+        ' and only the shading's Top moves. The single-screen layout below lays them out
+        ' horizontally and uses X.
+        If JumlahLayar > 1 And Force1Screen = False Then
+            ' The bounds are strict, so the top and bottom edge pixels of a button do not count as
+            ' a hit.
+            If e.Y < _l0023l_.PanelBtnPC.Bottom And e.Y > _l0023l_.PanelBtnPC.Top Then
+                _l0020l_.PanelShadingTombol.Top = _l0023l_.PanelBtnPC.Top - 5
+                Exit Sub
+            End If
+
+            ' A hit on the YouTube button while YoutubeEnable is False still ends the ElseIf
+            ' chain, so the Dorreza button is not tested for that position.
+            If e.Y < _l0023l_.PanelBtnYT.Bottom And e.Y > _l0023l_.PanelBtnYT.Top Then
+                If YoutubeEnable Then
+                    _l0020l_.PanelShadingTombol.Top = _l0023l_.PanelBtnYT.Top - 5
+                    Exit Sub
+                End If
+            ElseIf e.Y < _l0023l_.PanelBtnDorreza.Bottom And e.Y > _l0023l_.PanelBtnDorreza.Top Then
+                If DriveEnable Then
+                    _l0020l_.PanelShadingTombol.Top = _l0023l_.PanelBtnDorreza.Top - 5
+                    Exit Sub
+                ElseIf _l0023l_.BtnCW.Visible Then
+                    _l0020l_.PanelShadingTombol.Top = _l0023l_.BtnCW.Top - 5
+                    Exit Sub
+                End If
+            End If
+
+        Else
+            If e.X < _l0023l_.PanelBtnPC.Right And e.X > _l0023l_.PanelBtnPC.Left Then
+                ' The shading is 10 px wider than the button and starts 5 px to its left, giving a
+                ' 5 px margin on each side. For a 60 px button it becomes 70 px wide.
+                _l0020l_.PanelShadingTombol.Width = _l0023l_.PanelBtnPC.Width + 10
+                _l0020l_.PanelShadingTombol.Left = _l0023l_.PanelBtnPC.Left - 5
+                Exit Sub
+            End If
+
+            If e.X < _l0023l_.PanelBtnYT.Right And e.X > _l0023l_.PanelBtnYT.Left Then
+                If YoutubeEnable Then
+                    _l0020l_.PanelShadingTombol.Width = _l0023l_.PanelBtnYT.Width + 10
+                    _l0020l_.PanelShadingTombol.Left = _l0023l_.PanelBtnYT.Left - 5
+                    Exit Sub
+                End If
+            ElseIf e.X < _l0023l_.PanelBtnDorreza.Right And e.X > _l0023l_.PanelBtnDorreza.Left Then
+                If DriveEnable Or ClientMode Then
+                    _l0020l_.PanelShadingTombol.Width = _l0023l_.PanelBtnDorreza.Width + 10
+                    _l0020l_.PanelShadingTombol.Left = _l0023l_.PanelBtnDorreza.Left - 5
+                    Exit Sub
+                ElseIf _l0023l_.BtnCW.Visible Then
+                    _l0020l_.PanelShadingTombol.Top = _l0023l_.BtnCW.Top - 5
+                    Exit Sub
+                End If
+            ElseIf e.X < _l0023l_.BtnPreview.Right And e.X > _l0023l_.BtnPreview.Left Then
+                _l0020l_.PanelShadingTombol.Width = _l0023l_.BtnPreview.Width + 10
+                _l0020l_.PanelShadingTombol.Left = _l0023l_.BtnPreview.Left - 5
+                Exit Sub
+            ElseIf e.X < _l0023l_.BtnPLayList.Right And e.X > _l0023l_.BtnPLayList.Left Then
+                _l0020l_.PanelShadingTombol.Width = _l0023l_.BtnPLayList.Width + 10
+                _l0020l_.PanelShadingTombol.Left = _l0023l_.BtnPLayList.Left - 5
+                Exit Sub
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs only in local mode. A request made while either worker is busy leaves
+    ''' PencarianAdaPerubahan set to True, so the pending search is recorded instead of being
+    ''' dropped, and no second worker is started.
+    ''' </summary>
+    Friend Sub FilterTabelLagu()
+
+        If YTMode Or DorrezaMode Then
+        Else
+            PencarianAdaPerubahan = True
+            If BGWFilter.IsBusy = False And BGWNextFilter.IsBusy = False Then
+                PencarianAdaPerubahan = False
+                ' The search text is read here on the UI thread before the worker starts, so the
+                ' worker never has to touch TBCari.
+                ArgumenFilter = SafeFilter(_l0023l_.TBCari.Text)
+                BGWFilter.RunWorkerAsync()
+                If Not FmTutupFilter.Visible Then
+                    FmTutupFilter.Show(Me)
+                End If
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Always returns an array and never Nothing. When nothing matches _arg, the result is
+    ''' zero-length.
+    ''' </summary>
+    Public Function AmbilBaris(_arg As String, ByVal _sort As String) As DataRow()
+        Dim Baris(-1) As DataRow
+        Dim baris1() As DataRow = TabelJaldaLia.Select(_arg)
+        ' CopyToDataTable throws on an empty sequence, so the copy and sort happen only when at
+        ' least one row matched.
+        If baris1.Length > 0 Then
+            ' The returned rows belong to this copy, not to TabelJaldaLia, so editing them does
+            ' not change the song table.
+            Dim TB As DataTable = baris1.CopyToDataTable
+            Baris = TB.Select("", _sort)
+            TB.Dispose()
+        End If
+        Return Baris
+    End Function
+End Class
