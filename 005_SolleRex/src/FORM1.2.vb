@@ -1,24 +1,6 @@
-Partial Public Class FORM1
+Partial Public Class _l0022l_
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents PanelAtas As System.Windows.Forms.Panel
-    Friend WithEvents PanelKeyboard As System.Windows.Forms.Panel
-    Friend WithEvents TmrIdle As System.Windows.Forms.Timer
-    Friend WithEvents PanelTblMenu As System.Windows.Forms.Panel
-    Friend WithEvents PanelHelp As System.Windows.Forms.Panel
-
-    ''' <summary>
-    ''' Index of the last highlighted keyboard key, used to skip redundant highlight moves.
-    ''' </summary>
-    Private LastIndesKibod As Integer
-    ''' <summary>
-    ''' tEx and tEy are the shake reference position, and jlhShake counts large moves since the last
-    ''' trigger.
-    ''' </summary>
-    Private tEx, tEy, jlhShake As Integer
-    Friend JmlhIdleB1 As Integer
-    Private JmlhIdleB2 As Integer
-    Friend LagiSetDataKelihatan As Boolean
 
 #Region "SECTION_MODUL_ID_ATAS"
 
@@ -31,21 +13,21 @@ Partial Public Class FORM1
         End If
         BunikenKbdKtk()
         ' Pressed look. MouseUp restores shading2.
-        FLoAtas.PanelShadingAtas.BackgroundImage = My.Resources.shading
+        _l0023l_.PanelShadingAtas.BackgroundImage = My.Resources.shading
 
         ' In VALHALLA_MODE the buttons are hit-tested by Y, as a vertical strip. Otherwise they
         ' are hit-tested by X along the bar.
         If VALHALLA_MODE Then
-            If e.Y >= FLoAtas.PanelTblFav.Top And e.Y <= FLoAtas.PanelTblFav.Bottom Then
+            If e.Y >= _l0023l_.PanelTblFav.Top And e.Y <= _l0023l_.PanelTblFav.Bottom Then
                 SetFAV()
                 Exit Sub
-            ElseIf e.Y >= FLoAtas.PanelTblNewEntry.Top And e.Y <= FLoAtas.PanelTblNewEntry.Bottom Then
+            ElseIf e.Y >= _l0023l_.PanelTblNewEntry.Top And e.Y <= _l0023l_.PanelTblNewEntry.Bottom Then
                 SetNewEntry()
                 Exit Sub
-            ElseIf e.Y >= FLoAtas.PanelTblFlag.Top And e.Y <= FLoAtas.PanelTblFlag.Bottom Then
+            ElseIf e.Y >= _l0023l_.PanelTblFlag.Top And e.Y <= _l0023l_.PanelTblFlag.Bottom Then
                 SetMenuFlag()
                 Exit Sub
-            ElseIf e.Y >= FLoAtas.PanelTblTag.Top And e.Y <= FLoAtas.PanelTblTag.Bottom Then
+            ElseIf e.Y >= _l0023l_.PanelTblTag.Top And e.Y <= _l0023l_.PanelTblTag.Bottom Then
                 SetMenuTag()
                 Exit Sub
             End If
@@ -56,37 +38,37 @@ Partial Public Class FORM1
                 ' In YTMode only the menu button reacts.
                 If YTMode Then
 
-                    If e.X > FLoAtas.PanelTblMenu.Left And e.X < FLoAtas.PanelTblMenu.Right Then
+                    If e.X > _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
 
                         ' How the admin menu opens depends on the setup. For "VIPKARAOKE", Ctrl is
                         ' needed. In ClientMode, Shift+Ctrl+Alt opens it, and Shift alone sets
-                        ' Tuhu2Ndarat and closes Flo0831. When TabelOption(10)(1) is "0", a plain
+                        ' Tuhu2Ndarat and closes _l0013l_. When TabelOption(10)(1) is "0", a plain
                         ' tap opens it. Otherwise Ctrl+Alt+Shift is needed here and Shift alone in
                         ' the other mode.
                         If Rsl = "VIPKARAOKE" Then
                             If My.Computer.Keyboard.CtrlKeyDown Then
-                                If Not FLoTimer.Visible Then
+                                If Not FmAdmin.Visible Then
                                     TampilkanMenuAdmin()
                                 End If
                             End If
                         ElseIf ClientMode Then
                             If My.Computer.Keyboard.ShiftKeyDown Then
                                 If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.AltKeyDown Then
-                                    If Not FLoTimer.Visible Then
+                                    If Not FmAdmin.Visible Then
                                         TampilkanMenuAdmin()
                                     End If
                                 Else
                                     Tuhu2Ndarat = True
-                                    Flo0831.Close()
+                                    _l0013l_.Close()
                                 End If
                             End If
                         ElseIf TabelOption(10)(1).ToString = "0" Then
-                            If Not FLoTimer.Visible Then
+                            If Not FmAdmin.Visible Then
                                 TampilkanMenuAdmin()
                             End If
                         Else
                             If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.AltKeyDown AndAlso My.Computer.Keyboard.ShiftKeyDown Then
-                                If Not FLoTimer.Visible Then
+                                If Not FmAdmin.Visible Then
                                     TampilkanMenuAdmin()
                                 End If
                             End If
@@ -97,7 +79,7 @@ Partial Public Class FORM1
 
                 Else
 
-                    If e.X > FLoAtas.PanelTblMenu.Left And e.X < FLoAtas.PanelTblMenu.Right Then
+                    If e.X > _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
 
                         If Rsl = "VIPKARAOKE" Then
                             If My.Computer.Keyboard.CtrlKeyDown Then
@@ -106,21 +88,21 @@ Partial Public Class FORM1
                         ElseIf ClientMode Then
                             If My.Computer.Keyboard.ShiftKeyDown Then
                                 If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.AltKeyDown Then
-                                    If Not FLoTimer.Visible Then
+                                    If Not FmAdmin.Visible Then
                                         TampilkanMenuAdmin()
                                     End If
                                 Else
                                     Tuhu2Ndarat = True
-                                    Flo0831.Close()
+                                    _l0013l_.Close()
                                 End If
                             End If
                         ElseIf TabelOption(10)(1).ToString = "0" Then
-                            If Not FLoTimer.Visible Then
+                            If Not FmAdmin.Visible Then
                                 TampilkanMenuAdmin()
                             End If
                         Else
                             If My.Computer.Keyboard.ShiftKeyDown Then
-                                If Not FLoTimer.Visible Then
+                                If Not FmAdmin.Visible Then
                                     TampilkanMenuAdmin()
                                 End If
 
@@ -128,22 +110,22 @@ Partial Public Class FORM1
                             End If
                         End If
 
-                    ElseIf e.X >= FLoAtas.PanelTblFav.Left And e.X < FLoAtas.PanelTblFav.Right Then
+                    ElseIf e.X >= _l0023l_.PanelTblFav.Left And e.X < _l0023l_.PanelTblFav.Right Then
 
                         SetFAV()
 
 
-                    ElseIf e.X >= FLoAtas.PanelTblNewEntry.Left And e.X < FLoAtas.PanelTblNewEntry.Right Then
+                    ElseIf e.X >= _l0023l_.PanelTblNewEntry.Left And e.X < _l0023l_.PanelTblNewEntry.Right Then
 
                         SetNewEntry()
 
 
-                    ElseIf e.X >= FLoAtas.PanelTblFlag.Left And e.X < FLoAtas.PanelTblFlag.Right Then
+                    ElseIf e.X >= _l0023l_.PanelTblFlag.Left And e.X < _l0023l_.PanelTblFlag.Right Then
 
                         SetMenuFlag()
 
 
-                    ElseIf e.X >= FLoAtas.PanelTblTag.Left And e.X < FLoAtas.PanelTblTag.Right Then
+                    ElseIf e.X >= _l0023l_.PanelTblTag.Left And e.X < _l0023l_.PanelTblTag.Right Then
 
                         ' For this one Rsl value the tag button does nothing.
                         If Rsl <> "Circle Multimedia" Then
@@ -151,7 +133,7 @@ Partial Public Class FORM1
 
                         End If
 
-                    ElseIf e.X >= FLoAtas.PanelHelp.Left And e.X < FLoAtas.PanelHelp.Right Then
+                    ElseIf e.X >= _l0023l_.PanelHelp.Left And e.X < _l0023l_.PanelHelp.Right Then
 
 
                         SetHelpKibod()
@@ -184,7 +166,7 @@ Partial Public Class FORM1
                 FmTambahWaktu.Show(Me)
             End If
         Else
-            FLoTimer.Show(Me)
+            FmAdmin.Show(Me)
 
         End If
 
@@ -207,27 +189,27 @@ Partial Public Class FORM1
 
     Friend Sub SetMenuTag()
 
-        ' Flag and tag menus share FmMenuCariLagu. While it is open a tap is ignored, so FloatMode
+        ' Flag and tag menus share FmFlag. While it is open a tap is ignored, so FloatMode
         ' does not change under the menu that is shown.
-        If FmMenuCariLagu.Visible Then Exit Sub
+        If FmFlag.Visible Then Exit Sub
 
         ' FloatMode must be set before Show.
-        FmMenuCariLagu.FloatMode = "MenuTag"
-        FmMenuCariLagu.Show(Me)
+        FmFlag.FloatMode = "MenuTag"
+        FmFlag.Show(Me)
 
     End Sub
 
     Friend Sub SetMenuFlag()
 
-        If FmMenuCariLagu.Visible Then Exit Sub
-        FmMenuCariLagu.FloatMode = "MenuFlag"
-        FmMenuCariLagu.Show(Me)
+        If FmFlag.Visible Then Exit Sub
+        FmFlag.FloatMode = "MenuFlag"
+        FmFlag.Show(Me)
 
     End Sub
 
     ''' <summary>
     ''' Favourite and new-song filters exclude each other, so turning one on turns the other off.
-    ''' The button images are on FmConjuring in VALHALLA_MODE and on FLoAtas otherwise.
+    ''' The button images are on _l0020l_ in VALHALLA_MODE and on _l0023l_ otherwise.
     ''' </summary>
     Friend Sub SetNewEntry()
 
@@ -235,29 +217,29 @@ Partial Public Class FORM1
 
             If ModeFAV Then
                 ModeFAV = False
-                FmConjuring.PnlFav.BackgroundImage = TombolFavOFF_Rsc
+                _l0020l_.PnlFav.BackgroundImage = TombolFavOFF_Rsc
             End If
 
             ModeNEW = Not ModeNEW
 
             If ModeNEW Then
-                FmConjuring.PnlNewEntry.BackgroundImage = TombolNewEntryON_Rsc
+                _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryON_Rsc
             Else
-                FmConjuring.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
         Else
 
             If ModeFAV Then
                 ModeFAV = False
-                FLoAtas.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
+                _l0023l_.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
             End If
 
             ModeNEW = Not ModeNEW
 
             If ModeNEW Then
-                FLoAtas.PanelTblNewEntry.BackgroundImage = TombolNewEntryON_Rsc
+                _l0023l_.PanelTblNewEntry.BackgroundImage = TombolNewEntryON_Rsc
             Else
-                FLoAtas.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                _l0023l_.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
         End If
         ' Runs after both flags are set, so the list is filtered with the final state.
@@ -270,30 +252,30 @@ Partial Public Class FORM1
         If VALHALLA_MODE Then
             If ModeNEW Then
                 ModeNEW = False
-                FmConjuring.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
 
             ModeFAV = Not ModeFAV
 
             If ModeFAV Then
-                FmConjuring.PnlFav.BackgroundImage = TombolFavON_Rsc
+                _l0020l_.PnlFav.BackgroundImage = TombolFavON_Rsc
             Else
-                FmConjuring.PnlFav.BackgroundImage = TombolFavOFF_Rsc
+                _l0020l_.PnlFav.BackgroundImage = TombolFavOFF_Rsc
             End If
 
         Else
 
             If ModeNEW Then
                 ModeNEW = False
-                FLoAtas.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                _l0023l_.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
 
             ModeFAV = Not ModeFAV
 
             If ModeFAV Then
-                FLoAtas.PanelTblFav.BackgroundImage = TombolFavON_Rsc
+                _l0023l_.PanelTblFav.BackgroundImage = TombolFavON_Rsc
             Else
-                FLoAtas.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
+                _l0023l_.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
             End If
         End If
 
@@ -307,17 +289,17 @@ Partial Public Class FORM1
         If VALHALLA_MODE Then
 
             If Not YTMode Then
-                FLoAtas.PanelShadingAtas.Visible = True
+                _l0023l_.PanelShadingAtas.Visible = True
             End If
         Else
-            FLoAtas.PanelShadingAtas.Visible = True
+            _l0023l_.PanelShadingAtas.Visible = True
         End If
 
     End Sub
 
     Private Sub PanelAtas_MouseLeave(sender As Object, e As System.EventArgs) Handles PanelAtas.MouseLeave
 
-        FLoAtas.PanelShadingAtas.Visible = False
+        _l0023l_.PanelShadingAtas.Visible = False
 
     End Sub
 
@@ -327,11 +309,11 @@ Partial Public Class FORM1
         WIdle = Now
         JmlhIdleB1 = 0
         If YTMode Then
-            If e.X >= FLoAtas.PanelTblMenu.Left And e.X < FLoAtas.PanelTblMenu.Right Then
+            If e.X >= _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
                 ' The highlight is the hovered button plus 5 px on each side. Example: Left 100
                 ' and Width 60 give Left 95 and Width 70.
-                FLoAtas.PanelShadingAtas.Width = FLoAtas.PanelTblMenu.Width + 10
-                FLoAtas.PanelShadingAtas.Left = FLoAtas.PanelTblMenu.Left - 5
+                _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblMenu.Width + 10
+                _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblMenu.Left - 5
             End If
         Else
             If VALHALLA_MODE Then
@@ -339,60 +321,60 @@ Partial Public Class FORM1
                 If Not YTMode Then
                     ' "/" yields a Double, and the Integer assignment rounds half to even.
                     ' Example: bar width 300 and shading width 75 give 112.5, which becomes 112.
-                    FLoAtas.PanelShadingAtas.Left = (FLoAtas.PanelAtas.Width - FLoAtas.PanelShadingAtas.Width) / 2
-                    If e.Y >= FLoAtas.PanelTblFav.Top And e.Y < FLoAtas.PanelTblFav.Bottom Then
-                        FLoAtas.PanelShadingAtas.Height = FLoAtas.PanelTblFav.Height + 10
-                        FLoAtas.PanelShadingAtas.Top = FLoAtas.PanelTblFav.Top - 5
+                    _l0023l_.PanelShadingAtas.Left = (_l0023l_.PanelAtas.Width - _l0023l_.PanelShadingAtas.Width) / 2
+                    If e.Y >= _l0023l_.PanelTblFav.Top And e.Y < _l0023l_.PanelTblFav.Bottom Then
+                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblFav.Height + 10
+                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblFav.Top - 5
 
-                    ElseIf e.Y >= FLoAtas.PanelTblNewEntry.Top And e.Y < FLoAtas.PanelTblNewEntry.Bottom Then
-                        FLoAtas.PanelShadingAtas.Height = FLoAtas.PanelTblNewEntry.Height + 10
-                        FLoAtas.PanelShadingAtas.Top = FLoAtas.PanelTblNewEntry.Top - 5
+                    ElseIf e.Y >= _l0023l_.PanelTblNewEntry.Top And e.Y < _l0023l_.PanelTblNewEntry.Bottom Then
+                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblNewEntry.Height + 10
+                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblNewEntry.Top - 5
 
 
-                    ElseIf e.Y >= FLoAtas.PanelTblFlag.Top And e.Y < FLoAtas.PanelTblFlag.Bottom Then
-                        FLoAtas.PanelShadingAtas.Height = FLoAtas.PanelTblFlag.Height + 10
-                        FLoAtas.PanelShadingAtas.Top = FLoAtas.PanelTblFlag.Top - 5
+                    ElseIf e.Y >= _l0023l_.PanelTblFlag.Top And e.Y < _l0023l_.PanelTblFlag.Bottom Then
+                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblFlag.Height + 10
+                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblFlag.Top - 5
 
-                    ElseIf e.Y >= FLoAtas.PanelTblTag.Top And e.Y < FLoAtas.PanelTblTag.Bottom Then
-                        FLoAtas.PanelShadingAtas.Height = FLoAtas.PanelTblTag.Height + 10
-                        FLoAtas.PanelShadingAtas.Top = FLoAtas.PanelTblTag.Top - 5
+                    ElseIf e.Y >= _l0023l_.PanelTblTag.Top And e.Y < _l0023l_.PanelTblTag.Bottom Then
+                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblTag.Height + 10
+                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblTag.Top - 5
 
 
                     End If
                 End If
             Else
 
-                If e.X >= FLoAtas.PanelTblMenu.Left And e.X < FLoAtas.PanelTblMenu.Right Then
+                If e.X >= _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
 
-                    FLoAtas.PanelShadingAtas.Width = FLoAtas.PanelTblMenu.Width + 10
-                    FLoAtas.PanelShadingAtas.Left = FLoAtas.PanelTblMenu.Left - 5
-
-
-                ElseIf e.X >= FLoAtas.PanelTblFav.Left And e.X < FLoAtas.PanelTblFav.Right Then
-
-                    FLoAtas.PanelShadingAtas.Width = FLoAtas.PanelTblFav.Width + 10
-                    FLoAtas.PanelShadingAtas.Left = FLoAtas.PanelTblFav.Left - 5
+                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblMenu.Width + 10
+                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblMenu.Left - 5
 
 
-                ElseIf e.X >= FLoAtas.PanelTblNewEntry.Left And e.X < FLoAtas.PanelTblNewEntry.Right Then
+                ElseIf e.X >= _l0023l_.PanelTblFav.Left And e.X < _l0023l_.PanelTblFav.Right Then
 
-                    FLoAtas.PanelShadingAtas.Width = FLoAtas.PanelTblNewEntry.Width + 10
-                    FLoAtas.PanelShadingAtas.Left = FLoAtas.PanelTblNewEntry.Left - 5
+                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblFav.Width + 10
+                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblFav.Left - 5
 
-                ElseIf e.X >= FLoAtas.PanelTblFlag.Left And e.X < FLoAtas.PanelTblFlag.Right Then
 
-                    FLoAtas.PanelShadingAtas.Width = FLoAtas.PanelTblFlag.Width + 10
-                    FLoAtas.PanelShadingAtas.Left = FLoAtas.PanelTblFlag.Left - 5
+                ElseIf e.X >= _l0023l_.PanelTblNewEntry.Left And e.X < _l0023l_.PanelTblNewEntry.Right Then
 
-                ElseIf e.X >= FLoAtas.PanelTblTag.Left And e.X < FLoAtas.PanelTblTag.Right Then
+                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblNewEntry.Width + 10
+                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblNewEntry.Left - 5
 
-                    FLoAtas.PanelShadingAtas.Width = FLoAtas.PanelTblTag.Width + 10
-                    FLoAtas.PanelShadingAtas.Left = FLoAtas.PanelTblTag.Left - 5
+                ElseIf e.X >= _l0023l_.PanelTblFlag.Left And e.X < _l0023l_.PanelTblFlag.Right Then
 
-                ElseIf e.X >= FLoAtas.PanelHelp.Left And e.X < FLoAtas.PanelHelp.Right Then
+                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblFlag.Width + 10
+                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblFlag.Left - 5
 
-                    FLoAtas.PanelShadingAtas.Width = FLoAtas.PanelHelp.Width + 10
-                    FLoAtas.PanelShadingAtas.Left = FLoAtas.PanelHelp.Left - 5
+                ElseIf e.X >= _l0023l_.PanelTblTag.Left And e.X < _l0023l_.PanelTblTag.Right Then
+
+                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblTag.Width + 10
+                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblTag.Left - 5
+
+                ElseIf e.X >= _l0023l_.PanelHelp.Left And e.X < _l0023l_.PanelHelp.Right Then
+
+                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelHelp.Width + 10
+                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelHelp.Left - 5
 
                 End If
             End If
@@ -402,7 +384,7 @@ Partial Public Class FORM1
     End Sub
 
     Private Sub PanelAtas_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PanelAtas.MouseUp
-        FLoAtas.PanelShadingAtas.BackgroundImage = My.Resources.shading2
+        _l0023l_.PanelShadingAtas.BackgroundImage = My.Resources.shading2
     End Sub
 
 #End Region
@@ -412,7 +394,7 @@ Partial Public Class FORM1
     Private Sub PanelKeyboard_MouseEnter(sender As Object, e As System.EventArgs) Handles PanelKeyboard.MouseEnter
 
         If JumlahLayar > 1 And Not Force1Screen Then
-            FLoAtas.PanelShadingKibod.Visible = True
+            _l0023l_.PanelShadingKibod.Visible = True
         End If
 
     End Sub
@@ -420,7 +402,7 @@ Partial Public Class FORM1
     Private Sub PanelKeyboard_MouseLeave(sender As Object, e As System.EventArgs) Handles PanelKeyboard.MouseLeave
 
         If JumlahLayar > 1 And Not Force1Screen Then
-            FLoAtas.PanelShadingKibod.Visible = False
+            _l0023l_.PanelShadingKibod.Visible = False
         End If
 
     End Sub
@@ -431,7 +413,7 @@ Partial Public Class FORM1
         ' and hiding the data.
         If JumlahLayar > 1 And Not Force1Screen Then
 
-            FLoAtas.PanelShadingKibod.BackgroundImage = My.Resources.shading
+            _l0023l_.PanelShadingKibod.BackgroundImage = My.Resources.shading
             Dim i As Integer = GetIndeksTblKibod(e.X, e.Y)
             KlikKibod(i)
         Else
@@ -452,7 +434,7 @@ Partial Public Class FORM1
     Private Sub PanelKeyboard_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PanelKeyboard.MouseUp
 
         If JumlahLayar > 1 And Not Force1Screen Then
-            FLoAtas.PanelShadingKibod.BackgroundImage = My.Resources.shading2
+            _l0023l_.PanelShadingKibod.BackgroundImage = My.Resources.shading2
 
         End If
 
@@ -465,15 +447,15 @@ Partial Public Class FORM1
         If JumlahLayar > 1 And Not Force1Screen Then
             Dim i As Integer = GetIndeksTblKibod(e.X, e.Y)
 
-            If i >= 0 And i < FLoAtas.ListTombolKibod.Count - 1 Then
+            If i >= 0 And i < _l0023l_.ListTombolKibod.Count - 1 Then
                 ' The highlight moves only when the hovered key changes, not on every move event.
                 If i <> LastIndesKibod Then
                     LastIndesKibod = i
-                    FLoAtas.PanelShadingKibod.Bounds = FLoAtas.ListTombolKibod.Item(i).Bounds
-                    FLoAtas.PanelShadingKibod.Width += 10
-                    FLoAtas.PanelShadingKibod.Height += 10
-                    FLoAtas.PanelShadingKibod.Left -= 5
-                    FLoAtas.PanelShadingKibod.Top -= 5
+                    _l0023l_.PanelShadingKibod.Bounds = _l0023l_.ListTombolKibod.Item(i).Bounds
+                    _l0023l_.PanelShadingKibod.Width += 10
+                    _l0023l_.PanelShadingKibod.Height += 10
+                    _l0023l_.PanelShadingKibod.Left -= 5
+                    _l0023l_.PanelShadingKibod.Top -= 5
                 End If
 
             End If
@@ -524,7 +506,7 @@ Partial Public Class FORM1
     ''' </summary>
     Private Sub KlikKibod(_tidx As Integer)
 
-        If _tidx >= 0 And _tidx < FLoAtas.ListTombolKibod.Count - 1 Then
+        If _tidx >= 0 And _tidx < _l0023l_.ListTombolKibod.Count - 1 Then
 
             If FmChatClient.Visible Then
                 If _tidx <= 25 Then
@@ -533,13 +515,13 @@ Partial Public Class FORM1
                         If Kibod123 Then
                             Kibod123 = False
                             KibodABCD = True
-                            FLoAtas.SetKibodChar()
+                            _l0023l_.SetKibodChar()
                         Else
-                            FmChatClient.TextBoxPesan.Text += FLoAtas.ListTombolKibod.Item(_tidx).Text
+                            FmChatClient.TextBoxPesan.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
                         End If
 
                     Else
-                        FmChatClient.TextBoxPesan.Text += FLoAtas.ListTombolKibod.Item(_tidx).Text
+                        FmChatClient.TextBoxPesan.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
                     End If
 
                 Else
@@ -563,7 +545,7 @@ Partial Public Class FORM1
                     ElseIf _tidx = 28 Then
                         Kibod123 = Not Kibod123
                         KibodABCD = False
-                        FLoAtas.SetKibodChar()
+                        _l0023l_.SetKibodChar()
                     End If
                 End If
 
@@ -574,34 +556,34 @@ Partial Public Class FORM1
                         If Kibod123 Then
                             Kibod123 = False
                             KibodABCD = True
-                            FLoAtas.SetKibodChar()
+                            _l0023l_.SetKibodChar()
                         Else
-                            FLoAtas.TBCari.Text += FLoAtas.ListTombolKibod.Item(_tidx).Text
+                            _l0023l_.TBCari.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
                         End If
 
                     Else
-                        FLoAtas.TBCari.Text += FLoAtas.ListTombolKibod.Item(_tidx).Text
+                        _l0023l_.TBCari.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
                     End If
 
                 Else
                     If _tidx = 26 Then
-                        FLoAtas.TBCari.Text += " "
-                        If FLoAtas.TBCari.Text.Length > 0 Then
-                            FLoAtas.TBCari.SelectionStart = FLoAtas.TBCari.TextLength
-                            FLoAtas.TBCari.Focus()
+                        _l0023l_.TBCari.Text += " "
+                        If _l0023l_.TBCari.Text.Length > 0 Then
+                            _l0023l_.TBCari.SelectionStart = _l0023l_.TBCari.TextLength
+                            _l0023l_.TBCari.Focus()
                         End If
 
                     ElseIf _tidx = 27 Then
-                        If FLoAtas.TBCari.Text.Length > 0 Then FLoAtas.TBCari.Text = Strings.Left(FLoAtas.TBCari.Text, FLoAtas.TBCari.Text.Length - 1)
-                        If FLoAtas.TBCari.Text.Length > 0 Then
-                            FLoAtas.TBCari.SelectionStart = FLoAtas.TBCari.TextLength
-                            FLoAtas.TBCari.Focus()
+                        If _l0023l_.TBCari.Text.Length > 0 Then _l0023l_.TBCari.Text = Strings.Left(_l0023l_.TBCari.Text, _l0023l_.TBCari.Text.Length - 1)
+                        If _l0023l_.TBCari.Text.Length > 0 Then
+                            _l0023l_.TBCari.SelectionStart = _l0023l_.TBCari.TextLength
+                            _l0023l_.TBCari.Focus()
                         End If
 
                     ElseIf _tidx = 28 Then
                         Kibod123 = Not Kibod123
                         KibodABCD = False
-                        FLoAtas.SetKibodChar()
+                        _l0023l_.SetKibodChar()
 
                     End If
                 End If
@@ -665,13 +647,13 @@ Partial Public Class FORM1
 
     Private Sub PanelPencarian_MouseEnter(sender As Object, e As System.EventArgs) Handles PanelPencarian.MouseEnter
 
-        FLoAtas.PanelShadingCari.Visible = True
+        _l0023l_.PanelShadingCari.Visible = True
 
     End Sub
 
     Private Sub PanelPencarian_MouseLeave(sender As Object, e As System.EventArgs) Handles PanelPencarian.MouseLeave
 
-        FLoAtas.PanelShadingCari.Visible = False
+        _l0023l_.PanelShadingCari.Visible = False
 
     End Sub
 

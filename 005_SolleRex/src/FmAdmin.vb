@@ -5,7 +5,7 @@ Public Class FmAdmin
     Private Sub FmAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Opacity = 0
-        Me.Bounds = Frmutama.Bounds
+        Me.Bounds = _l0022l_.Bounds
         ' Dividing with / gives a Double, which is rounded when assigned to Integer. For a
         ' 1366x768 screen that is 683x461, since 460.8 rounds to 461.
         FmAdmin2.Width = Me.Width * 50 / 100
@@ -134,23 +134,23 @@ Public Class FmAdmin
     End Sub
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCloseJaldaLia.Click
         ' A password is asked for only when rows 11 and 17 are both "1" and the panel is showing.
-        ' Every other case closes FrmLoading directly.
+        ' Every other case closes _l0013l_ directly.
         If ElementAtOrDefault(TabelOption.AsEnumerable(), 11)(1).ToString = "1" Then
             If ElementAtOrDefault(TabelOption.AsEnumerable(), 17)(1).ToString = "1" Then
                 If PanelPassword.Visible = True Then
                     If TBPassword.Text = PassAdmin Then
-                        FrmLoading.Close()
+                        _l0013l_.Close()
                     Else
                         MsgBox("Password tidak sesuai!")
                     End If
                 Else
-                    FrmLoading.Close()
+                    _l0013l_.Close()
                 End If
             Else
-                FrmLoading.Close()
+                _l0013l_.Close()
             End If
         Else
-            FrmLoading.Close()
+            _l0013l_.Close()
         End If
     End Sub
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
@@ -217,20 +217,20 @@ Public Class FmAdmin
     Private Sub FmAdmin_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' The idle timer restarts unless VALHALLA_MODE and VALHALLA_SS are both true.
         If VALHALLA_MODE = False Or VALHALLA_SS = False Then
-            Frmutama.TmrIdle.Start()
+            _l0022l_.TmrIdle.Start()
         End If
 
         ' Closing the panel brings back classic mode or the kiosk screen. When row 31 is not "1",
         ' FmTutupKiosk is closed instead.
         If Oke86ClassicMode Then
             If Not FmOke86ClassicMode.Visible Then
-                FmOke86ClassicMode.Show(Frmutama)
+                FmOke86ClassicMode.Show(_l0022l_)
             End If
 
         Else
             If ElementAtOrDefault(TabelOption.AsEnumerable(), 31)(1).ToString = "1" Then
                 If Not FmKiosk.Visible Then
-                    FmKiosk.Show(Frmutama)
+                    FmKiosk.Show(_l0022l_)
                 End If
             Else
                 If FmTutupKiosk.Visible Then

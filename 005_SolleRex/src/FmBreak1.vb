@@ -7,7 +7,7 @@ Public Class FmBreak1
     Private Sub FmBreak1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Bounds must be set before the Arguments line, which reads Width and Height for the
         ' aspect ratio. For example, 1920x1080 gives 1.777...
-        Me.Bounds = FmMain.Bounds
+        Me.Bounds = _l0013l_.Bounds
 
         Dim plyr As String = Application.StartupPath & "\" & "JaldaLia" & "\tools" & "\player\DorrezaLite.exe"
         If System.IO.File.Exists(plyr) Then
@@ -26,7 +26,7 @@ Public Class FmBreak1
                 VidBreak1.StartInfo.CreateNoWindow = True
                 ' -wid passes this form's handle so the player draws inside it. -loop 0 repeats
                 ' the video until the form kills the process.
-                VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString & " -ao dsound,win32," & " -volume 100 -vo direct3d " & Chr(34) & PathIklan1 & Chr(34) & " -af scaletempo=scale=1:speed=tempo -speed 1" & " -loop 0"
+                VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString & " -ao dsound,win32," & " -volume 100 -vo direct3d " & Chr(34) & PathIklan1 & Chr(34) & " -af scaletempo=scale=1:speed=tempo -speed 1" & " -loop 0"
                 VidBreak1.Start()
 
                 ' Checks once a second whether song playback has begun.

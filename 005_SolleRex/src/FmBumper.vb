@@ -13,7 +13,7 @@ Public Class FmBumper
         Me.Opacity = 0
         persen_pos = 0
         SudahLoad = False
-        Me.Bounds = FmUtama.Bounds
+        Me.Bounds = _l0015l_.Bounds
         VidBumper = New Process
         VidBumper.StartInfo.FileName = PathPlayer
         VidBumper.StartInfo.UseShellExecute = False
@@ -24,7 +24,7 @@ Public Class FmBumper
 
         ' -wid passes this form's handle so the player draws inside it; -slave makes it read the
         ' commands written in TmrBumper_Tick.
-        VidBumper.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle & " -osdlevel 0 -slave -msglevel identify=6" &
+        VidBumper.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -msglevel identify=6" &
                                         " -quiet -fs -aspect " & Me.Width / Me.Height &
                                           " -ao dsound,win32, -volume 100 -vo direct3d" &
                                           " """ & PathVidBumper & """ -af scaletempo=scale=1:speed=tempo -speed 1"
@@ -49,8 +49,8 @@ Public Class FmBumper
         ' SudahLoad limits this to once, the first tick after the position passes 90.
         If persen_pos > 90 AndAlso Not SudahLoad Then
             SudahLoad = True
-            If Not FmUtama.BGWPlayVideo.IsBusy Then
-                FmUtama.BGWPlayVideo.RunWorkerAsync()
+            If Not _l0015l_.BGWPlayVideo.IsBusy Then
+                _l0015l_.BGWPlayVideo.RunWorkerAsync()
             End If
         End If
     End Sub

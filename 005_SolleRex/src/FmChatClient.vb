@@ -1,7 +1,7 @@
 Imports SolleRex.Modul
 
 ''' <summary>
-''' Chat panel laid over FmUtamaLagu's playlist; shows DtPesanChat with newest messages on top.
+''' Chat panel laid over _l0022l_'s playlist; shows DtPesanChat with newest messages on top.
 ''' </summary>
 Public Class FmChatClient
     Dim ListTblKbdKitik As List(Of Button)
@@ -10,11 +10,11 @@ Public Class FmChatClient
     Dim _pesan_yang_dikirim As String = ""
     Dim tResponServer As String = ""
     Private Sub FmChatClient_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Bounds copy FmUtamaLagu's playlist panels, so that form must already be laid out.
-        Me.Left = FmUtamaLagu.Left + FmUtamaLagu.PanelTabelPlayList.Left
-        Me.Width = FmUtamaLagu.PanelTabelPlayList.Width
-        Me.Top = FmUtamaLagu.PanelTombolPlayList.Top
-        Me.Height = FmUtamaLagu.PanelTabelPlayList.Bottom - Me.Top
+        ' Bounds copy _l0022l_'s playlist panels, so that form must already be laid out.
+        Me.Left = _l0022l_.Left + _l0022l_.PanelTabelPlayList.Left
+        Me.Width = _l0022l_.PanelTabelPlayList.Width
+        Me.Top = _l0022l_.PanelTombolPlayList.Top
+        Me.Height = _l0022l_.PanelTabelPlayList.Bottom - Me.Top
         PanelChat.Left = 10
         PanelChat.Width = Me.Width - 20
         PanelChat.Height = Me.Height - PanelChat.Top - 10
@@ -29,9 +29,9 @@ Public Class FmChatClient
         DGVChat.Columns.Item(1).Visible = False
         DGVChat.Columns.Item(2).Width = DGVChat.Width - 20
         SetDGVModeLayout()
-        ' Opening the chat clears the new-message count and its marker on FmUtamaMenu.
+        ' Opening the chat clears the new-message count and its marker on _l0023l_.
         JumlahChatBaru = 0
-        FmUtamaMenu.PanelBtnDorreza.Text = "..."
+        _l0023l_.PanelBtnDorreza.Text = "..."
     End Sub
     Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click
         Me.Close()

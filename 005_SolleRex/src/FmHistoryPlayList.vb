@@ -1,9 +1,9 @@
 Public Class FmHistoryPlayList
     Private Sub FmHistoryPlayList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Width = FmMain.Width
-        Me.Height = FmMain.Height
+        Me.Width = _l0022l_.Width
+        Me.Height = _l0022l_.Height
         Me.Left = 0
-        Me.Top = FmMain.Top
+        Me.Top = _l0022l_.Top
 
         BtnClose.Top = 5
         BtnClose.Left = 5
@@ -15,7 +15,7 @@ Public Class FmHistoryPlayList
         DGVPlaylist.Left = 5
         DGVPlaylist.Top = BtnClose.Bottom + 5
         ' Leaves a strip as wide as the main form's playlist panel on the right for the buttons.
-        DGVPlaylist.Width = Me.Width - FmMain.PanelTabelPlayList.Width - 15
+        DGVPlaylist.Width = Me.Width - _l0022l_.PanelTabelPlayList.Width - 15
         DGVPlaylist.Height = Me.Height - DGVPlaylist.Top - 25
         DGVPlaylist.DataSource = TabelHistoryPlayList
 
@@ -43,7 +43,7 @@ Public Class FmHistoryPlayList
 
         ' Its back colour equals the form's TransparencyKey, so this area is see-through over the
         ' main form's playlist panel.
-        PanelTransparant.Bounds = FmMain.PanelTabelPlayList.Bounds
+        PanelTransparant.Bounds = _l0022l_.PanelTabelPlayList.Bounds
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
@@ -57,7 +57,7 @@ Public Class FmHistoryPlayList
             ' Values are copied through ItemArray because a DataRow owned by one table cannot be
             ' added to another; both tables need the same column order.
             Modul.TabelPlayList.Rows.Add(TabelHistoryPlayList.Rows(Indeks).ItemArray)
-            FmPlayList.SetIsiGridViewPlayList()
+            _l0023l_.SetIsiGridViewPlayList()
         End If
     End Sub
 
@@ -67,7 +67,7 @@ Public Class FmHistoryPlayList
             Dim Row As DataRow = Modul.TabelPlayList.NewRow
             Row.ItemArray = TabelHistoryPlayList.Rows(Indeks).ItemArray
             Modul.TabelPlayList.Rows.InsertAt(Row, 0)
-            FmPlayList.SetIsiGridViewPlayList()
+            _l0023l_.SetIsiGridViewPlayList()
         End If
     End Sub
 
@@ -79,7 +79,7 @@ Public Class FmHistoryPlayList
             ' Inserted at the top before NextVideo is called, so the chosen song is first in the
             ' queue when playback moves on.
             Modul.TabelPlayList.Rows.InsertAt(Row, 0)
-            FmPlayer.NextVideo()
+            _l0015l_.NextVideo()
         End If
     End Sub
 

@@ -9,7 +9,7 @@ Public Class FmIdleVhl
     Private Sub FmIdleVhl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.TopMost = True
         Me.Opacity = 0
-        Me.Bounds = FmMain.Bounds
+        Me.Bounds = _l0015l_.Bounds
         TmrNongol.Start()
     End Sub
 
@@ -61,7 +61,7 @@ Public Class FmIdleVhl
     End Sub
 
     Private Sub TmrSS_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrSS.Tick
-        FmScreensaver.SS_VHL()
+        _l0013l_.SS_VHL()
 
     End Sub
 

@@ -14,12 +14,12 @@ Partial Public Class FmKiosk
         Me.Opacity = 0
         CekLisensiKiosk()
 
-        ' Covers the same area as FmUtama, with PanelUtama centred inside it.
-        Me.Bounds = FmUtama.Bounds
+        ' Covers the same area as _l0022l_, with PanelUtama centred inside it.
+        Me.Bounds = _l0022l_.Bounds
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2
         PanelUtama.BackgroundImage = My.Resources.tabel_lagu_border
-        Me.BackgroundImage = FmLatarKTV.BackgroundImage
+        Me.BackgroundImage = _l0013l_.BackgroundImage
 
         btnAdmin.BackgroundImage = My.Resources.btnKiriKel
         btnCounter.BackgroundImage = My.Resources.btnKiriKel
@@ -121,7 +121,7 @@ Partial Public Class FmKiosk
             ' This must be set before Close, or FormClosing cancels the close.
             KioskNggoDanciNdarat = True
             If Not FmTimerKiosk.Visible Then
-                FmTimerKiosk.Show(FmPlayer)
+                FmTimerKiosk.Show(_l0015l_)
             End If
             Me.Close()
             Exit Sub
@@ -197,7 +197,7 @@ Partial Public Class FmKiosk
 
         ' This must be set before Close, or FormClosing cancels it.
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(FmPlayer)
+        FmTimerKiosk.Show(_l0015l_)
 
         Me.Close()
 
@@ -217,7 +217,7 @@ Partial Public Class FmKiosk
         ' If the player is running and not paused, PlayPause is called.
         If PlayerRunning = True Then
             If PlayerPose = False Then
-                FmPlayer.PlayPause()
+                _l0015l_.PlayPause()
             End If
         End If
         If CetakReceiptn = True Then
@@ -347,7 +347,7 @@ Partial Public Class FmKiosk
             Exit Sub
         End If
         KioskNggoDanciNdarat = True
-        FmUtama.TampilkanMenuAdmin()
+        _l0022l_.TampilkanMenuAdmin()
         If FmTimerKiosk.Visible Then FmTimerKiosk.Close()
         If FmKonfirmasi.Visible Then FmKonfirmasi.Close()
         Me.Close()
@@ -376,16 +376,16 @@ Partial Public Class FmKiosk
             End If
             KioskNggoDanciNdarat = True
             Tuhu2Ndarat = True
-            FmLatarKTV.Close()
+            _l0013l_.Close()
         Else
             KioskNggoDanciNdarat = True
             Tuhu2Ndarat = True
-            FmLatarKTV.Close()
+            _l0013l_.Close()
         End If
     End Sub
 
     ''' <summary>
-    ''' Only the admin password may shut down. The flags are set and FmLatarKTV closes even when the
+    ''' Only the admin password may shut down. The flags are set and _l0013l_ closes even when the
     ''' prompt is cancelled.
     ''' </summary>
     Private Sub BtnShutDown_Click(sender As System.Object, e As System.EventArgs) Handles btnShutDown.Click
@@ -400,7 +400,7 @@ Partial Public Class FmKiosk
             ' Windows "shutdown -s -t 00" powers off with no delay.
             Process.Start("shutdown", "-s -t 00")
         End If
-        FmLatarKTV.Close()
+        _l0013l_.Close()
     End Sub
 
     ''' <summary>
@@ -455,32 +455,32 @@ Partial Public Class FmKiosk
         FmTimerKiosk.ModeKiosk = "TIME COUNT"
 
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(FmPlayer)
+        FmTimerKiosk.Show(_l0015l_)
         Me.Close()
 
     End Sub
 
     ''' <summary>
-    ''' Any pointer movement or typing on this screen resets FmUtama.JmlhIdleB1 to 0.
+    ''' Any pointer movement or typing on this screen resets _l0022l_.JmlhIdleB1 to 0.
     ''' </summary>
     Private Sub FmKIOSK_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, Panel3.MouseMove, tbPassword.MouseMove, Panel2.MouseMove, nupHargaPermenit.MouseMove, nupBelakangKomaPermenit.MouseMove, Panel4.MouseMove, Panel1.MouseMove, nupBelakangKomaPaket.MouseMove, nupWaktu.MouseMove, nupHarga.MouseMove
-        FmUtama.JmlhIdleB1 = 0
+        _l0022l_.JmlhIdleB1 = 0
     End Sub
 
     Private Sub BtnAdmin_MouseMove(sender As Object, e As MouseEventArgs) Handles btnUnlimited.MouseMove, btnShutDown.MouseMove, btnExit.MouseMove, btnAdmin.MouseMove, btnPaket.MouseMove, dgvTimeTable.MouseMove
-        FmUtama.JmlhIdleB1 = 0
+        _l0022l_.JmlhIdleB1 = 0
     End Sub
 
     Private Sub Label1_MouseMove(sender As Object, e As MouseEventArgs) Handles lblDefault.MouseMove, Label6.MouseMove, Label3.MouseMove, lblKoma2.MouseMove, lblKoma1.MouseMove, Label1.MouseMove
-        FmUtama.JmlhIdleB1 = 0
+        _l0022l_.JmlhIdleB1 = 0
     End Sub
 
     Private Sub TbPassword_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbPassword.TextChanged
-        FmUtama.JmlhIdleB1 = 0
+        _l0022l_.JmlhIdleB1 = 0
     End Sub
 
     Private Sub DgvTimeTable_CellMouseMove(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvTimeTable.CellMouseMove
-        FmUtama.JmlhIdleB1 = 0
+        _l0022l_.JmlhIdleB1 = 0
     End Sub
 
     Private Sub NupCounter_GotFocus(sender As System.Object, e As System.EventArgs) Handles nupPaketCounter.GotFocus

@@ -3,7 +3,7 @@ Public Class FmKioskSetup
         ' Starts fully transparent; the timer fades the form in by 0.3 per tick and pins it to 1
         ' once it reaches 0.9.
         Me.Opacity = 0
-        Me.Bounds = FmMainMulty.Bounds
+        Me.Bounds = FmAdmin.Bounds
         ' "/" gives a Double that is rounded on assignment, e.g. (800 - 747) / 2 = 26.5 becomes
         ' 26.
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2

@@ -7,7 +7,7 @@ Public Class FmOke86ClassicMode
     ''' </summary>
     Private Sub FmOke86ClassicMode_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Opacity = 0
-        Me.Bounds = FmPlayer.Bounds
+        Me.Bounds = _l0022l_.Bounds
         Dim bgpath As String = Application.StartupPath & "\JaldaLia\tools\resources\oke86\bg_01.png"
         If IO.File.Exists(bgpath) Then
             Try
@@ -56,34 +56,34 @@ Public Class FmOke86ClassicMode
     ''' </summary>
     Friend Sub ProsesKbod(ByVal tidx As Integer)
         If tidx = 175 Then
-            FmPlayer.VolUP()
+            _l0022l_.VolUP()
             FmShortCut.SetShorcutView(1)
         ElseIf tidx = 173 Then
-            FmPlayer.SetMute()
+            _l0022l_.SetMute()
             FmShortCut.SetShorcutView(1)
         ElseIf tidx = 174 Then
-            FmPlayer.VolMin()
+            _l0022l_.VolMin()
             FmShortCut.SetShorcutView(1)
         ElseIf tidx = 179 Then
-            FmPlayer.SetPlayPause()
+            _l0022l_.SetPlayPause()
             FmShortCut.SetShorcutView(3)
         ElseIf tidx = 176 Then
-            FmPlaylist.NextVideo()
+            _l0015l_.NextVideo()
             FmShortCut.SetShorcutView(4)
         ElseIf tidx = 177 Then
-            FmPlayer.SetRewind()
+            _l0022l_.SetRewind()
             FmShortCut.SetShorcutView(2)
         ElseIf tidx = 181 Then
-            FmPlayer.SetPitchPlus()
+            _l0022l_.SetPitchPlus()
             FmShortCut.SetShorcutView(5)
         ElseIf tidx = 180 Then
-            FmPlayer.SetPitch0()
+            _l0022l_.SetPitch0()
             FmShortCut.SetShorcutView(5)
         ElseIf tidx = 113 Then
-            FmPlayer.SetPitchMin()
+            _l0022l_.SetPitchMin()
             FmShortCut.SetShorcutView(5)
         ElseIf tidx = 93 Then
-            FmPlayer.SwitchVokal()
+            _l0022l_.SwitchVokal()
             FmShortCut.SetShorcutView(6)
         End If
 

@@ -2,7 +2,7 @@ Imports SolleRex.Modul
 Public Class FmSetupWaktuKiosk
 
     Private Sub FmSetupWaktuKiosk_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Me.Bounds = FmSetupKiosk.Bounds
+        Me.Bounds = FmKioskSetup.Bounds
 
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2

@@ -30,7 +30,7 @@ Public Class FmShutDown
 
             System.Diagnostics.Process.Start("shutdown", "-s -t 00")
 
-            FmUtama.Close()
+            _l0013l_.Close()
         End If
     End Sub
 

@@ -24,10 +24,10 @@ Public Class FmVipRTeks
             Me.Width = FmVipLock.Width
             Me.Top = FmVipLock.Top
         Else
-            Me.Height = FmPlayer.Height * 9 / 100
-            Me.Left = FmPlayer.Left
-            Me.Width = FmPlayer.Width
-            Me.Top = FmPlayer.Top
+            Me.Height = _l0015l_.Height * 9 / 100
+            Me.Left = _l0015l_.Left
+            Me.Width = _l0015l_.Width
+            Me.Top = _l0015l_.Top
         End If
         Dim Sty As New Drawing.Font(Fontku, Me.Height * 50 / 100, FontStyle.Regular, GraphicsUnit.Point)
         LabelRT.Font = Sty
@@ -41,26 +41,26 @@ Public Class FmVipRTeks
 
     Friend Sub SetTeks()
         If VIPZensavik Then
-            If FmMain.StatusRoomVip.Equals("0") Then
+            If _l0013l_.StatusRoomVip.Equals("0") Then
                 LabelRT.Text = "Room lock. Please wait..."
-            ElseIf FmMain.StatusRoomVip.Equals("2") Then
+            ElseIf _l0013l_.StatusRoomVip.Equals("2") Then
                 LabelRT.Text = "Room IP belum terdaftar pada Zensavik Karaoke server: " & IPADDRESS
-            ElseIf FmMain.StatusRoomVip.Equals("3") Then
+            ElseIf _l0013l_.StatusRoomVip.Equals("3") Then
                 LabelRT.Text = "Tidak tersambung ke program Zensavik Karaoke Server"
-            ElseIf FmMain.StatusRoomVip.Equals("5") Then
+            ElseIf _l0013l_.StatusRoomVip.Equals("5") Then
                 LabelRT.Text = "Waktu habis..."
             Else
-                LabelRT.Text = FmMain.StatusRoomVip
+                LabelRT.Text = _l0013l_.StatusRoomVip
             End If
         Else
             ' Unlike the branch above, an unknown status here leaves the current text unchanged.
-            If FmMain.StatusRoomVip.Equals("0") Then
+            If _l0013l_.StatusRoomVip.Equals("0") Then
                 LabelRT.Text = "Room lock. Please wait..."
-            ElseIf FmMain.StatusRoomVip.Equals("2") Then
+            ElseIf _l0013l_.StatusRoomVip.Equals("2") Then
                 LabelRT.Text = "Room IP belum terdaftar pada " & NAMA_OUTLET & " server: " & IPADDRESS
-            ElseIf FmMain.StatusRoomVip.Equals("3") Then
+            ElseIf _l0013l_.StatusRoomVip.Equals("3") Then
                 LabelRT.Text = "Tidak tersambung ke program " & NAMA_OUTLET & " Server"
-            ElseIf FmMain.StatusRoomVip.Equals("5") Then
+            ElseIf _l0013l_.StatusRoomVip.Equals("5") Then
                 LabelRT.Text = "Waktu habis..."
             End If
         End If

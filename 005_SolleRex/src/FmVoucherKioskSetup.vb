@@ -7,7 +7,7 @@ Public Class FmVoucherKioskSetup
         Me.Opacity = 0
         loadDung = False
 
-        Me.Bounds = My.Forms.DWFSLCDTWO.Bounds
+        Me.Bounds = My.Forms.FmKioskSetup.Bounds
 
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2

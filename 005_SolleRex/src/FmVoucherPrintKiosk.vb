@@ -39,7 +39,7 @@ Public Class FmVoucherPrintKiosk
         Me.Opacity = 0
         loadDung = False
 
-        Me.Bounds = FmKioskUtama.Bounds
+        Me.Bounds = FmVoucherKioskSetup.Bounds
 
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2

@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 Imports System.Net.Mail
 Imports System.Web
 
-Partial Public Class Form1
+Partial Public Class _l0023l_
     Inherits System.Windows.Forms.Form
 
     Friend Sub AturTombolPL()
@@ -32,18 +32,18 @@ Partial Public Class Form1
         ' The title label fills the space from 20 px up to the leftmost button.
         LabelPlaylist.Width = LblDnPL.Left - LabelPlaylist.Left
 
-        ' The FormLapisan panels are given the same bounds so they line up over these labels.
-        FormLapisan.PnlClrPL.Bounds = LblClrPL.Bounds
-        FormLapisan.PnlDelPL.Bounds = LabelDelPlayList.Bounds
-        FormLapisan.PnlTopPL.Bounds = LabelTopPlayList.Bounds
-        FormLapisan.PnlUPPL.Bounds = LabelUpPlayList.Bounds
-        FormLapisan.PnlDownPL.Bounds = LblDnPL.Bounds
+        ' The _l0020l_ panels are given the same bounds so they line up over these labels.
+        _l0020l_.PnlClrPL.Bounds = LblClrPL.Bounds
+        _l0020l_.PnlDelPL.Bounds = LabelDelPlayList.Bounds
+        _l0020l_.PnlTopPL.Bounds = LabelTopPlayList.Bounds
+        _l0020l_.PnlUPPL.Bounds = LabelUpPlayList.Bounds
+        _l0020l_.PnlDownPL.Bounds = LblDnPL.Bounds
 
-        FormLapisan.PnlClrPL.BackgroundImage = PlayListButton_Rsc
-        FormLapisan.PnlDelPL.BackgroundImage = PlayListButton_Rsc
-        FormLapisan.PnlTopPL.BackgroundImage = PlayListButton_Rsc
-        FormLapisan.PnlUPPL.BackgroundImage = PlayListButton_Rsc
-        FormLapisan.PnlDownPL.BackgroundImage = PlayListButton_Rsc
+        _l0020l_.PnlClrPL.BackgroundImage = PlayListButton_Rsc
+        _l0020l_.PnlDelPL.BackgroundImage = PlayListButton_Rsc
+        _l0020l_.PnlTopPL.BackgroundImage = PlayListButton_Rsc
+        _l0020l_.PnlUPPL.BackgroundImage = PlayListButton_Rsc
+        _l0020l_.PnlDownPL.BackgroundImage = PlayListButton_Rsc
     End Sub
 
     Friend Sub AturGridTabel()
@@ -92,9 +92,9 @@ Partial Public Class Form1
             End If
             ListGridLagu(i).BackgroundImage = Nothing
 
-            ' FormLapisan.ListGridLagu must already hold at least JumlahBarisData entries, matched
+            ' _l0020l_.ListGridLagu must already hold at least JumlahBarisData entries, matched
             ' by the same index.
-            FormLapisan.ListGridLagu(i).Bounds = ListGridLagu(i).Bounds
+            _l0020l_.ListGridLagu(i).Bounds = ListGridLagu(i).Bounds
             PanelTabelLagu.Controls.Add(ListGridLagu(i))
         Next
 
@@ -113,7 +113,7 @@ Partial Public Class Form1
             End If
             ListGridPlayList(i).BackgroundImage = Nothing
 
-            FormLapisan.ListGridPlayList(i).Bounds = ListGridPlayList(i).Bounds
+            _l0020l_.ListGridPlayList(i).Bounds = ListGridPlayList(i).Bounds
             PanelTabelPlayList.Controls.Add(ListGridPlayList(i))
         Next
     End Sub
@@ -160,8 +160,8 @@ Partial Public Class Form1
         PanelInnerPreview.Width = PanelPreview.Width - 10
         PanelInnerPreview.Height = PanelPreview.Height - 10
 
-        FormLapisan.PanelPreview.Bounds = PanelPreview.Bounds
-        FormLapisan.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
+        _l0020l_.PanelPreview.Bounds = PanelPreview.Bounds
+        _l0020l_.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
 
         PanelTombolPlayList.Height = TinggiBarisLagu
         PanelTombolPlayList.Left = PanelTabelLagu.Right + 5
@@ -183,9 +183,9 @@ Partial Public Class Form1
         ' was.
         If Rsl = "Circle Multimedia" Then
             If YoutubeEnable Then
-                FormMenu.BtnCloud.Visible = True
+                _l0022l_.BtnCloud.Visible = True
             Else
-                FormMenu.BtnCloud.Visible = False
+                _l0022l_.BtnCloud.Visible = False
             End If
         End If
     End Sub
@@ -316,13 +316,13 @@ Partial Public Class Form1
 
     Friend Sub SelectBarisLagu(ByVal tIdx As Integer)
         ' Indexes out of range are ignored, and picking the current row does nothing.
-        ' IndeksTabelLagu must be a valid index in both this form's grid list and FormLapisan's
+        ' IndeksTabelLagu must be a valid index in both this form's grid list and _l0020l_'s
         ' grid list.
         If tIdx >= 0 And tIdx < ListGridLagu.Count Then
             If tIdx <> IndeksTabelLagu Then
                 ' The old row's highlight is cleared before IndeksTabelLagu changes. After the
                 ' change, the old index can no longer be reached.
-                FormLapisan.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGrid_Rsc
+                _l0020l_.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGrid_Rsc
                 ListGridLagu(IndeksTabelLagu).LabelAtas.ForeColor = Color.White
                 If Rsl = "SELVANIX" And NAMA_OUTLET.StartsWith("Valhalla") Then
                     ListGridLagu(IndeksTabelLagu).LabelBawah.ForeColor = Color.WhiteSmoke
@@ -331,9 +331,9 @@ Partial Public Class Form1
                 End If
 
                 IndeksTabelLagu = tIdx
-                ' The selection background is drawn on FormLapisan's grid, not on the grid in this
+                ' The selection background is drawn on _l0020l_'s grid, not on the grid in this
                 ' form.
-                FormLapisan.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGridSelect_Rsc
+                _l0020l_.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGridSelect_Rsc
                 ListGridLagu(IndeksTabelLagu).LabelAtas.ForeColor = Color.White
                 ListGridLagu(IndeksTabelLagu).LabelBawah.ForeColor = Color.White
             End If
@@ -451,10 +451,10 @@ Partial Public Class Form1
             Baris(4) = ListGridLagu(IndeksTabelLagu).Channel
             Baris(5) = ListGridLagu(IndeksTabelLagu).AudioTrack
             Baris(6) = ListGridLagu(IndeksTabelLagu).EQ
-            ' The song goes in at the head of the playlist before FormVideo.NextVideo is called.
+            ' The song goes in at the head of the playlist before _l0015l_.NextVideo is called.
             ' The playlist grid is not refreshed here.
             TabelPlayList.Rows.InsertAt(Baris, 0)
-            FormVideo.NextVideo()
+            _l0015l_.NextVideo()
         End If
     End Sub
 
@@ -501,8 +501,8 @@ Partial Public Class Form1
             ListGridPlayList(i).Channel = "-1"
             ListGridPlayList(i).AudioTrack = "-1"
             ListGridPlayList(i).EQ = "0"
-            ' This also clears the selection background on FormLapisan's playlist rows.
-            FormLapisan.ListGridPlayList(i).BackgroundImage = TabelGrid_Rsc
+            ' This also clears the selection background on _l0020l_'s playlist rows.
+            _l0020l_.ListGridPlayList(i).BackgroundImage = TabelGrid_Rsc
         Next
     End Sub
 

@@ -1,4 +1,4 @@
-Partial Class Form1
+Partial Class _l0013l_
     Inherits Form
 
     Public Sub InitTabelOption()
@@ -416,7 +416,7 @@ Partial Class Form1
                 End Try
             End If
         End If
-        ' The outlet name is read only for this reseller code. It is decrypted with VideoLoader
+        ' The outlet name is read only for this reseller code. It is decrypted with AudioLoader
         ' rather than AudioLoader.
         If Rsl = "SELVANIX" Then
             Dim PathNamaOutlet As String = Application.StartupPath & "\JaldaLia\VIPConfig\kar.id"
@@ -430,7 +430,7 @@ Partial Class Form1
             Dim DataMentah As String = ""
             If DataEncrypt.Length > 0 Then
                 Try
-                    Dim VidSplit As VideoLoader = New VideoLoader
+                    Dim VidSplit As AudioLoader = New AudioLoader
                     DataMentah = VidSplit.DecryptData(DataEncrypt)
                 Catch
                 End Try

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Xml.XPath
 Imports System.Data.OleDb
 
-Partial Public Class FormLayar
+Partial Public Class _l0023l_
     Inherits Form
 
     Friend Sub SelectBarisPlayList(tIdx As Integer)
@@ -13,11 +13,11 @@ Partial Public Class FormLayar
         If tIdx = IndeksTabelPlayList Then Exit Sub
         ' The old row is restored before the index is overwritten, so the current index must be
         ' valid here. At most one row stays highlighted.
-        FormUtama.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGrid_Rsc
+        _l0020l_.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGrid_Rsc
         ListGridPlayList(IndeksTabelPlayList).LabelAtas.ForeColor = Color.White
         ListGridPlayList(IndeksTabelPlayList).LabelBawah.ForeColor = Color.White
         IndeksTabelPlayList = tIdx
-        FormUtama.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGridSelect_Rsc
+        _l0020l_.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGridSelect_Rsc
         ListGridPlayList(IndeksTabelPlayList).LabelAtas.ForeColor = Color.Wheat
         ListGridPlayList(IndeksTabelPlayList).LabelBawah.ForeColor = Color.Wheat
     End Sub
@@ -145,7 +145,7 @@ Partial Public Class FormLayar
         ' playlist timer below does the reverse.
         If Date.Now.Subtract(WMentok).TotalMilliseconds >= 1000 Then
             TimerMentok.Stop()
-            If FormLagu.TabelLaguFokus Then
+            If _l0022l_.TabelLaguFokus Then
                 PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
             Else
                 PanelTabelLagu.BackgroundImage = Nothing
@@ -161,7 +161,7 @@ Partial Public Class FormLayar
     Private Sub TimerMentokPL_Tick(sender As Object, e As EventArgs) Handles TimerMentokPL.Tick
         If Date.Now.Subtract(WMentokPL).TotalMilliseconds >= 1000 Then
             TimerMentokPL.Stop()
-            If FormLagu.TabelLaguFokus Then
+            If _l0022l_.TabelLaguFokus Then
                 PanelTabelPlayList.BackgroundImage = Nothing
             Else
                 PanelTabelPlayList.BackgroundImage = TabelFrame_Rsc
@@ -176,7 +176,7 @@ Partial Public Class FormLayar
     End Sub
 
     Private Sub TBCari_TextChanged(sender As Object, e As EventArgs) Handles TBCari.TextChanged
-        FormLagu.FilterTabelLagu()
+        _l0022l_.FilterTabelLagu()
     End Sub
 
     Private Sub TimerNambahKuPlayList_Tick(sender As Object, e As EventArgs) Handles TimerNambahKuPlayList.Tick
@@ -184,16 +184,16 @@ Partial Public Class FormLayar
         ' marks.
         If Date.Now.Subtract(WNambahKuPlayList).TotalMilliseconds >= 2000 Then
             TimerNambahKuPlayList.Stop()
-            FormUtama.PanelShadingTombol.Visible = False
+            _l0020l_.PanelShadingTombol.Visible = False
         Else
             If Rsl = "Northwind Reseller" Then
-                FormUtama.PanelShadingTombol.Width = FormLagu.BtnControl.Width + 10
-                FormUtama.PanelShadingTombol.Left = FormLagu.BtnControl.Left - 5
+                _l0020l_.PanelShadingTombol.Width = _l0022l_.BtnControl.Width + 10
+                _l0020l_.PanelShadingTombol.Left = _l0022l_.BtnControl.Left - 5
             Else
-                FormUtama.PanelShadingTombol.Width = BtnPLayList.Width + 10
-                FormUtama.PanelShadingTombol.Left = BtnPLayList.Left - 5
+                _l0020l_.PanelShadingTombol.Width = BtnPLayList.Width + 10
+                _l0020l_.PanelShadingTombol.Left = BtnPLayList.Left - 5
             End If
-            FormUtama.PanelShadingTombol.Visible = Not FormUtama.PanelShadingTombol.Visible
+            _l0020l_.PanelShadingTombol.Visible = Not _l0020l_.PanelShadingTombol.Visible
         End If
     End Sub
 
@@ -394,14 +394,14 @@ Partial Public Class FormLayar
 
         SetFontCtrl()
         ' The keyboard is shrunk to end 5 px above the control panel before its keys are laid out
-        ' again. The result is then copied to FormUtama's panels.
+        ' again. The result is then copied to _l0020l_'s panels.
         PanelKeyboard.Height = PanelControl.Top - PanelKeyboard.Top - 5
         ResetTinggiKeyboard()
-        FormUtama.PanelKeyboard.Bounds = PanelKeyboard.Bounds
-        FormUtama.PanelControl.Bounds = PanelControl.Bounds
-        ' With a single screen, FormUtama's keyboard spans the whole width.
+        _l0020l_.PanelKeyboard.Bounds = PanelKeyboard.Bounds
+        _l0020l_.PanelControl.Bounds = PanelControl.Bounds
+        ' With a single screen, _l0020l_'s keyboard spans the whole width.
         If (JumlahLayar <= 1 Or Force1Screen) Then
-            FormUtama.PanelKeyboard.Width = Me.Width
+            _l0020l_.PanelKeyboard.Width = Me.Width
         End If
         PanelTutupControl.Visible = False
     End Sub
@@ -437,7 +437,6 @@ Partial Public Class FormLayar
         ListTombolKibod(28).Top = ListTombolKibod(20).Top
     End Sub
 
-    Private WithEvents PreVid As Process
     Friend Sub InitPreveiewVid()
         vHandle = PanelInnerPreview.Handle
         AR = PanelInnerPreview.Width / PanelInnerPreview.Height
@@ -518,7 +517,7 @@ Partial Public Class FormLayar
         LagiLoadPreiew = True
         WLoadPreview = Date.Now
         _temp_path_preview = _path
-        FormLoading.PBLoading.Visible = True
+        _l0008l_.PBLoading.Visible = True
         BGWPreview.RunWorkerAsync()
     End Sub
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FormScroll
+Partial Class _l0018l_
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.

@@ -1,4 +1,4 @@
-Imports System.Drawing.Drawing2D
+﻿Imports System.Drawing.Drawing2D
 Imports System.Threading
 Imports System.Drawing.Imaging
 Imports System.IO
@@ -12,7 +12,7 @@ Imports System.Data.SqlClient
 Imports System.Collections.Generic
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Public Class FormSolleRex
+Partial Public Class _l0013l_
     Inherits System.Windows.Forms.Form
 
     Private components As System.ComponentModel.IContainer
@@ -202,6 +202,23 @@ Partial Public Class FormSolleRex
     End Sub
 
     ''' <summary>
+    ''' The program leaves only through Tuhu2Ndarat = True (or Application.Exit) and closing this
+    ''' form; it then ends the web server and the player processes it started.
+    ''' </summary>
+    Private Sub FormSolleRex_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Not Modul.Tuhu2Ndarat And e.CloseReason <> CloseReason.ApplicationExitCall Then
+            e.Cancel = True
+            Exit Sub
+        End If
+        AndSrvRunning = False
+        Try
+            serverSocket.Close()
+        Catch
+        End Try
+        KillSubProses()
+    End Sub
+
+    ''' <summary>
     ''' Removes files left behind by an earlier update. Lanjutkan calls this on every normal start,
     ''' whether or not an update just happened.
     ''' </summary>
@@ -292,7 +309,7 @@ Partial Public Class FormSolleRex
 
             If Modul.JumlahLayar <= 1 Then
                 Me.Bounds = Screen.AllScreens(0).Bounds
-                FmPlayerL.Bounds = Me.Bounds
+                _l0015l_.Bounds = Me.Bounds
             Else
                 If Modul.Force1Screen Then
                     If (Modul.TabelOption(2)(1).ToString = "0") Then
@@ -300,17 +317,17 @@ Partial Public Class FormSolleRex
                     Else
                         Me.Bounds = Screen.AllScreens(1).Bounds
                     End If
-                    FmPlayerL.Bounds = Me.Bounds
+                    _l0015l_.Bounds = Me.Bounds
                 Else
                     ' Option 2 set to "0" puts this window on screen 0 and the player on screen 1.
                     ' Any other value swaps them. Index 1 exists here because there is more than
                     ' one screen.
                     If Modul.TabelOption(2)(1).ToString = "0" Then
                         Me.Bounds = Screen.AllScreens(0).Bounds
-                        FmPlayerL.Bounds = Screen.AllScreens(1).Bounds
+                        _l0015l_.Bounds = Screen.AllScreens(1).Bounds
                     Else
                         Me.Bounds = Screen.AllScreens(1).Bounds
-                        FmPlayerL.Bounds = Screen.AllScreens(0).Bounds
+                        _l0015l_.Bounds = Screen.AllScreens(0).Bounds
                     End If
                 End If
             End If
@@ -327,8 +344,8 @@ Partial Public Class FormSolleRex
             If volmaster >= 0 Then
                 If volmaster <= 100 Then
                     Try
-                        If FmPlayerS.AudioAPI.statusSpeaker Then
-                            FmPlayerS.AudioAPI.OUT_MasterScalar = CSng(volmaster / 100.0)
+                        If _l0022l_.AudioAPI.statusSpeaker Then
+                            _l0022l_.AudioAPI.OUT_MasterScalar = CSng(volmaster / 100.0)
                         End If
                     Catch
 
@@ -339,15 +356,14 @@ Partial Public Class FormSolleRex
             lagi_loading = True
             wmulai = Now
 
-            FmLoadingUtama.Bounds = Me.Bounds
-            ' VIPDB shows FmLoading instead of FmLoadingUtama, and only if it is not already
-            ' visible.
+            FormLoading.Bounds = Me.Bounds
+            ' VIPDB shows FormLoading without an owner, and only if it is not already visible.
             If Modul.Rsl = "VIPDB" Then
-                If FmLoading.Visible = False Then
-                    FmLoading.Show()
+                If FormLoading.Visible = False Then
+                    FormLoading.Show()
                 End If
             Else
-                FmLoadingUtama.Show(Me)
+                FormLoading.Show(Me)
             End If
 
             If Modul.VIPZensavik Or Modul.Rsl = "ZENSAVIK" Then

@@ -33,10 +33,10 @@ Public Class KaraokeAndaLock
 
     Private Sub KaraokeAndaLock_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles Me.MouseDoubleClick
         ' Ctrl, Alt and Shift must all be held during the double-click. Tuhu2Ndarat is set first
-        ' so it is already true while FormUtama closes.
+        ' so it is already true while _l0013l_ closes.
         If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.AltKeyDown AndAlso My.Computer.Keyboard.ShiftKeyDown Then
             Tuhu2Ndarat = True
-            FormUtama.Close()
+            _l0013l_.Close()
         End If
     End Sub
 
@@ -56,7 +56,7 @@ Public Class KaraokeAndaLock
         ' that land on it.
         If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.AltKeyDown AndAlso My.Computer.Keyboard.ShiftKeyDown Then
             Tuhu2Ndarat = True
-            FormUtama.Close()
+            _l0013l_.Close()
         End If
     End Sub
 

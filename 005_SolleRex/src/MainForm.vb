@@ -20,44 +20,11 @@ Imports ZXing.QrCode
 Imports System.Management
 
 
-Partial Public Class MainForm
+Partial Public Class _l0013l_
     Inherits System.Windows.Forms.Form
 
 
 
-#Region "Deklarasi Kanda"
-    Const timeout = 1000
-    Dim myImageCodecInfo As ImageCodecInfo
-    Dim myEncoderParameters As EncoderParameters
-    Dim HasilPeriksaKAnda As String
-    Dim NamaShareKANDA, PathShareKAnda As String
-    Dim StatusRoom As String
-    Dim DTRincianPemakaianKAnda As DataTable
-    Friend StatusRoomVip As String
-    ''' <summary>
-    ''' The last time the player was running or an ad popup was shown.
-    ''' </summary>
-    Dim wIdleVIP As DateTime
-    ''' <summary>
-    ''' The number of idle seconds without playback before the ad popups appear.
-    ''' </summary>
-    Dim DetikMunculIklan As Double
-#End Region
-
-
-#Region "Deklarasi Siswaktu"
-
-
-    Private _res_waktu As String
-    Private _tNama_tamu As String
-    Private Gbr As Bitmap
-
-#End Region
-
-    Friend WithEvents TimerKAnda As System.Windows.Forms.Timer
-    Friend WithEvents BGWLoadTabelVIPKaraoke As System.ComponentModel.BackgroundWorker
-    Friend WithEvents BGWVipStatus As System.ComponentModel.BackgroundWorker
-    Friend WithEvents BGWSisawaktuVIP As System.ComponentModel.BackgroundWorker
 
     Private Sub BGWCekSrvKAnda_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BGWCekSrvKAnda.DoWork
         Dim cfgKAnda = Application.StartupPath + "\K_ANDA_SRV_CFG.txt"
@@ -306,7 +273,7 @@ Partial Public Class MainForm
                         TUTUP()
                     Else
                         If KaraokeAndaLock.Visible Then KaraokeAndaLock.Close()
-                        If Not FmDurasiAnda.Visible Then FmDurasiAnda.Show(FmUtama)
+                        If Not FmDurasiAnda.Visible Then FmDurasiAnda.Show(Me)
                         FmDurasiAnda.LblInfo.Text = "CHECK-SOUND"
 
                     End If
@@ -322,7 +289,7 @@ Partial Public Class MainForm
             Else
                 If KaraokeAndaLock.Visible Then KaraokeAndaLock.Close()
 
-                If Not FmDurasiAnda.Visible Then FmDurasiAnda.Show(FmUtama)
+                If Not FmDurasiAnda.Visible Then FmDurasiAnda.Show(Me)
 
                 FmDurasiAnda.LblInfo.Text = NamaTamuKAnda
 
@@ -395,22 +362,22 @@ Partial Public Class MainForm
                 ' In this mode the idle form is shown at most once every 5 seconds.
                 If Now.Subtract(WIdle).TotalSeconds >= 5 Then
                     WIdle = Now()
-                    If Not FmIdleVhl.Visible Then FmIdleVhl.Show(FmPlayer)
+                    If Not FmIdleVhl.Visible Then FmIdleVhl.Show(_l0015l_)
                 End If
             End If
         Else
             ' ************************* MUNCULIN IKLAN POPUP
             If Now.Subtract(wIdleVIP).TotalSeconds > DetikMunculIklan Then
                 wIdleVIP = Now()
-                If Not FmlIklanPop.Visible Then
-                    FmlIklanPop.Show()
+                If Not FmBreak1.Visible Then
+                    FmBreak1.Show()
                 End If
 
 
                 ' The second popup is shown only on multi-screen setups that are not forced to a
                 ' single screen.
                 If JumlahLayar > 1 And Not Force1Screen Then
-                    If Not FmlIklanPop2.Visible Then FmlIklanPop2.Show()
+                    If Not FmBreak2.Visible Then FmBreak2.Show()
                 End If
 
             End If
@@ -454,18 +421,18 @@ Partial Public Class MainForm
             Dim arr() As String = Regex.Split(StatusRoomVip, "<br>")
             If arr.Length > 1 Then
                 If arr(1).Equals("shutdown") Then
-                    If Not FmShutDown.Visible Then FmShutDown.Show(FmUtama)
+                    If Not FmShutDown.Visible Then FmShutDown.Show(Me)
                 ElseIf arr(1).Equals("UpdateJaldaLiaDB") Then
                     UpdateJaldaLiaDB()
                 Else
-                    If Not FmVipRTeks.Visible Then FmVipRTeks.Show(FmUtama)
+                    If Not FmVipRTeks.Visible Then FmVipRTeks.Show(Me)
 
                     FmVipRTeks.SetPesan(arr(1))
 
                 End If
             End If
         Else
-            If Not FmVipLock.Visible Then FmVipLock.Show(FmUtama)
+            If Not FmVipLock.Visible Then FmVipLock.Show(Me)
 
             FmVipRTeks.SetTeks()
         End If
@@ -550,15 +517,15 @@ Partial Public Class MainForm
                 ' The reply is the time text followed by a bracketed tag. arr(0) is everything
                 ' before the first "[".
                 Dim arr() As String = Regex.Split(_res_waktu, "\[")
-                FmUserVhl.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Extra time : " + arr(0)
-                FmUserVhl.BlinkBlink()
-                If Not FmVipRTeks.Visible Then FmVipRTeks.Show(FmUtama)
+                _l0023l_.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Extra time : " + arr(0)
+                _l0023l_.BlinkBlink()
+                If Not FmVipRTeks.Visible Then FmVipRTeks.Show(Me)
                 FmVipRTeks.SetPesan("Extra time : " + arr(0))
             ElseIf _res_waktu.EndsWith("[TIME LEFT]") Then
                 Dim arr() As String = Regex.Split(_res_waktu, "\[")
-                FmUserVhl.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Time left : " + arr(0)
-                FmUserVhl.BlinkBlink()
-                If Not FmVipRTeks.Visible Then FmVipRTeks.Show(FmUtama)
+                _l0023l_.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Time left : " + arr(0)
+                _l0023l_.BlinkBlink()
+                If Not FmVipRTeks.Visible Then FmVipRTeks.Show(Me)
                 FmVipRTeks.SetPesan("Time left : " + arr(0))
 
             Else
@@ -570,13 +537,13 @@ Partial Public Class MainForm
                     Dim _N As String = arr(1)
                     _N = Regex.Replace(_N, "\]", "")
                     _tNama_tamu = _N
-                    FmUserVhl.LblUserVhl.Text = _N + Environment.NewLine + "Time left : " + arr(0)
+                    _l0023l_.LblUserVhl.Text = _N + Environment.NewLine + "Time left : " + arr(0)
                 End If
 
 
             End If
         Else
-            If Not FmSisaWaktu.Visible Then FmSisaWaktu.Show(FmUtama)
+            If Not FmSisaWaktu.Visible Then FmSisaWaktu.Show(Me)
             Dim _where As String = _res_waktu
             ' Only the tagged replies make the label blink.
             If _where.EndsWith("[TIME LEFT]") Or _where.EndsWith("[EXTRA TIME]") Then FmSisaWaktu.BlinkBlink()

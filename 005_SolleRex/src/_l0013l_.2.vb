@@ -13,18 +13,6 @@ Imports System.Drawing.Imaging
 Partial Public Class _l0013l_
     Inherits Form
 
-    Friend IPKU As IPAddress
-    Private PORTKU As Int32
-    Private Const KoneksiMaksimum As Int32 = 20
-    Friend AndSrvRunning As Boolean
-    Private Const timeout As Int32 = 1000
-    Private ReadOnly charEncoder As System.Text.Encoding
-    Private serverSocket As Socket
-    Private ReadOnly extensions As Dictionary(Of String, String)
-    Private myImageCodecInfo As ImageCodecInfo
-    Private myEncoderParameters As EncoderParameters
-    Private Gambar As Bitmap
-    Friend StatusRoomVip As String
     Friend Function StartWebServer() As Boolean
         If Rsl = "VIPDB" Then
             PORTKU = 14618
@@ -158,7 +146,7 @@ Partial Public Class _l0013l_
                 kirim(6) = cariduls(0)(10)
                 TabelPlayList.Rows.Add(kirim)
                 PLBerubah()
-                Me.Invoke(Sub() Form_Control.SetIsiGridViewPlayList())
+                Me.Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
             End If
             SendResponse(clientSocket, "ok", "200 OK", extensions("htm"))
             Exit Sub
@@ -181,7 +169,7 @@ Partial Public Class _l0013l_
                 kirim(6) = cariduls(0)(10)
                 TabelPlayList.Rows.InsertAt(kirim, 0)
                 PLBerubah()
-                Me.Invoke(Sub() Form_RestoreDown.NextVideo())
+                Me.Invoke(Sub() _l0015l_.NextVideo())
             End If
             SendResponse(clientSocket, "ok", "200 OK", extensions("htm"))
             Exit Sub
@@ -224,25 +212,25 @@ Partial Public Class _l0013l_
             If qeue.Length > 1 Then
                 qeue(1) = HttpUtility.UrlDecode(qeue(1))
                 If qeue(1) = "replay" Then
-                    Me.Invoke(Sub() Form_Replay.SetRewind())
+                    Me.Invoke(Sub() _l0022l_.SetRewind())
                 ElseIf qeue(1) = "next" Then
-                    Me.Invoke(Sub() Form_RestoreDown.NextVideo())
+                    Me.Invoke(Sub() _l0015l_.NextVideo())
                 ElseIf qeue(1) = "playpause" Then
                     Me.Invoke(Sub()
-                                  Form_Replay.SetPlayPause()
+                                  _l0022l_.SetPlayPause()
                                   FmShortCut.SetShorcutView(3)
                               End Sub)
                 ElseIf qeue(1) = "vokalonoff" Then
-                    Me.Invoke(Sub() Form_Replay.SwitchVokal())
+                    Me.Invoke(Sub() _l0022l_.SwitchVokal())
                 ElseIf qeue(1) = "pitchmin" Then
-                    Me.Invoke(Sub() Form_Replay.SetPitchMin())
+                    Me.Invoke(Sub() _l0022l_.SetPitchMin())
                 ElseIf qeue(1) = "pitchplus" Then
-                    Me.Invoke(Sub() Form_Replay.SetPitchPlus())
+                    Me.Invoke(Sub() _l0022l_.SetPitchPlus())
                 ElseIf qeue(1) = "pitchnol" Then
-                    Me.Invoke(Sub() Form_Replay.SetPitch0())
+                    Me.Invoke(Sub() _l0022l_.SetPitch0())
                 ElseIf qeue(1) = "mute" Then
                     Me.Invoke(Sub()
-                                  Form_Replay.SetMute()
+                                  _l0022l_.SetMute()
                                   FmShortCut.SetShorcutView(1)
                               End Sub)
                 ElseIf qeue(1).StartsWith("volume") Then
@@ -254,18 +242,18 @@ Partial Public Class _l0013l_
                         Catch
                         End Try
                         If v >= 0 And v <= 100 Then
-                            Me.Invoke(Sub() Form_Replay.SetVolume(v))
+                            Me.Invoke(Sub() _l0022l_.SetVolume(v))
                         End If
                     End If
                 ElseIf qeue(1).StartsWith("seek") Then
                     Dim dqqqw() As String = qeue(1).Split("&")
                     If dqqqw.Length > 1 Then
-                        Me.Invoke(Sub() Form_Replay.SetSeek(dqqqw(1)))
+                        Me.Invoke(Sub() _l0022l_.SetSeek(dqqqw(1)))
                     End If
                 ElseIf qeue(1) = "r90" Then
-                    Me.Invoke(Sub() Form_Replay.SetRM90())
+                    Me.Invoke(Sub() _l0022l_.SetRM90())
                 ElseIf qeue(1) = "rm90" Then
-                    Me.Invoke(Sub() Form_Replay.SetR90())
+                    Me.Invoke(Sub() _l0022l_.SetR90())
                 ElseIf qeue(1) = "shut_down" Then
                     Me.Invoke(Sub()
                                   If Not FmShutDown.Visible Then

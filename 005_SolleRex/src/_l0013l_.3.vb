@@ -9,10 +9,6 @@ Imports System.Text.RegularExpressions
 Partial Public Class _l0013l_
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents BGWHandleCronDB As System.ComponentModel.BackgroundWorker
-    Friend WithEvents BGWLive As System.ComponentModel.BackgroundWorker
-    Friend WithEvents BGWCekSrvKAnda As System.ComponentModel.BackgroundWorker
-    Friend WithEvents BGWAndaServer As System.ComponentModel.BackgroundWorker
 
     Public Sub Pl_Task(ByVal arg As String)
         ' Only the text between the first and second "=" is read, so the command value must not
@@ -329,7 +325,6 @@ Partial Public Class _l0013l_
     End Sub
 
     'Cron ke-2 :
-    Friend wBenakenCron As Date
     Friend Sub HandleCronDB()
         ' RunWorkerAsync throws while the worker is busy, so a second request during a run is
         ' dropped.
@@ -368,7 +363,6 @@ Partial Public Class _l0013l_
         End If
     End Sub
 
-    Private tsemulihna As String
     Private Sub TimerLive_Tick(sender As Object, e As EventArgs) Handles TimerLive.Tick
         If BGWLive.IsBusy Then Exit Sub
         BGWLive.RunWorkerAsync()
@@ -468,7 +462,6 @@ Partial Public Class _l0013l_
     End Function
 
     'Cek ipserverku.php
-    Private tIpserver As String
     Private Sub BGWCekServer_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGWCekServer.DoWork
         tIpserver = ""
         Using JnogML As New WebClient()
@@ -484,8 +477,6 @@ Partial Public Class _l0013l_
         If tIpserver.Length > 1 Then PathServerDorreza = "http://" + tIpserver + ":14600/"
     End Sub
 
-    Private WCount As DateTime
-    Private HasilPeriksaKAnda As String
     Public Sub PeriksaPengaturanSRvAnda()
         ' A run already in progress is left to finish. Its result and start time are not reset.
         If BGWCekSrvKAnda.IsBusy = True Then Exit Sub

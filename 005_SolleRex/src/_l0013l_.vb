@@ -9,11 +9,6 @@ Partial Public Class _l0013l_
 
 
     ''' <summary>
-    ''' Seconds before the ad appears; set only on the VIP branch of CekPlayer.
-    ''' </summary>
-    Private DetikMunculIklan As Double
-
-    ''' <summary>
     ''' Decides whether a bumper video plays. Only the VIP branch with certain outlet name prefixes
     ''' can turn it on; everything else leaves PakeBumper False.
     ''' </summary>

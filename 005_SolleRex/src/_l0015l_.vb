@@ -985,7 +985,7 @@ Public Class _l0015l_
                       End While
                       Opacity = 1
 
-                      _l0016l_.Show(Me)
+                      FormRT.Show(Me)
                   End Sub)
     End Sub
     Private Sub SetEQ()

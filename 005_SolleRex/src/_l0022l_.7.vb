@@ -203,9 +203,9 @@ Partial Public Class _l0022l_
                 ' The grid gets a copy because TabelFilter keeps growing while BGWNextFilter
                 ' appends rows.
                 TabelLagu = TabelFilter.Copy
-                Fmll.SetIsiGridViewLagu()
+                _l0023l_.SetIsiGridViewLagu()
                 IndeksAwalTabelLagu = 0
-                Fmll.SelectBarisLagu(0)
+                _l0023l_.SelectBarisLagu(0)
                 If Bersambung Then
                     ' RunWorkerAsync throws if the worker is already running, hence the IsBusy
                     ' check.
@@ -306,7 +306,7 @@ Partial Public Class _l0022l_
     ''' </summary>
     Private Sub BGWNextFilter_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWNextFilter.RunWorkerCompleted
         TabelLagu = TabelFilter.Copy
-        Fmll.SetIsiGridViewLagu()
+        _l0023l_.SetIsiGridViewLagu()
         If PencarianAdaPerubahan Then
             FilterTabelLagu()
         Else
@@ -349,15 +349,15 @@ Partial Public Class _l0022l_
 
     Private Sub PanelControl_MouseEnter(sender As Object, e As EventArgs) Handles PanelControl.MouseEnter
         If Rsl = "Pinewood Sound" Then Exit Sub
-        Fmll.PanelShadingControl.Visible = True
+        _l0023l_.PanelShadingControl.Visible = True
     End Sub
 
     Private Sub PanelControl_MouseLeave(sender As Object, e As EventArgs) Handles PanelControl.MouseLeave
-        Fmll.PanelShadingControl.Visible = False
+        _l0023l_.PanelShadingControl.Visible = False
     End Sub
     ''' <summary>
-    ''' The click position is tested against Fmll's controls. PanelControl must therefore keep the
-    ''' same bounds as Fmll.PanelControl, which is why they are copied again after each SetMore.
+    ''' The click position is tested against _l0023l_'s controls. PanelControl must therefore keep the
+    ''' same bounds as _l0023l_.PanelControl, which is why they are copied again after each SetMore.
     ''' </summary>
     Private Sub PanelControl_MouseDown(sender As Object, e As MouseEventArgs) Handles PanelControl.MouseDown
         ' diNextVideo is cleared on every press. The next-track action runs only on MouseUp.
@@ -367,141 +367,141 @@ Partial Public Class _l0022l_
         If Rsl = "Pinewood Sound" Then Exit Sub
         BunikenKbdKtk()
         If VALHALLA_MODE Then
-            Fmll.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
+            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         Else
-            Fmll.PanelShadingControl.BackgroundImage = My.Resources.shading
+            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.shading
         End If
-        If e.Y >= Fmll.BtnPlay.Top And e.Y <= Fmll.BtnPlay.Bottom Then
-            If e.X < Fmll.BtnMoreLeft.Right Then
+        If e.Y >= _l0023l_.BtnPlay.Top And e.Y <= _l0023l_.BtnPlay.Bottom Then
+            If e.X < _l0023l_.BtnMoreLeft.Right Then
                 If VALHALLA_MODE = False Then
-                    Fmll.SetMore(True)
-                    PanelControl.Bounds = Fmll.PanelControl.Bounds
+                    _l0023l_.SetMore(True)
+                    PanelControl.Bounds = _l0023l_.PanelControl.Bounds
                     If JumlahLayar <= 1 Or Force1Screen Then
-                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, FmMng.PanelKeyboard.Bounds, Me.Bounds)
+                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, _l0020l_.PanelKeyboard.Bounds, Me.Bounds)
                     End If
                 End If
-            ElseIf e.X >= Fmll.PnlPitch.Left And e.X <= Fmll.PnlPitch.Right Then
+            ElseIf e.X >= _l0023l_.PnlPitch.Left And e.X <= _l0023l_.PnlPitch.Right Then
                 If VALHALLA_MODE Then
                     ' The left half of the pitch panel means minus and the right half means plus.
                     ' The same split is used again below to choose the action.
-                    If e.X - Fmll.PnlPitch.Left < Fmll.PnlPitch.Width / 2 Then
-                        FmMng.PnlPitchMin.BackgroundImage = TombolMinus_Rsc
+                    If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
+                        _l0020l_.PnlPitchMin.BackgroundImage = TombolMinus_Rsc
                     Else
-                        FmMng.PnlPitchPlus.BackgroundImage = TombolPlus_Rsc
+                        _l0020l_.PnlPitchPlus.BackgroundImage = TombolPlus_Rsc
                     End If
                 Else
-                    If e.X - Fmll.PnlPitch.Left < Fmll.PnlPitch.Width / 2 Then
-                        Fmll.PnlPitch.BackgroundImage = TombolMinus_Rsc
+                    If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
+                        _l0023l_.PnlPitch.BackgroundImage = TombolMinus_Rsc
                     Else
-                        Fmll.PnlPitch.BackgroundImage = TombolPlus_Rsc
+                        _l0023l_.PnlPitch.BackgroundImage = TombolPlus_Rsc
                     End If
                 End If
-                If e.X - Fmll.PnlPitch.Left < Fmll.PnlPitch.Width / 2 Then
+                If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
                     SetPitchMin()
                 Else
                     SetPitchPlus()
                 End If
-            ElseIf e.X >= Fmll.BtnVokal.Left And e.X <= Fmll.BtnVokal.Right Then
+            ElseIf e.X >= _l0023l_.BtnVokal.Left And e.X <= _l0023l_.BtnVokal.Right Then
                 SwitchVokal()
-            ElseIf e.X >= Fmll.BtnRewind.Left And e.X <= Fmll.BtnRewind.Right Then
+            ElseIf e.X >= _l0023l_.BtnRewind.Left And e.X <= _l0023l_.BtnRewind.Right Then
                 If VALHALLA_MODE Then
-                    FmMng.PnlRewind.BackgroundImage = TombolPlay_Rsc
+                    _l0020l_.PnlRewind.BackgroundImage = TombolPlay_Rsc
                 Else
-                    Fmll.BtnRewind.BackgroundImage = TombolPlay_Rsc
+                    _l0023l_.BtnRewind.BackgroundImage = TombolPlay_Rsc
                 End If
                 If PlayerRunning Then
                     BtnRewDiDown = True
                     SetRewind()
                 End If
-            ElseIf e.X >= Fmll.BtnPlay.Left And e.X <= Fmll.BtnPlay.Right Then
+            ElseIf e.X >= _l0023l_.BtnPlay.Left And e.X <= _l0023l_.BtnPlay.Right Then
                 SetPlayPause()
-            ElseIf e.X >= Fmll.BtnNext.Left And e.X <= Fmll.BtnNext.Right Then
+            ElseIf e.X >= _l0023l_.BtnNext.Left And e.X <= _l0023l_.BtnNext.Right Then
                 If VALHALLA_MODE Then
-                    FmMng.PnlNext.BackgroundImage = TombolPlay_Rsc
+                    _l0020l_.PnlNext.BackgroundImage = TombolPlay_Rsc
                 Else
-                    Fmll.BtnNext.BackgroundImage = TombolPlay_Rsc
+                    _l0023l_.BtnNext.BackgroundImage = TombolPlay_Rsc
                 End If
                 ' The next track is deferred to MouseUp so the pressed image stays visible until
                 ' release.
                 diNextVideo = True
-            ElseIf e.X >= Fmll.BtnMute.Left And e.X <= Fmll.BtnMute.Right Then
+            ElseIf e.X >= _l0023l_.BtnMute.Left And e.X <= _l0023l_.BtnMute.Right Then
                 SetMute()
-            ElseIf e.X >= Fmll.PnlVolume.Left And e.X <= Fmll.PnlVolume.Right Then
-                If e.X < Fmll.PnlVolume.Left + (Fmll.PnlVolume.Width / 2) Then
+            ElseIf e.X >= _l0023l_.PnlVolume.Left And e.X <= _l0023l_.PnlVolume.Right Then
+                If e.X < _l0023l_.PnlVolume.Left + (_l0023l_.PnlVolume.Width / 2) Then
                     ' Volume moves in steps of 5 and is clamped to 0..100, so 3 goes to 0 and 97
                     ' goes to 100.
                     If Volume > 5 Then Volume -= 5 Else Volume = 0
                     SetVolume()
-                    If Not VALHALLA_MODE Then Fmll.PnlVolume.BackgroundImage = TombolMinus_Rsc
+                    If Not VALHALLA_MODE Then _l0023l_.PnlVolume.BackgroundImage = TombolMinus_Rsc
                 Else
                     If Volume < 95 Then Volume += 5 Else Volume = 100
                     SetVolume()
-                    If Not VALHALLA_MODE Then Fmll.PnlVolume.BackgroundImage = TombolPlus_Rsc
+                    If Not VALHALLA_MODE Then _l0023l_.PnlVolume.BackgroundImage = TombolPlus_Rsc
                 End If
-            ElseIf e.X >= Fmll.BtnMoreRight.Left And e.X <= Fmll.BtnMoreRight.Right Then
+            ElseIf e.X >= _l0023l_.BtnMoreRight.Left And e.X <= _l0023l_.BtnMoreRight.Right Then
                 If VALHALLA_MODE = False Then
-                    Fmll.SetMore(False)
-                    PanelControl.Bounds = Fmll.PanelControl.Bounds
+                    _l0023l_.SetMore(False)
+                    PanelControl.Bounds = _l0023l_.PanelControl.Bounds
                     If JumlahLayar <= 1 Or Force1Screen Then
-                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, FmMng.PanelKeyboard.Bounds, Me.Bounds)
+                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, _l0020l_.PanelKeyboard.Bounds, Me.Bounds)
                     End If
                 End If
             End If
-        ElseIf Fmll.PnlMore.Visible AndAlso (e.Y >= Fmll.PnlMore.Top And e.Y <= Fmll.PnlMore.Bottom) Then
-            If e.X >= Fmll.BtnR90.Left And e.X <= Fmll.BtnR90.Right Then
-                If Fmll.BtnR90.Visible = True Then
+        ElseIf _l0023l_.PnlMore.Visible AndAlso (e.Y >= _l0023l_.PnlMore.Top And e.Y <= _l0023l_.PnlMore.Bottom) Then
+            If e.X >= _l0023l_.BtnR90.Left And e.X <= _l0023l_.BtnR90.Right Then
+                If _l0023l_.BtnR90.Visible = True Then
                     SetR90()
                 End If
-            ElseIf e.X >= Fmll.BtnRM90.Left And e.X <= Fmll.BtnRM90.Right Then
-                If Fmll.BtnRM90.Visible = True Then
+            ElseIf e.X >= _l0023l_.BtnRM90.Left And e.X <= _l0023l_.BtnRM90.Right Then
+                If _l0023l_.BtnRM90.Visible = True Then
                     SetRM90()
                 End If
-            ElseIf e.X >= Fmll.PnlBalance.Left And e.X <= Fmll.PnlBalance.Right Then
+            ElseIf e.X >= _l0023l_.PnlBalance.Left And e.X <= _l0023l_.PnlBalance.Right Then
                 ' The knob is centred on the click, then clamped so it stays inside PnlBalance.
-                Fmll.SBBalance.Left = e.X - (Fmll.SBBalance.Width / 2)
-                If Fmll.SBBalance.Right > Fmll.PnlBalance.Right Then Fmll.SBBalance.Left = Fmll.PnlBalance.Right - Fmll.SBBalance.Width
-                If Fmll.SBBalance.Left < Fmll.PnlBalance.Left Then Fmll.SBBalance.Left = Fmll.PnlBalance.Left
+                _l0023l_.SBBalance.Left = e.X - (_l0023l_.SBBalance.Width / 2)
+                If _l0023l_.SBBalance.Right > _l0023l_.PnlBalance.Right Then _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Right - _l0023l_.SBBalance.Width
+                If _l0023l_.SBBalance.Left < _l0023l_.PnlBalance.Left Then _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Left
                 SBBalanceDidown = True
-            ElseIf e.X >= Fmll.PnlSBSeek.Left And e.X <= Fmll.PnlSBSeek.Right Then
+            ElseIf e.X >= _l0023l_.PnlSBSeek.Left And e.X <= _l0023l_.PnlSBSeek.Right Then
                 ' The seek knob is placed the same way. The seek itself is applied on MouseUp.
-                Fmll.SBSeek.Left = e.X - (Fmll.SBSeek.Width / 2)
-                If Fmll.SBSeek.Right > Fmll.PnlSBSeek.Right Then Fmll.SBSeek.Left = Fmll.PnlSBSeek.Right - Fmll.SBSeek.Width
-                If Fmll.SBSeek.Left < Fmll.PnlSBSeek.Left Then Fmll.SBSeek.Left = Fmll.PnlSBSeek.Left
+                _l0023l_.SBSeek.Left = e.X - (_l0023l_.SBSeek.Width / 2)
+                If _l0023l_.SBSeek.Right > _l0023l_.PnlSBSeek.Right Then _l0023l_.SBSeek.Left = _l0023l_.PnlSBSeek.Right - _l0023l_.SBSeek.Width
+                If _l0023l_.SBSeek.Left < _l0023l_.PnlSBSeek.Left Then _l0023l_.SBSeek.Left = _l0023l_.PnlSBSeek.Left
                 SBSeekDidown = True
                 WSBSDown = Now
-            ElseIf e.X >= Fmll.BtnASR.Left And e.X <= Fmll.BtnASR.Right Then
+            ElseIf e.X >= _l0023l_.BtnASR.Left And e.X <= _l0023l_.BtnASR.Right Then
             End If
         End If
     End Sub
     Private Sub PanelControl_MouseUp(sender As Object, e As MouseEventArgs) Handles PanelControl.MouseUp
         If VALHALLA_MODE Then
-            FmMng.PnlNext.BackgroundImage = TombolPause_Rsc
-            FmMng.PnlRewind.BackgroundImage = TombolPause_Rsc
-            Fmll.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
+            _l0020l_.PnlNext.BackgroundImage = TombolPause_Rsc
+            _l0020l_.PnlRewind.BackgroundImage = TombolPause_Rsc
+            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         Else
-            Fmll.PanelShadingControl.BackgroundImage = My.Resources.shading2
-            Fmll.PnlVolume.BackgroundImage = TombolPlusMinus_Rsc
-            Fmll.BtnNext.BackgroundImage = TombolPause_Rsc
-            Fmll.BtnRewind.BackgroundImage = TombolPause_Rsc
-            Fmll.PnlPitch.BackgroundImage = TombolPlusMinus_Rsc
+            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.shading2
+            _l0023l_.PnlVolume.BackgroundImage = TombolPlusMinus_Rsc
+            _l0023l_.BtnNext.BackgroundImage = TombolPause_Rsc
+            _l0023l_.BtnRewind.BackgroundImage = TombolPause_Rsc
+            _l0023l_.PnlPitch.BackgroundImage = TombolPlusMinus_Rsc
         End If
         BtnRewDiDown = False
         BtnVokalDiDown = False
         If SBSeekDidown Then
             ' V is the knob's offset in the track. With a 200-wide track and a 20-wide knob, the
             ' divisor is 190, so V = 95 gives N = 0.5.
-            Dim V As Integer = Fmll.SBSeek.Left - Fmll.PnlSBSeek.Left
-            If V >= 0 And V <= Fmll.PnlSBSeek.Width - Fmll.SBSeek.Width / 2 Then
+            Dim V As Integer = _l0023l_.SBSeek.Left - _l0023l_.PnlSBSeek.Left
+            If V >= 0 And V <= _l0023l_.PnlSBSeek.Width - _l0023l_.SBSeek.Width / 2 Then
                 Dim N As Single = 0.0F
-                N = V / (Fmll.PnlSBSeek.Width - Fmll.SBSeek.Width / 2)
-                FmTengah.Set_Time_Pos(N)
+                N = V / (_l0023l_.PnlSBSeek.Width - _l0023l_.SBSeek.Width / 2)
+                _l0015l_.Set_Time_Pos(N)
             End If
         End If
         If SBBalanceDidown Then
             Dim V As Integer
             ' The knob position becomes a percentage of its travel. For example, an offset of 45
             ' in a 100-wide track with a 10-wide knob gives 50.
-            V = (Fmll.SBBalance.Left - Fmll.PnlBalance.Left) / (Fmll.PnlBalance.Width - Fmll.SBBalance.Width) * 100
+            V = (_l0023l_.SBBalance.Left - _l0023l_.PnlBalance.Left) / (_l0023l_.PnlBalance.Width - _l0023l_.SBBalance.Width) * 100
             If V < 0 Then V = 0 Else If V > 100 Then V = 100
             ' This maps 0..100 to -100..100, so 75 gives 50 and 50 gives 0, the centre.
             ChannelVal = (-50 + V) * 2
@@ -511,7 +511,7 @@ Partial Public Class _l0022l_
         SBBalanceDidown = False
         ' This is stamped on every release, whether or not a seek happened.
         WSeekDown = Now
-        If diNextVideo Then FmTengah.NextVideo()
+        If diNextVideo Then _l0015l_.NextVideo()
     End Sub
 
 End Class

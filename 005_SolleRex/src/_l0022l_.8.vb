@@ -490,9 +490,9 @@ Partial Class _l0022l_
     End Sub
 
     Private Sub PanelTblMenu_Click(sender As Object, e As EventArgs) Handles PanelTblMenu.Click
-        ' The admin menu opens only with Ctrl held and only if _l0001l_ is not already shown.
+        ' The admin menu opens only with Ctrl held and only if FmAdmin is not already shown.
         If My.Computer.Keyboard.CtrlKeyDown Then
-            If Not _l0001l_.Visible Then
+            If Not FmAdmin.Visible Then
                 TampilkanMenuAdmin()
             End If
         End If

@@ -23,7 +23,7 @@ Public Class FmHistory
         Me.Opacity = 0
         Me.BackgroundImage = My.Resources.bg3
         ' The layout below is computed from the form size, so the bounds must be copied first.
-        Me.Bounds = FmListen.Bounds
+        Me.Bounds = FmKiosk.Bounds
 
 
         btnCancel.Top = 10
