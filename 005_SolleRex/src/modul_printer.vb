@@ -877,6 +877,24 @@ Module modul_printer
         Return lst.ToArray
     End Function
 
+    Friend Function GetDGVAlligment(ByVal _dgna As DataGridView) As StringAlignment()
+        Dim lst As New List(Of StringAlignment)
+        For i As Integer = 0 To _dgna.ColumnCount - 1
+            ' The cell alignment of each visible column: left is Near, centre Center, right Far.
+            If _dgna.Columns(i).Visible Then
+                Select Case _dgna.Columns(i).InheritedStyle.Alignment
+                    Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter
+                        lst.Add(StringAlignment.Center)
+                    Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
+                        lst.Add(StringAlignment.Far)
+                    Case Else
+                        lst.Add(StringAlignment.Near)
+                End Select
+            End If
+        Next
+        Return lst.ToArray
+    End Function
+
     Friend Function GetDGVIsi(ByVal _dgna As DataGridView) As String()()
         ' Every visible cell must hold a value, because Nothing has no ToString. An empty grid
         ' gives an empty result.
