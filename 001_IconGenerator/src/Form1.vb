@@ -51,8 +51,8 @@ Public Class Form1
         If Not File.Exists(PathIconCapture & "\audio_file.png") Then
             ' A failed save is ignored so a missing icon does not stop start-up.
             Try
-                Using bm As Drawing.Bitmap = My.Resources.audio_file
-                    bm.Save(PathIconCapture & "\audio_file.png", System.Drawing.Imaging.ImageFormat.Png)
+                Using bm As Drawing.Bitmap = My.Resources.audio_file, fs As New FileStream(PathIconCapture & "\audio_file.png", FileMode.Create)
+                    bm.Save(fs, System.Drawing.Imaging.ImageFormat.Png)
                 End Using
             Catch
             End Try
