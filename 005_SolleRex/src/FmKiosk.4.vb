@@ -68,7 +68,7 @@ Partial Public Class FmKiosk
         FmTimerKiosk.ModeKiosk = "SONG PACKAGE"
         FmTimerKiosk.PakaiVoucher = False
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(FmInduk)
+        FmTimerKiosk.Show(_l0015l_)
         Me.Close()
 
     End Sub
@@ -125,7 +125,7 @@ Partial Public Class FmKiosk
         FmTimerKiosk.ModeKiosk = "SONG COUNT"
         FmTimerKiosk.PakaiVoucher = False
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(FmInduk)
+        FmTimerKiosk.Show(_l0015l_)
         Me.Close()
 
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class FmKiosk
                 dR(0)(5) = "USED"
                 T2F(PathDtVoucher, vbTab, DtVoucher)
                 KioskNggoDanciNdarat = True
-                FmTimerKiosk.Show(FmInduk)
+                FmTimerKiosk.Show(_l0015l_)
                 Me.Close()
 
             Else
@@ -262,7 +262,7 @@ Partial Public Class FmKiosk
                 dR(0)(5) = "USED"
                 T2F(PathDtVoucher, vbTab, DtVoucher)
                 KioskNggoDanciNdarat = True
-                FmTimerKiosk.Show(FmInduk)
+                FmTimerKiosk.Show(_l0015l_)
                 Me.Close()
 
             End If

@@ -1,7 +1,7 @@
 Public Class FmSetupCounterKiosk
 
     Private Sub FmSetupCounterKiosk_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Bounds = Form1.Bounds
+        Me.Bounds = FmKioskSetup.Bounds
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2
         lblKoma1.Text = tandaKoma

@@ -8,8 +8,8 @@ Public Class FmShortCut
 
     Private Sub FmShortCut_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Opacity = 0
-        Me.Left = FmLayar.Left + ((FmLayar.Width - Me.Width) / 2)
-        Me.Top = FmLayar.Top + ((FmLayar.Height - Me.Height) / 2)
+        Me.Left = _l0015l_.Left + ((_l0015l_.Width - Me.Width) / 2)
+        Me.Top = _l0015l_.Top + ((_l0015l_.Height - Me.Height) / 2)
         Me.PanelUtama.BackgroundImage = My.Resources.PlayBG
         Me.TimerNongol.Start()
     End Sub
@@ -45,7 +45,7 @@ Public Class FmShortCut
         If Me.Visible Then
             Me.Opacity = 0.6
         Else
-            Me.Show(FmLayar)
+            Me.Show(_l0015l_)
         End If
 
         Dim CapCap As String = ""

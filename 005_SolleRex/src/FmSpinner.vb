@@ -14,7 +14,7 @@ Public Class _l0009l_
             End If
             LabelInfo.Visible = True
         Else
-            Bounds = FmDorreza.Bounds
+            Bounds = _l0022l_.Bounds
             LabelInfo.Visible = False
         End If
 

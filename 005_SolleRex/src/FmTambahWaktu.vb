@@ -11,7 +11,7 @@ Public Class FmTambahWaktu
         ' The form starts invisible and is faded in by tmrNongol.
         Opacity = 0
 
-        Bounds = FmLatarHitam.Bounds
+        Bounds = _l0022l_.Bounds
 
         PanelUtama.Left = (Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Height - PanelUtama.Height) / 2
@@ -25,7 +25,7 @@ Public Class FmTambahWaktu
         btnStop.BackgroundImage = My.Resources.btnKiriKel
         btnTambahWaktu.BackgroundImage = My.Resources.btnKiriKel
         btnSwitch.BackgroundImage = My.Resources.btnKiriKel
-        BackgroundImage = FmLatarDepanHitam.BackgroundImage
+        BackgroundImage = _l0013l_.BackgroundImage
 
         ' The comma labels show tandaKoma so the strings built for CDbl use the separator it
         ' expects.

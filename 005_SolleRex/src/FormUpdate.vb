@@ -21,7 +21,7 @@ Public Class FormUpdate
     Dim err As String = ""
 
     Private Sub FormUpdate_Load(sender As Object, e As EventArgs) Handles Me.Load
-        RTBPembaharuan.Text = FormUtama.PEMBAHARUAN
+        RTBPembaharuan.Text = FmPRIVIRIA.PEMBAHARUAN
 
         pathdl1 = Modul.PathTools & "\SolleRex.bg1"
         pathdl2 = Modul.PathTools & "\SolleRex.bg2"

@@ -2,11 +2,11 @@ Public Class KaraokeAndaLock
 
     ''' <summary>
     ''' Opacity starts at 0 so the screen doesn't flash before TimerNongol fades it in. It takes
-    ''' KaraokeAnda's bounds so the lock covers exactly the same area.
+    ''' _l0013l_'s bounds so the lock covers exactly the same area.
     ''' </summary>
     Private Sub KaraokeAndaLock_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Opacity = 0
-        Me.Bounds = KaraokeAnda.Bounds
+        Me.Bounds = _l0013l_.Bounds
 
         LabelStatus.Width = Me.ClientSize.Width
         LabelStatus.Left = 0

@@ -1,0 +1,32 @@
+''' <summary>
+''' Circle layout on two screens: a live copy of the player's screen in the song screen's preview
+''' panel, refreshed every second, so the song playing on the other screen is seen here too.
+''' </summary>
+Public Class FmCloneLayar2
+    Dim Gambar As Bitmap
+
+    Private Sub FmCloneLayar2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Bounds = _l0023l_.PanelInnerPreview.RectangleToScreen(_l0023l_.PanelInnerPreview.ClientRectangle)
+        TmrClone.Start()
+    End Sub
+
+    Private Sub TmrClone_Tick(sender As Object, e As EventArgs) Handles TmrClone.Tick
+        If _l0015l_.Width <= 0 Or _l0015l_.Height <= 0 Then Exit Sub
+        Dim baru As New Bitmap(_l0015l_.Width, _l0015l_.Height)
+        Try
+            Using g As Graphics = Graphics.FromImage(baru)
+                g.CopyFromScreen(_l0015l_.Location, New Point(0, 0), _l0015l_.Size)
+            End Using
+        Catch
+            baru.Dispose()
+            Exit Sub
+        End Try
+        BackgroundImage = baru
+        If Gambar IsNot Nothing Then Gambar.Dispose()
+        Gambar = baru
+    End Sub
+
+    Private Sub FmCloneLayar2_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        TmrClone.Stop()
+    End Sub
+End Class
