@@ -84,6 +84,7 @@ Public Class _l0015l_
                 BGWCekIndeksLagu.RunWorkerAsync()
             End If
         End If
+        If JumlahLayar > 1 And Not Force1Screen Then _l0011l_.Show()
         TimerNongol.Start()
     End Sub
     Private Sub TimerRende_Tick(sender As Object, e As EventArgs) Handles TimerRende.Tick
