@@ -507,7 +507,7 @@ Partial Public Class _l0023l_
     End Sub
 
     Public Sub PlayPreview(_path As String)
-        If PnlQRZensavik.Visible Then Exit Sub
+        If PnlQROke86.Visible Then Exit Sub
         ' A new request is dropped while the worker is busy rather than queued.
         If BGWPreview.IsBusy Then
             Exit Sub

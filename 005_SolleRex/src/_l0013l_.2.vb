@@ -100,7 +100,7 @@ Partial Public Class _l0013l_
             SendResponse(clientSocket, GetVar(), "200 OK", extensions("htm"))
             Exit Sub
         ElseIf RequestedUrl.StartsWith("/getvar_ralvilia.htm") Then
-            SendResponse(clientSocket, GetVar_Ralvilia(), "200 OK", extensions("htm"))
+            SendResponse(clientSocket, GetVar_Bianca(), "200 OK", extensions("htm"))
             Exit Sub
         ElseIf RequestedUrl.StartsWith("/daftar_lagu.htm") Then
             Dim q As String = ""

@@ -444,7 +444,7 @@ Partial Public Class _l0013l_
     End Sub
 
     'Versi murni cek key string youtube:
-    Private Function CariYT(ByVal _key As String) As String
+    Friend Function CariYT(ByVal _key As String) As String
         Dim res As String = ""
         Dim url As String = _key
         url = url.Trim

@@ -26,7 +26,7 @@ Partial Public Class _l0022l_
         ElseIf VIPZensavik Then
             ' In this mode the button toggles the QR panel instead of opening an online view, and
             ' both online modes are forced off.
-            _l0023l_.PnlQRZensavik.Visible = Not _l0023l_.PnlQRZensavik.Visible
+            _l0023l_.PnlQROke86.Visible = Not _l0023l_.PnlQROke86.Visible
             YTMode = False
             DorrezaMode = False
         Else
@@ -105,8 +105,8 @@ Partial Public Class _l0022l_
             _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
         Else
             _l0023l_.BtnKaraokeSearch.Visible = False
-            If _l0023l_.PnlQRZensavik.Visible Then
-                _l0023l_.PnlQRZensavik.Visible = False
+            If _l0023l_.PnlQROke86.Visible Then
+                _l0023l_.PnlQROke86.Visible = False
             End If
 
             _l0023l_.BtnTitle.Visible = True

@@ -264,7 +264,7 @@ Partial Class _l0022l_
         Dim myImage = New Bitmap(barcodeWriter.Write(ip_str))
         PBQRCode.Image = myImage
     End Sub
-    Private Sub PnlVolume_Click(sender As Object, e As EventArgs) Handles PnlVolume.Click
+    Private Sub PnlVolume_Click(sender As Object, e As EventArgs) Handles PnlVolume.Click, LblVolume.Click
         ' The label is refreshed from IsMute after SetMute, the same rule used when the layout is
         ' built.
         SetMute()
@@ -333,7 +333,7 @@ Partial Class _l0022l_
         End If
     End Sub
 
-    Private Sub SavePlaylistToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SavePlaylistToolStripMenuItem.Click
+    Private Sub SavePlaylistToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SavePlaylistToolStripMenuItem.Click, BtnFileExplore.Click
         NambahDariExplorer()
     End Sub
 
@@ -376,7 +376,7 @@ Partial Class _l0022l_
 
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click, BtnSavePL.Click
         If Not FmSavePlayList.Visible Then
             FmSavePlayList.ShowDialog(Me)
         End If

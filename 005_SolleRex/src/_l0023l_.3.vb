@@ -606,25 +606,25 @@ Partial Public Class _l0023l_
             PanelBtnYT.Text = "IP"
             ' The QR panel takes PanelPreview's bounds and is brought to the front, covering the
             ' preview. The IP label sits along its bottom edge at the label's current height.
-            PnlQRZensavik.Bounds = PanelPreview.Bounds
-            PnlQRZensavik.BringToFront()
+            PnlQROke86.Bounds = PanelPreview.Bounds
+            PnlQROke86.BringToFront()
             LblIPQR.Text = IPADDRESS
             LblIPQR.Left = 0
-            LblIPQR.Width = PnlQRZensavik.Width
-            LblIPQR.Top = PnlQRZensavik.Height - LblIPQR.Height
+            LblIPQR.Width = PnlQROke86.Width
+            LblIPQR.Top = PnlQROke86.Height - LblIPQR.Height
 
             ' The QR code is rendered at the panel's own size. If encoding throws, the exception
             ' is swallowed and the panel keeps its previous background.
             Dim qrCodeWriter = New ZXing.BarcodeWriter()
             qrCodeWriter.Format = ZXing.BarcodeFormat.QR_CODE
             With qrCodeWriter
-                .Options.Width = PnlQRZensavik.Width
-                .Options.Height = PnlQRZensavik.Height
+                .Options.Width = PnlQROke86.Width
+                .Options.Height = PnlQROke86.Height
             End With
             Try
                 Dim imageQr = New Bitmap(qrCodeWriter.Write(IPADDRESS))
                 imageQr = New Bitmap(qrCodeWriter.Write(IPADDRESS))
-                PnlQRZensavik.BackgroundImage = imageQr
+                PnlQROke86.BackgroundImage = imageQr
             Catch ex As Exception
 
             End Try

@@ -1,0 +1,93 @@
+Partial Public Class _l0013l_
+
+    ''' <summary>
+    ''' FormLoading calls this when the intro has run. It goes on from Lanjutkan, which has chosen
+    ''' this form's screen and the player's: loads the tables, lays out the song screen's layers on
+    ''' this form's bounds (_l0020l_ shading, _l0023l_ songs, _l0018l_ scroll strip, _l0022l_ input on
+    ''' top) and the player, shows them and starts what the edition and the mode need.
+    ''' </summary>
+    Friend Sub LanjutInit()
+        CekToolLain()
+        InitDb()
+
+        ' The player's area, copied for /stream_player.htm and the Valhalla clone view.
+        Gambar = New Bitmap(LebarPlayer, TinggiPlayer)
+        Gbr = New Bitmap(LebarPlayer, TinggiPlayer)
+
+        ' PathBG1 is the player's background (option row 0, or the VIP and client-mode files).
+        Try
+            _l0015l_.BackgroundImage = Image.FromFile(PathBG1)
+        Catch
+        End Try
+
+        _l0020l_.Bounds = Bounds
+        _l0023l_.Bounds = Bounds
+        _l0018l_.Bounds = Bounds
+        _l0022l_.Bounds = Bounds
+
+        ' _l0020l_ makes its row grids first: _l0023l_'s layout gives them their bounds. The scroll
+        ' strip and the small keyboard follow the song list, and _l0022l_ copies them all.
+        _l0020l_.AturTampilan()
+        _l0023l_.AturTampilan()
+        _l0023l_.SetKibodKitik()
+        _l0018l_.AturTampilan()
+        _l0022l_.AturTampilan()
+        _l0023l_.InitPreveiewVid()
+        _l0015l_.AturTampilan()
+
+        ' Each layer is owned by the one below it, so they stay in this order.
+        _l0015l_.Show(Me)
+        _l0020l_.Show(_l0015l_)
+        _l0023l_.Show(_l0020l_)
+        _l0018l_.Show(_l0023l_)
+        _l0022l_.Show(_l0018l_)
+        ' With a screen of its own for the player, _l0011l_ is the song screen's backdrop; the
+        ' player fades it in with itself.
+        If JumlahLayar > 1 And Not Force1Screen Then
+            _l0011l_.Show()
+        End If
+        _l0022l_.Opacity = 1
+        _l0022l_.SetDataKelihatan()
+
+        _l0015l_.TimerRende.Start()
+        ' As FmAdmin restarts it: not while the Valhalla clone view takes the idle screen.
+        If VALHALLA_MODE = False Or VALHALLA_SS = False Then
+            _l0022l_.TmrIdle.Start()
+        End If
+
+        If Rsl = "VIPKARAOKE" Then
+            TimerVIPRoom.Start()
+        End If
+        If ClientMode Then
+            TimerLive.Start()
+            If Not BGWLoadDBLaguClient.IsBusy Then BGWLoadDBLaguClient.RunWorkerAsync()
+        End If
+        If Rsl = "KARAOKEANDA" Then
+            PeriksaPengaturanSRvAnda()
+        End If
+        ' The Dorreza server address is needed only for the DRIVE source.
+        If DriveEnable Then
+            If Not BGWCekServer.IsBusy Then BGWCekServer.RunWorkerAsync()
+        End If
+
+        lagi_loading = False
+        FormLoading.Nutup()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the built-in web server for the remotes (Android app, VIP server, cashier) on
+    ''' PORTKU; StartWebServer also sets IPADDRESS.
+    ''' </summary>
+    Friend Sub JadiServer()
+        StartWebServer()
+    End Sub
+
+    ''' <summary>
+    ''' The player calls this when the song-index (licence) check fails. It counts the failures;
+    ''' the player sets the count back to 0 when the check passes or is cut short.
+    ''' </summary>
+    Friend Sub CatatBuena()
+        BuenaBarisLagu += 1
+    End Sub
+
+End Class
