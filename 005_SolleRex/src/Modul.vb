@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 Imports System.Text
 Imports System.Text.RegularExpressions
 
@@ -185,32 +185,38 @@ Public Module Modul
     ''' </summary>
     Public PLTimeStamp As Long = 0
     ''' <summary>
-    ''' The mute state is the input layer's audio wrapper's.
+    ''' The mute state is the input layer's audio wrapper's. The forms are looked up in OpenForms,
+    ''' since the web server's threads would each get a new default instance.
     ''' </summary>
     Public ReadOnly Property IsMute As Boolean
         Get
-            Return My.Forms._l0022l_.AudioAPI.OUT_MUTE
+            Return If(Application.OpenForms.OfType(Of _l0022l_)().FirstOrDefault(), My.Forms._l0022l_).AudioAPI.OUT_MUTE
         End Get
     End Property
     ' The player window's screen rectangle.
+    Private ReadOnly Property Player As _l0015l_
+        Get
+            Return If(Application.OpenForms.OfType(Of _l0015l_)().FirstOrDefault(), My.Forms._l0015l_)
+        End Get
+    End Property
     Public ReadOnly Property KiriPlayer As Integer
         Get
-            Return My.Forms._l0015l_.Left
+            Return Player.Left
         End Get
     End Property
     Public ReadOnly Property AtasPlayer As Integer
         Get
-            Return My.Forms._l0015l_.Top
+            Return Player.Top
         End Get
     End Property
     Public ReadOnly Property LebarPlayer As Integer
         Get
-            Return My.Forms._l0015l_.Width
+            Return Player.Width
         End Get
     End Property
     Public ReadOnly Property TinggiPlayer As Integer
         Get
-            Return My.Forms._l0015l_.Height
+            Return Player.Height
         End Get
     End Property
 #End Region
