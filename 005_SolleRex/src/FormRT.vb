@@ -35,7 +35,6 @@ Public Class FormRT
 
         LblNowPlay.Left = 10
         LblNext.Left = Me.Width - LblNext.Width - 10
-        MyFont.Dispose()
 
         LblNowPlay.Visible = True
         LblScroll.Visible = False
