@@ -5,7 +5,7 @@ Imports System.IO
 Friend Module Jalankan
     ' The tests sit in tests/SuiteTests/bin/<Configuration>/net48/; the parts beside tests/.
     Private ReadOnly FolderTes As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-    Private ReadOnly Akar As String = FolderTes.Parent.Parent.Parent.Parent.Parent.FullName
+    Friend ReadOnly Akar As String = FolderTes.Parent.Parent.Parent.Parent.Parent.FullName
     Private ReadOnly Konfigurasi As String = FolderTes.Parent.Name
 
     ' A new temp folder holding bin/<Configuration>/net48 of the part, e.g. "003_CronDorreza20".
@@ -26,10 +26,16 @@ Friend Module Jalankan
         Return Path.Combine(Akar, "stubs", nama)
     End Function
 
-    Function Mulai(folder As String, exe As String, Optional argumen As String = "") As Process
+    ' lingkungan: more environment variables for the program, if any.
+    Function Mulai(folder As String, exe As String, Optional argumen As String = "", Optional lingkungan As IDictionary(Of String, String) = Nothing) As Process
         Dim psi As New ProcessStartInfo("mono", exe & " " & argumen) With {.WorkingDirectory = folder, .UseShellExecute = False}
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("LANG") = "C"
+        If lingkungan IsNot Nothing Then
+            For Each v As KeyValuePair(Of String, String) In lingkungan
+                psi.EnvironmentVariables(v.Key) = v.Value
+            Next
+        End If
         Return Process.Start(psi)
     End Function
 

@@ -1,0 +1,139 @@
+Imports System.Text
+Imports System.Text.RegularExpressions
+Imports System.Threading
+
+' A window of the X display: under Mono every control is a window named by its text.
+Friend Class Jendela
+    Public Id As String
+    Public Nama As String
+    Public Kotak As Rectangle
+    Public Induk As Jendela
+    Public Puncak As Jendela
+    Public JumlahAnak As Integer
+
+    Function Memuat(j As Jendela) As Boolean
+        Dim a As Jendela = j.Induk
+        While a IsNot Nothing
+            If a Is Me Then Return True
+            a = a.Induk
+        End While
+        Return False
+    End Function
+End Class
+
+' SolleRex's song screen as X sees it (xwininfo, from x11-utils) and clicks sent to it (xdotool).
+' Under Mono/X11 there is no TransparencyKey, so the stacked see-through layers hide each other and
+' the pointer hits the top one. The input layer _l0022l_ still takes the mouse events sent straight
+' to its panels: empty windows lying exactly over the panels of the layer that shows the texts.
+Friend Module Layar
+    Function Keluaran(exe As String, argumen As String) As String
+        Dim psi As New ProcessStartInfo(exe, argumen) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Encoding.UTF8}
+        ' The names hold UTF-8 text, such as the arrows of the playlist buttons.
+        psi.EnvironmentVariables("LANG") = "C.UTF-8"
+        Using p As Process = Process.Start(psi)
+            Dim teks As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return teks
+        End Using
+    End Function
+
+    Private ReadOnly PolaBaris As New Regex("^( +)(0x[0-9a-f]+) (?:""(.*)""|\(has no name\)): \(.*\) +(\d+)x(\d+)\+-?\d+\+-?\d+ +\+(-?\d+)\+(-?\d+)$", RegexOptions.Singleline)
+
+    ' Every window, from `xwininfo -root -tree`: top-level windows are indented 5, each level 3 more.
+    Function BacaLayar() As List(Of Jendela)
+        Dim baris As New List(Of String)
+        For Each b As String In Keluaran("xwininfo", "-root -tree").Split(ControlChars.Lf)
+            ' A name with line breaks goes on over the next lines.
+            If baris.Count = 0 OrElse Regex.IsMatch(b, "^ +(0x|\d+ child)") Then baris.Add(b) Else baris(baris.Count - 1) &= vbLf & b
+        Next
+        Dim semua As New List(Of Jendela), jalur As New List(Of Jendela)
+        For Each b As String In baris
+            Dim m As Match = PolaBaris.Match(b)
+            If Not m.Success Then Continue For
+            Dim tingkat As Integer = (m.Groups(1).Length - 5) \ 3
+            jalur.RemoveRange(tingkat, jalur.Count - tingkat)
+            Dim j As New Jendela With {.Id = m.Groups(2).Value, .Nama = If(m.Groups(3).Success, m.Groups(3).Value, Nothing),
+                .Kotak = New Rectangle(CInt(m.Groups(6).Value), CInt(m.Groups(7).Value), CInt(m.Groups(4).Value), CInt(m.Groups(5).Value)),
+                .Induk = If(tingkat > 0, jalur(tingkat - 1), Nothing)}
+            j.Puncak = If(tingkat > 0, jalur(0), j)
+            If j.Induk IsNot Nothing Then j.Induk.JumlahAnak += 1
+            jalur.Add(j)
+            semua.Add(j)
+        Next
+        Return semua
+    End Function
+
+    ' The panels of the layer that shows the texts.
+    Function PanelCari(pohon As List(Of Jendela)) As Jendela
+        Return pohon.First(Function(j) j.Nama = "TITLE").Induk
+    End Function
+
+    Function PanelLagu(pohon As List(Of Jendela)) As Jendela
+        Dim cari As Jendela = PanelCari(pohon)
+        Return pohon.First(Function(j) j.Puncak Is cari.Puncak AndAlso j.Kotak.X = cari.Kotak.X AndAlso j.Kotak.Width = cari.Kotak.Width AndAlso j.Kotak.Bottom <= cari.Kotak.Y)
+    End Function
+
+    Function PanelTombolPL(pohon As List(Of Jendela)) As Jendela
+        Return pohon.First(Function(j) j.Nama = "DEL").Induk
+    End Function
+
+    Function PanelPlayList(pohon As List(Of Jendela)) As Jendela
+        Dim tombol As Jendela = PanelTombolPL(pohon)
+        Return pohon.First(Function(j) j.Puncak Is tombol.Puncak AndAlso j.Kotak.X = tombol.Kotak.X AndAlso j.Kotak.Width = tombol.Kotak.Width AndAlso j.Kotak.Y >= tombol.Kotak.Bottom)
+    End Function
+
+    ' The names shown in a panel, top to bottom (a song row: title, then singer).
+    Function Isi(dalam As Func(Of List(Of Jendela), Jendela)) As String()
+        Dim pohon As List(Of Jendela) = BacaLayar()
+        Dim panel As Jendela = dalam(pohon)
+        Return pohon.Where(Function(j) j.Nama IsNot Nothing AndAlso panel.Memuat(j)).OrderBy(Function(j) j.Kotak.Y).ThenBy(Function(j) j.Kotak.X).Select(Function(j) j.Nama).ToArray()
+    End Function
+
+    ' Clicks the window named nama (inside the panel dalam gives, if any) once it is there.
+    Sub KlikNama(nama As String, Optional dalam As Func(Of List(Of Jendela), Jendela) = Nothing, Optional kali As Integer = 1)
+        For i As Integer = 1 To 50
+            Dim pohon As List(Of Jendela) = BacaLayar()
+            Dim panel As Jendela = If(dalam Is Nothing, Nothing, dalam(pohon))
+            Dim j As Jendela = pohon.FirstOrDefault(Function(w) w.Nama = nama AndAlso (panel Is Nothing OrElse panel.Memuat(w)))
+            If j IsNot Nothing Then
+                Klik(pohon, j, kali)
+                Return
+            End If
+            Thread.Sleep(200)
+        Next
+        Throw New InvalidOperationException("No window " & nama)
+    End Sub
+
+    ' Opens the small keyboard: a tap on the search box, which lies between CLR and ARTIST (PanelCariTB).
+    Sub BukaKibod()
+        Dim pohon As List(Of Jendela) = BacaLayar()
+        Dim cari As Jendela = PanelCari(pohon)
+        Dim clr As Jendela = pohon.First(Function(j) j.Nama = "CLR" AndAlso cari.Memuat(j))
+        Dim artist As Jendela = pohon.First(Function(j) j.Nama = "ARTIST")
+        Klik(pohon, New Jendela With {.Induk = cari, .Kotak = Rectangle.FromLTRB(clr.Kotak.Right, clr.Kotak.Y, artist.Kotak.X, clr.Kotak.Bottom)})
+    End Sub
+
+    Sub Ketik(ParamArray tombol As String())
+        For Each t As String In tombol
+            KlikNama(t)
+        Next
+    End Sub
+
+    ' Sends the click to the input layer's panel under j, at j's middle. The input layer is the
+    ' top-level window with an empty window over the playlist buttons. The events carry no time,
+    ' so Mono takes two clicks in a row on one spot as a double click.
+    Sub Klik(pohon As List(Of Jendela), j As Jendela, Optional kali As Integer = 1)
+        Dim tombol As Jendela = PanelTombolPL(pohon)
+        Dim lapisan As Jendela = pohon.First(Function(w) w.JumlahAnak = 0 AndAlso w.Kotak = tombol.Kotak AndAlso w.Puncak IsNot tombol.Puncak).Puncak
+        Dim a As Jendela = j.Induk, panel As Jendela = Nothing
+        While panel Is Nothing
+            Dim kotak As Rectangle = a.Kotak
+            panel = pohon.FirstOrDefault(Function(w) w.Puncak Is lapisan AndAlso w.JumlahAnak = 0 AndAlso w.Kotak = kotak)
+            a = a.Induk
+        End While
+        Dim x As Integer = j.Kotak.X - panel.Kotak.X + j.Kotak.Width \ 2, y As Integer = j.Kotak.Y - panel.Kotak.Y + j.Kotak.Height \ 2
+        Keluaran("xdotool", "mousemove --window " & panel.Id & " " & x & " " & y & " click " & If(kali > 1, "--repeat " & kali & " ", "") & "--window " & panel.Id & " 1")
+        ' Time for the program to take it before the next look at the screen.
+        Thread.Sleep(300)
+    End Sub
+End Module

@@ -1,0 +1,153 @@
+Imports System.IO
+Imports System.Net
+Imports System.Text
+Imports System.Text.RegularExpressions
+Imports System.Threading
+Imports Xunit
+
+<CollectionDefinition("SolleRex")>
+Public Class KoleksiSolleRex
+    Implements ICollectionFixture(Of SolleRexJalan)
+End Class
+
+' One SolleRex (005) for all its tests, in a folder laid out by run/SolleRex.sh and started as the
+' script starts it. Its start ends every player by name, so no second one may run beside it.
+' The player stand-in writes to LogPemutar "ARGS <arguments>" per player and "SLAVE <command>" per
+' slave command; mplayer runs without video (DORREZA_VO=null).
+Public Class SolleRexJalan
+    Implements IDisposable
+
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ktv_" & Guid.NewGuid.ToString("N"))
+    Public ReadOnly LogPemutar As String = Path.Combine(Folder, "dorreza.log")
+    Private ReadOnly Alamat As String
+    Private ReadOnly Program As Process
+
+    Sub New()
+        Try
+            ' The sample songs last 10 minutes here (the script keeps songs that are there), so the
+            ' first song played below keeps the player busy: rows the tests add stay in the playlist.
+            Dim folderLagu As String = Directory.CreateDirectory(Path.Combine(Folder, "JaldaLia", "songs")).FullName
+            For Each nama As String In {"bengawan", "kopi", "rayuan"}
+                Keluaran("ffmpeg", "-loglevel error -f lavfi -i testsrc=duration=600:size=64x48:rate=1 -f lavfi -i sine=duration=600:sample_rate=8000 -ac 1 -b:a 8k -shortest -y " & Path.Combine(folderLagu, nama & ".mp4"))
+            Next
+            Keluaran("bash", Path.Combine(Akar, "run", "SolleRex.sh") & " " & Folder & " --layout-only")
+
+            ' The program listens on the host's first address of 4 dotted numbers (StartWebServer).
+            Dim ip As String = Dns.GetHostEntry(Environment.MachineName).AddressList.Select(Function(a) a.ToString).First(Function(a) Regex.IsMatch(a, "^\d+\.\d+\.\d+\.\d+$"))
+            Alamat = "http://" & ip & ":14619/"
+            Program = Mulai(Folder, "SolleRex.exe", "", New Dictionary(Of String, String) From {
+                {"PATH", Path.Combine(Akar, "stubs") & ":" & Environment.GetEnvironmentVariable("PATH")},
+                {"DORREZA_VO", "null"}, {"DORREZA_LOG", LogPemutar}, {"SHUTDOWN_LOG", Path.Combine(Folder, "shutdown.log")}})
+            If Not Tunggu(Function() Web("sollerex.htm") = "ok" AndAlso BacaLayar().Any(Function(j) j.Nama = "TOP"), 120) Then Throw New TimeoutException("song screen")
+
+            ' A song added to the empty playlist plays by itself (G1).
+            Web("nambah_pl.htm?x=" & Uri.EscapeDataString(Lagu("bengawan")))
+            If Not Tunggu(Function() ArgsPemutar("bengawan").Length = 2) Then Throw New TimeoutException("player")
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+
+    Function Web(jalan As String) As String
+        Using wc As New WebClient With {.Encoding = Encoding.UTF8, .Proxy = Nothing}
+            Return wc.DownloadString(Alamat & jalan)
+        End Using
+    End Function
+
+    Function Lagu(nama As String) As String
+        Return Path.Combine(Folder, "JaldaLia", "songs", nama & ".mp4")
+    End Function
+
+    ' A row of /play_list.htm and /daftar_lagu.htm.
+    Function Baris(judul As String, penyanyi As String, lagu As String) As String
+        Return judul & "<td>" & penyanyi & "<td>" & Me.Lagu(lagu)
+    End Function
+
+    Function PlayList() As String()
+        Return Web("play_list.htm").Split({"<tr>"}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    Function JudulPlayList() As String()
+        Return PlayList().Select(Function(b) Split(b, "<td>")(0)).ToArray()
+    End Function
+
+    ' Empties the playlist, then adds the songs in that order.
+    Sub PlayListBaru(ParamArray lagu As String())
+        Web("pl_task.htm?pl=clear")
+        For Each l As String In lagu
+            Web("nambah_pl.htm?x=" & Uri.EscapeDataString(Me.Lagu(l)))
+        Next
+    End Sub
+
+    Function BarisLog() As String()
+        Return If(File.Exists(LogPemutar), File.ReadAllLines(LogPemutar), New String() {})
+    End Function
+
+    ' The arguments of the players started for a song.
+    Function ArgsPemutar(lagu As String) As String()
+        Return BarisLog().Where(Function(b) b.StartsWith("ARGS ") AndAlso b.Contains(" " & Me.Lagu(lagu) & " ")).ToArray()
+    End Function
+
+    Shared Function Tunggu(kondisi As Func(Of Boolean), Optional detik As Integer = 20) As Boolean
+        Dim batas As Date = Now.AddSeconds(detik)
+        Do
+            Try
+                If kondisi() Then Return True
+            Catch
+            End Try
+            Thread.Sleep(250)
+        Loop While Now < batas
+        Return False
+    End Function
+
+    Shared Sub TungguSama(harapan As String(), ambil As Func(Of String()))
+        Tunggu(Function() harapan.SequenceEqual(ambil()))
+        Assert.Equal(harapan, ambil())
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Program IsNot Nothing Then
+            ' The players are its children and outlive it: found first, ended after it.
+            Dim anak As List(Of Integer) = Keturunan(Program.Id)
+            For Each id As Integer In {Program.Id}.Concat(anak)
+                Try
+                    Using p As Process = Process.GetProcessById(id)
+                        p.Kill()
+                    End Using
+                Catch
+                End Try
+            Next
+            Program.Dispose()
+        End If
+        Try
+            Directory.Delete(Folder, True)
+        Catch
+        End Try
+    End Sub
+
+    ' The processes below induk, from the parent id in /proc/<id>/stat (after the name in brackets).
+    Private Shared Function Keturunan(induk As Integer) As List(Of Integer)
+        Dim indukDari As New Dictionary(Of Integer, Integer)
+        For Each d As String In Directory.GetDirectories("/proc")
+            Dim id As Integer
+            If Integer.TryParse(Path.GetFileName(d), id) Then
+                Try
+                    Dim stat As String = File.ReadAllText(Path.Combine(d, "stat"))
+                    indukDari(id) = CInt(stat.Substring(stat.LastIndexOf(")"c) + 2).Split(" "c)(1))
+                Catch
+                End Try
+            End If
+        Next
+        Dim hasil As New List(Of Integer), antre As New Queue(Of Integer)
+        antre.Enqueue(induk)
+        While antre.Count > 0
+            Dim i As Integer = antre.Dequeue()
+            For Each anak As Integer In indukDari.Where(Function(p) p.Value = i).Select(Function(p) p.Key)
+                hasil.Add(anak)
+                antre.Enqueue(anak)
+            Next
+        End While
+        Return hasil
+    End Function
+End Class
