@@ -41,7 +41,7 @@ Public Module Modul
     Public UrlServer As String = ""
     Public PathServer As String = ""
     Public PathServerDorreza As String = ""
-    Public VIPKARAOKESERVERIP As String = "192.168.1.101"
+    Public VIPKARAOKESERVERIP As String = ""
     ''' <summary>
     ''' Own LAN address, set by StartWebServer. Declared here, it is the name the code means by
     ''' IPADDRESS; the class System.Net.IPAddress is still found where a type is named.
