@@ -1,4 +1,4 @@
-Partial Public Class _l0013l_
+﻿Partial Public Class _l0013l_
 
     ''' <summary>
     ''' FormLoading calls this when the intro has run. It goes on from Lanjutkan, which has chosen
@@ -72,14 +72,6 @@ Partial Public Class _l0013l_
 
         lagi_loading = False
         FormLoading.Nutup()
-    End Sub
-
-    ''' <summary>
-    ''' Starts the built-in web server for the remotes (Android app, VIP server, cashier) on
-    ''' PORTKU; StartWebServer also sets IPADDRESS.
-    ''' </summary>
-    Friend Sub JadiServer()
-        StartWebServer()
     End Sub
 
     ''' <summary>

@@ -488,8 +488,8 @@ Partial Public Class _l0013l_
         End If
 
 
-        ' JadiServer runs here, after all VIP settings and paths are resolved.
-        JadiServer()
+        ' The web server starts here, after all VIP settings and paths are resolved.
+        StartWebServer()
 
         InitTabelOption()
 
