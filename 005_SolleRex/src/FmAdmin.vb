@@ -139,18 +139,18 @@ Public Class FmAdmin
             If ElementAtOrDefault(TabelOption.AsEnumerable(), 17)(1).ToString = "1" Then
                 If PanelPassword.Visible = True Then
                     If TBPassword.Text = PassAdmin Then
-                        _l0013l_.Close()
+                        Tuhu2Ndarat = True : _l0013l_.Close()
                     Else
                         MsgBox("Password tidak sesuai!")
                     End If
                 Else
-                    _l0013l_.Close()
+                    Tuhu2Ndarat = True : _l0013l_.Close()
                 End If
             Else
-                _l0013l_.Close()
+                Tuhu2Ndarat = True : _l0013l_.Close()
             End If
         Else
-            _l0013l_.Close()
+            Tuhu2Ndarat = True : _l0013l_.Close()
         End If
     End Sub
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click

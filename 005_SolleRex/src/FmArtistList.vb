@@ -231,7 +231,7 @@ Public Class FmArtistList
                 MsgBox("Pilih salah satu cell untuk dihapus barisnya")
             Else
                 Dim xa As Integer = IndeksDGV(DGVArtist)
-                DGVArtist.Rows.RemoveAt(xa)
+                DtArtistBaru.Rows.Remove(CType(DGVArtist.Rows(xa).DataBoundItem, DataRowView).Row)
             End If
         End If
     End Sub

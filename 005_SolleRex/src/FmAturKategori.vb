@@ -93,9 +93,8 @@ Public Class FmAturKategori
         If idx > -1 Then
             ' At least one flag must remain.
             If DGVFlag.Rows.Count > 1 Then
-                ' The grid is bound, so this removes the row through TabelFlag, which is then
-                ' saved whole.
-                DGVFlag.Rows.RemoveAt(idx)
+                ' The row leaves TabelFlag, which the grid shows, and the table is saved whole.
+                TabelFlag.Rows.Remove(CType(DGVFlag.Rows(idx).DataBoundItem, DataRowView).Row)
                 T2F(Application.StartupPath & "\JaldaLia\data\flag.dt", vbTab, TabelFlag)
             Else
                 MsgBox("Harus tersisa paling tidak satu kategori flags")
@@ -139,7 +138,7 @@ Public Class FmAturKategori
         Dim idx As Integer = IndeksDGV(DGVTags)
         If idx > -1 Then
             If DGVTags.Rows.Count > 1 Then
-                DGVTags.Rows.RemoveAt(idx)
+                TabelTag.Rows.Remove(CType(DGVTags.Rows(idx).DataBoundItem, DataRowView).Row)
                 T2F(Application.StartupPath & "\JaldaLia\data\tag.dt", vbTab, TabelTag)
             Else
                 MsgBox("Harus tersisa paling tidak satu kategori tags")

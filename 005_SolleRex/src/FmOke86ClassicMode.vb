@@ -1,4 +1,5 @@
 Public Class FmOke86ClassicMode
+    Implements IMessageFilter
     Friend OkeLevel As Integer = 0
     Friend FmView As String = "HOME"
 
@@ -33,6 +34,7 @@ Public Class FmOke86ClassicMode
         Me.TopMost = True
         FmOkeHome.Show(Me)
         TimerNongol.Start()
+        Application.AddMessageFilter(Me)
     End Sub
 
     Private Sub TimerNongol_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerNongol.Tick
@@ -111,6 +113,19 @@ Public Class FmOke86ClassicMode
     ''' Closes the owned home form together with this mode.
     ''' </summary>
     Private Sub FmOke86ClassicMode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        Application.RemoveMessageFilter(Me)
         FmOkeHome.Close()
     End Sub
+
+    ''' <summary>
+    ''' While the mode is up, each key the program receives goes to ProsesKbod with its key code,
+    ''' whichever of its windows has the focus (the player's too, while a song plays).
+    ''' </summary>
+    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+        Const WM_KEYDOWN As Integer = &H100
+        If m.Msg = WM_KEYDOWN Then
+            ProsesKbod(CInt(m.WParam) And Keys.KeyCode)
+        End If
+        Return False
+    End Function
 End Class

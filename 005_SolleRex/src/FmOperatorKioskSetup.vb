@@ -92,7 +92,7 @@ Public Class FmOperatorKioskSetup
     Private Sub BtnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         Dim Nomor = IndeksDGV(dgvOperator)
         If Nomor > -1 Then
-            dgvOperator.Rows.RemoveAt(Nomor)
+            DtOperator.Rows.Remove(CType(dgvOperator.Rows(Nomor).DataBoundItem, DataRowView).Row)
             T2F(PathDtOperator, vbTab, DtOperator)
         End If
     End Sub

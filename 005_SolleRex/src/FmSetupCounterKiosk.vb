@@ -58,7 +58,7 @@ Public Class FmSetupCounterKiosk
                 MsgBox("Minimum satu paket counter song tersisa")
                 Exit Sub
             End If
-            dgvTimeTable.Rows.RemoveAt(i)
+            DtCounterKiosk.Rows.Remove(CType(dgvTimeTable.Rows(i).DataBoundItem, DataRowView).Row)
             T2F(PathDtCounterKiosk, vbTab, DtCounterKiosk)
         End If
     End Sub

@@ -68,9 +68,8 @@ Public Class FmSetupWaktuKiosk
                 Exit Sub
             End If
 
-            ' Removing the grid row also removes the bound DataTable row, which T2F then writes to
-            ' the file.
-            dgvTimeTable.Rows.RemoveAt(n)
+            ' The row leaves the table the grid shows, which T2F then writes to the file.
+            DtWaktuKiosk.Rows.Remove(CType(dgvTimeTable.Rows(n).DataBoundItem, DataRowView).Row)
             T2F(PathDtWaktuKiosk, vbTab, DtWaktuKiosk)
         End If
     End Sub

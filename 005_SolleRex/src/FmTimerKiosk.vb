@@ -412,7 +412,8 @@ Public Class FmTimerKiosk
             drHistory(0)(7) = UnitTerpakai.ToString
 
             If ModeKiosk = "SONG COUNT" Then
-                ' In SONG COUNT the unit column always equals the songs used.
+                ' In SONG COUNT the unit column always equals the songs used, so the count goes on.
+                JumlahUnit = UnitTerpakai
                 drHistory(0)(3) = UnitTerpakai.ToString
                 lblWaktu.Text = "Digunakan : " + UnitTerpakai.ToString + " lagu"
             Else

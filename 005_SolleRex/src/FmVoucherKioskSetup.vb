@@ -156,7 +156,7 @@ Public Class FmVoucherKioskSetup
 
         Dim Indeks As Integer = IndeksDGV(dgvVoucher)
         If Indeks > -1 Then
-            dgvVoucher.Rows.RemoveAt(Indeks)
+            DtVoucher.Rows.Remove(CType(dgvVoucher.Rows(Indeks).DataBoundItem, DataRowView).Row)
         End If
 
         T2F(PathDtVoucher, vbTab, DtVoucher)
@@ -165,10 +165,10 @@ Public Class FmVoucherKioskSetup
 
     Private Sub BtnDeleteAll_Click(sender As Object, e As EventArgs) Handles btnDeleteAll.Click
 
-        ' Removing rows of the bound grid deletes them from DtVoucher. Going backwards keeps the
+        ' The rows of the bound grid are deleted from DtVoucher. Going backwards keeps the
         ' remaining indices valid. Only rows passing the current filter are removed.
         For indeks As Integer = dgvVoucher.RowCount - 1 To 0 Step -1
-            dgvVoucher.Rows.RemoveAt(indeks)
+            DtVoucher.Rows.Remove(CType(dgvVoucher.Rows(indeks).DataBoundItem, DataRowView).Row)
         Next
         T2F(PathDtVoucher, vbTab, DtVoucher)
 

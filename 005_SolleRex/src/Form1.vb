@@ -464,6 +464,19 @@ Partial Class _l0013l_
             Catch
             End Try
         End If
+        ' Classic mode, shown when the admin menu closes, is on when this file holds exactly "1".
+        Dim Oke86ClassicModePath As String = Application.StartupPath & "\JaldaLia\Oke86ClassicMode.txt"
+        If IO.File.Exists(Oke86ClassicModePath) Then
+            Try
+                Oke86ClassicMode = IO.File.ReadAllText(Oke86ClassicModePath).Equals("1")
+            Catch
+            End Try
+        Else
+            Try
+                IO.File.WriteAllText(Oke86ClassicModePath, "0")
+            Catch
+            End Try
+        End If
         ' Layout priority is the big-monitor VIP layout (6 data rows, 4 playlist rows), then the
         ' MelreRix layout (8 and 6), then the default (5 and 5).
         If VIPZensavik And Oke86BigOnMonitor1 Then

@@ -64,7 +64,15 @@ Partial Public Class _l0013l_
                                           Dim clientSocket As Socket
                                           Try
                                               clientSocket = serverSocket.Accept
-                                              Dim acceptThread As New Thread(New ThreadStart(Sub() HandleTheRequest(clientSocket)))
+                                              ' A request that fails, such as one before InitDb has loaded the
+                                              ' song tables, ends only its own connection.
+                                              Dim acceptThread As New Thread(New ThreadStart(Sub()
+                                                                                                 Try
+                                                                                                     HandleTheRequest(clientSocket)
+                                                                                                 Catch
+                                                                                                     clientSocket.Close()
+                                                                                                 End Try
+                                                                                             End Sub))
                                               acceptThread.Start()
                                           Catch
                                           End Try

@@ -192,8 +192,8 @@ Partial Public Class _l0013l_
         If sarg.Length > 4 Then
             Dim nrow As DataRow = TabelPlayList.NewRow
             nrow(0) = HttpUtility.UrlDecode(sarg(1)) 'judul lagu
-            nrow(1) = HttpUtility.UrlDecode(sarg(2)) 'id youtube
-            nrow(2) = HttpUtility.UrlDecode(sarg(3)) 'durasi
+            nrow(1) = HttpUtility.UrlDecode(sarg(3)) 'durasi
+            nrow(2) = HttpUtility.UrlDecode(sarg(2)) 'id youtube, where PlayVideo reads the path
             nrow(3) = "100"
             nrow(4) = "0" ' lyrics type
             nrow(5) = "YT" 'code source (jenis video, contoh: LTV, YT, VEVO dst

@@ -182,13 +182,13 @@ Public Class SolleRexTests
         Assert.Equal("", SR.Web("play_list.htm"))
     End Sub
 
-    ' Flag 0 appends: a phone's file under "Android Device", a YouTube video as title, id, duration.
+    ' Flag 0 appends: a phone's file under "Android Device", a YouTube video as title, duration, id (the path PlayVideo downloads by).
     <Fact>
     Sub O5_AntreanDariPonselDanYouTube()
         SR.PlayListBaru()
         Assert.Equal("OK", SR.Web("add_pl_storage.htm?robot.mp4?" & Uri.EscapeDataString("/storage/emulated/0/robot.mp4") & "?192.0.2.9?0"))
         Assert.Equal("OK", SR.Web("add_pl_yt.htm?Lagu%20YT?abcDEF12345?245?0"))
-        Assert.Equal({"robot.mp4<td>Android Device<td>/storage/emulated/0/robot.mp4", "Lagu YT<td>abcDEF12345<td>245"}, SR.PlayList())
+        Assert.Equal({"robot.mp4<td>Android Device<td>/storage/emulated/0/robot.mp4", "Lagu YT<td>245<td>abcDEF12345"}, SR.PlayList())
     End Sub
 
     <Fact>
