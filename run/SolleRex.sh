@@ -26,6 +26,10 @@ if [ ! -f "$J/data/JaldaLia10.db" ]; then
   { echo -ne "$H"; row "Bengawan Solo" "Gesang" bengawan 440 1; row "Kopi Dangdut" "Fahmi Shahab" kopi 550 2
     row "Rayuan Pulau Kelapa" "Ismail Marzuki" rayuan 660 3; } > "$J/data/JaldaLia10.db"
 fi
+# The printer stand-in (stubs/ktvprinter): a CUPS queue KTVPrinter, each printed job a file in /tmp/ktvprinter.
+cmp -s "$ROOT/stubs/ktvprinter" /usr/lib/cups/backend/ktvprinter || install -m 755 "$ROOT/stubs/ktvprinter" /usr/lib/cups/backend/
+lpstat -r | grep -q "is running" || { cupsd; until lpstat -r | grep -q "is running"; do sleep 0.2; done; }
+lpstat -p KTVPrinter >/dev/null 2>&1 || lpadmin -p KTVPrinter -E -v ktvprinter:/tmp/ktvprinter
 [ "$2" = "--layout-only" ] && exit 0
 cd "$R"
 PATH="$ROOT/stubs:$PATH" MONO_IOMAP=all LANG=C exec mono SolleRex.exe

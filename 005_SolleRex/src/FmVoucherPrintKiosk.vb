@@ -224,6 +224,9 @@ Public Class FmVoucherPrintKiosk
 
     Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
         diPreview = False
+        ' The preview leaves its own print controller on the document under Mono; printing takes
+        ' the one a document has by default, which sends the pages to the printer.
+        PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
         If PrintDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
         diPreview = True
         Me.Close()

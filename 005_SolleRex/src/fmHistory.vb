@@ -381,6 +381,9 @@ Public Class FmHistory
 
     Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
         diPreview = False
+        ' The preview leaves its own print controller on the document under Mono; printing takes
+        ' the one a document has by default, which sends the pages to the printer.
+        PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController())
         If PrintDialog1.ShowDialog(Me) = DialogResult.OK Then
             PrintDocument1.Print()
         End If
