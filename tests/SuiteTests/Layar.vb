@@ -113,6 +113,18 @@ Friend Module Layar
         Klik(pohon, New Jendela With {.Induk = cari, .Kotak = Rectangle.FromLTRB(clr.Kotak.Right, clr.Kotak.Y, artist.Kotak.X, clr.Kotak.Bottom)})
     End Sub
 
+    ' The admin menu button, the top bar's first, left of FAVORITE (F9). A first tap after the
+    ' song list was hidden only brings it back, so it taps again until the menu is there.
+    Sub BukaMenuAdmin()
+        For i As Integer = 1 To 3
+            Dim pohon As List(Of Jendela) = BacaLayar()
+            Dim fav As Jendela = pohon.First(Function(j) j.Nama = "FAVORITE")
+            Klik(pohon, New Jendela With {.Induk = fav.Induk, .Kotak = New Rectangle(5, fav.Kotak.Y, fav.Kotak.X - 10, fav.Kotak.Height)})
+            If SolleRexJalan.Tunggu(Function() AdaNama("DATABASE"), 3) Then Return
+        Next
+        Throw New InvalidOperationException("No admin menu")
+    End Sub
+
     Sub Ketik(ParamArray tombol As String())
         For Each t As String In tombol
             KlikNama(t)
@@ -134,6 +146,56 @@ Friend Module Layar
         Dim x As Integer = j.Kotak.X - panel.Kotak.X + j.Kotak.Width \ 2, y As Integer = j.Kotak.Y - panel.Kotak.Y + j.Kotak.Height \ 2
         Keluaran("xdotool", "mousemove --window " & panel.Id & " " & x & " " & y & " click " & If(kali > 1, "--repeat " & kali & " ", "") & "--window " & panel.Id & " 1")
         ' Time for the program to take it before the next look at the screen.
+        Thread.Sleep(300)
+    End Sub
+End Module
+
+' Windows that lie on top, such as dialogs and the admin menu, take the real pointer (XTEST).
+Friend Module Dialog
+    Function Terlihat(j As Jendela) As Boolean
+        Return Keluaran("xwininfo", "-id " & j.Id).Contains("IsViewable")
+    End Function
+
+    ' The viewable windows named nama, top-most first; with dalam, only those in a top-level window
+    ' that also holds a window named dalam (or is named so).
+    Function Cari(nama As String, Optional dalam As String = Nothing) As List(Of Jendela)
+        Dim pohon As List(Of Jendela) = BacaLayar()
+        Return pohon.Where(Function(j) j.Nama = nama AndAlso (dalam Is Nothing OrElse pohon.Any(Function(d) d.Nama = dalam AndAlso d.Puncak Is j.Puncak)) AndAlso Terlihat(j)).ToList()
+    End Function
+
+    Function AdaNama(nama As String, Optional dalam As String = Nothing) As Boolean
+        Return Cari(nama, dalam).Count > 0
+    End Function
+
+    ' Presses the left button at x, y of the screen: down, a moment, up.
+    Sub TekanDi(x As Integer, y As Integer)
+        Keluaran("xdotool", "mousemove " & x & " " & y & " mousedown 1")
+        Thread.Sleep(200)
+        Keluaran("xdotool", "mouseup 1")
+        Thread.Sleep(300)
+    End Sub
+
+    ' Presses the top-most viewable window named nama, once it is there.
+    Sub TekanNama(nama As String, Optional dalam As String = Nothing)
+        For i As Integer = 1 To 50
+            Dim j As Jendela = Cari(nama, dalam).FirstOrDefault()
+            If j IsNot Nothing Then
+                TekanDi(j.Kotak.X + j.Kotak.Width \ 2, j.Kotak.Y + j.Kotak.Height \ 2)
+                Return
+            End If
+            Thread.Sleep(200)
+        Next
+        Throw New InvalidOperationException("No window " & nama)
+    End Sub
+
+    ' Keys as xdotool names them ("Return", "ctrl+a", "F2"), to the window under the pointer.
+    Sub Tombol(ParamArray nama As String())
+        Keluaran("xdotool", "key " & String.Join(" ", nama))
+        Thread.Sleep(300)
+    End Sub
+
+    Sub KetikTeks(teks As String)
+        Keluaran("xdotool", "type -- """ & teks.Replace("\", "\\").Replace("""", "\""") & """")
         Thread.Sleep(300)
     End Sub
 End Module
