@@ -12,10 +12,11 @@ Partial Public Class FmKiosk
         ' The form starts invisible. tmrNongol fades it in only when no running session is resumed
         ' below.
         Me.Opacity = 0
-        CekLisensiKiosk()
 
-        ' Covers the same area as _l0022l_, with PanelUtama centred inside it.
+        ' Covers the same area as _l0022l_, with PanelUtama centred inside it. The licence notice
+        ' takes these bounds, so it is checked after them.
         Me.Bounds = _l0022l_.Bounds
+        CekLisensiKiosk()
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2
         PanelUtama.BackgroundImage = My.Resources.tabel_lagu_border

@@ -169,9 +169,13 @@ Public Class KioskModeTests
             Assert.True(SolleRexJalan.Tunggu(Function() File.ReadAllLines(sr.Data("option.cfg"))(32) = "Kiosk Mode" & vbTab & "1"))
             TekanNama("X", "KIOSK MODE SETUP")
             Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("LISENSI KIOSK TIDAK DITEMUKAN") AndAlso AdaNama("FmKiosk")))
-            ' Top-level windows, top-most first: the cover lies over the kiosk.
-            Dim atas As List(Of String) = BacaLayar().Where(Function(w) w.Induk Is Nothing).Select(Function(w) w.Nama).ToList()
-            Assert.InRange(atas.IndexOf("FmTutupKiosk"), 0, atas.IndexOf("FmKiosk") - 1)
+            ' Top-level windows, top-most first: the cover lies over the kiosk, as wide as it and
+            ' over its middle.
+            Dim atas As List(Of Jendela) = BacaLayar().Where(Function(w) w.Induk Is Nothing).ToList()
+            Dim tutup As Jendela = atas.First(Function(w) w.Nama = "FmTutupKiosk"), kiosk As Jendela = atas.First(Function(w) w.Nama = "FmKiosk")
+            Assert.InRange(atas.IndexOf(tutup), 0, atas.IndexOf(kiosk) - 1)
+            Assert.Equal(kiosk.Kotak.Width, tutup.Kotak.Width)
+            Assert.True(tutup.Kotak.Contains(kiosk.Kotak.X + kiosk.Kotak.Width \ 2, kiosk.Kotak.Y + kiosk.Kotak.Height \ 2))
         End Using
     End Sub
 End Class
