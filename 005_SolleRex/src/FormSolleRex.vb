@@ -187,6 +187,7 @@ Partial Public Class _l0013l_
                     ' On failure the form closes without reaching Lanjutkan, so nothing else in
                     ' startup runs.
                     MsgBox("Gagal mengupdate program. " + ex.ToString)
+                    Modul.Tuhu2Ndarat = True
                     Close()
                     Exit Sub
                 End Try
