@@ -37,7 +37,7 @@ End Class
 ' A remote's requests for /daftar_lagu.htm and /nambah_pl.htm (of a path not in the table), again
 ' and again, each taken as "ok" (answered), "tolak" (no server yet) or "putus" (the server ended
 ' the connection without an answer).
-Public Class PermintaanAwal
+Friend Class PermintaanAwal
     Private ReadOnly Hasil As New List(Of String)
     Private Selesai As Boolean
     Private ReadOnly Utas As Thread
@@ -52,9 +52,9 @@ Public Class PermintaanAwal
                                       r.Timeout = 5000
                                       Try
                                           r.GetResponse().Close()
-                                          SyncLock Hasil : Hasil.Add("ok") : End SyncLock
+                                          Hasil.Add("ok")
                                       Catch e As WebException
-                                          SyncLock Hasil : Hasil.Add(If(e.Status = WebExceptionStatus.ConnectFailure, "tolak", "putus")) : End SyncLock
+                                          Hasil.Add(If(e.Status = WebExceptionStatus.ConnectFailure, "tolak", "putus"))
                                       End Try
                                   Next
                                   Thread.Sleep(20)
@@ -66,9 +66,7 @@ Public Class PermintaanAwal
     Function Berhenti() As String()
         Selesai = True
         Utas.Join()
-        SyncLock Hasil
-            Return Hasil.ToArray()
-        End SyncLock
+        Return Hasil.ToArray()
     End Function
 End Class
 
@@ -82,10 +80,6 @@ Public Class PemutarTests
         SR = jalan
     End Sub
 
-    Private Function ArgsLagu() As String()
-        Return SR.BarisLog().Where(Function(b) b.StartsWith("ARGS ") AndAlso b.Contains("/songs/")).ToArray()
-    End Function
-
     ' Three songs play (two players each); then the fourth stays in the playlist and the
     ' registration notice comes back, saying that only a few songs play without a licence.
     <Fact>
@@ -93,8 +87,8 @@ Public Class PemutarTests
         SR.PlayListBaru("bengawan", "kopi", "rayuan", "bengawan")
         Assert.True(SolleRexJalan.Tunggu(Function() BacaLayar().Any(Function(j) j.Nama IsNot Nothing AndAlso j.Nama.Contains("Versi tanpa lisensi")), 90))
         Assert.True(AdaNama("REGISTRASI"))
-        Thread.Sleep(5000)
-        Assert.Equal(6, ArgsLagu().Length)
+        Thread.Sleep(3000)
+        Assert.Equal(6, SR.BarisLog().Count(Function(b) b.StartsWith("ARGS ") AndAlso b.Contains("/songs/")))
         Assert.Equal({"Bengawan Solo"}, SR.JudulPlayList())
         TekanNama("OK", "REGISTRASI")
     End Sub

@@ -5,11 +5,11 @@ Imports Xunit
 ' The update site updates.example as the program reaches it through its http_proxy: python's file
 ' server on 127.0.0.1, which maps the proxy-style path http://updates.example/ver/x to the file
 ' http:/updates.example/ver/x of its folder.
-Public Class SitusUpdate
+Friend Class SitusUpdate
     Implements IDisposable
 
     Public Const Port As Integer = 14690
-    Public Const Alamat As String = "http://127.0.0.1:14690/"
+    Public Shared ReadOnly Alamat As String = "http://127.0.0.1:" & Port & "/"
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ktv_" & Guid.NewGuid.ToString("N"))
     Private ReadOnly Server As Process
 
@@ -59,6 +59,7 @@ Public Class UpdateTests
                 ' Only the two newer ones can be updated.
                 Dim tombol As List(Of Jendela) = Cari("UPDATE", "JaldaLia Updater")
                 Assert.Equal(2, tombol.Count)
+                ' The lower one is on the row of Ext 1.
                 Dim e1 As Rectangle = tombol.OrderBy(Function(j) j.Kotak.Y).Last().Kotak
                 TekanDi(e1.X + e1.Width \ 2, e1.Y + e1.Height \ 2)
                 SolleRexJalan.TungguSama({"Update tersedia...", "OK. Updated!", "Tidak ada update..."}, status)
