@@ -33,7 +33,7 @@ Friend Class SitusUpdate
     End Sub
 End Class
 
-' The program's own updates (E2, E4).
+' The version check and download of updates (E4), on the program of PemutarTests.
 <Collection("Pemutar")>
 Public Class UpdateTests
     Private ReadOnly SR As PemutarJalan
