@@ -47,13 +47,13 @@ Public Class LayarLaguTests
     Sub F6_PlayedListLaluSimpanDanMuatPlayList()
         Dim terakhir As String = Split(SR.Web("vip_history_playlist.htm"), "<td>")(0)
         Dim folder As String = Path.Combine(SR.Folder, "JaldaLia", "playlist")
-        SR.PlayListBaru("kopi")
+        SR.PlayListBaru("kopi", "rayuan")
         Try
             MenuPlayList(0)
             TekanNama("ADD TO PLAYLIST (BOTTOM)")
-            SolleRexJalan.TungguSama({"Kopi Dangdut", terakhir}, AddressOf SR.JudulPlayList)
+            SolleRexJalan.TungguSama({"Kopi Dangdut", "Rayuan Pulau Kelapa", terakhir}, AddressOf SR.JudulPlayList)
             TekanNama("INSERT TO PLAYLIST (TOP)")
-            SolleRexJalan.TungguSama({terakhir, "Kopi Dangdut", terakhir}, AddressOf SR.JudulPlayList)
+            SolleRexJalan.TungguSama({terakhir, "Kopi Dangdut", "Rayuan Pulau Kelapa", terakhir}, AddressOf SR.JudulPlayList)
             TekanNama("X", "PLAYED LIST")
             Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("PLAYED LIST")))
 
@@ -69,13 +69,17 @@ Public Class LayarLaguTests
             KetikTeks("malam")
             TekanNama("SAVE")
             TutupPesan()
-            Assert.Equal(3, File.ReadAllLines(Path.Combine(folder, "malam.pl")).Count(Function(b) b.Contains(vbTab & SR.Lagu("kopi") & vbTab) OrElse b.StartsWith(terakhir & vbTab)))
+            Assert.Equal(SR.JudulPlayList(), File.ReadAllLines(Path.Combine(folder, "malam.pl")).Skip(1).Select(Function(b) Split(b, vbTab)(0)).ToArray())
             SR.PlayListBaru()
             TekanDi(judul.X + 100, judul.Bottom + 60)
             TekanNama("LOAD")
-            SolleRexJalan.TungguSama({terakhir, "Kopi Dangdut", terakhir}, AddressOf SR.JudulPlayList)
+            SolleRexJalan.TungguSama({terakhir, "Kopi Dangdut", "Rayuan Pulau Kelapa", terakhir}, AddressOf SR.JudulPlayList)
             Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("SAVE / LOAD PLAYLIST")))
         Finally
+            ' A dialog left open by a failure would hold the song screen.
+            If AdaNama("OK", "SolleRex") Then TutupPesan()
+            Tutup("CLOSE", "SAVE / LOAD PLAYLIST")
+            Tutup("X", "PLAYED LIST")
             SR.PlayListBaru()
         End Try
     End Sub
@@ -116,7 +120,7 @@ Public Class LayarLaguTests
         Dim teks As String = File.ReadAllLines(SR.Data("option.cfg"))(4).Split(ControlChars.Tab)(1)
         SR.PlayListBaru()
         SR.Web("control.htm?next")
-        Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama(teks)))
+        Assert.True(SolleRexJalan.Tunggu(Function() Not BacaLayar().Any(Function(j) j.Nama IsNot Nothing AndAlso j.Nama.StartsWith("PLAY : "))))
         Try
             SR.PlayListBaru("kopi", "rayuan")
             Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("PLAY : KOPI DANGDUT - Fahmi Shahab")))
@@ -192,7 +196,7 @@ Public Class SolleRexDataLagu
     ' runs in the folder above JaldaLia, finds the layout's songs.
     Private Shared Function Tabel() As String
         Dim baru As String = Now.AddDays(-3).ToString("yyyy-MM-dd HH:mm:ss")
-        Dim baris As New List(Of String) From {"Judul" & vbTab & "Penyanyi" & vbTab & "Bahasa" & vbTab & "Kategori" & vbTab & "Path" & vbTab & "TglUpdate" & vbTab & "FavCount" & vbTab & "Sumber" & vbTab & "Channel" & vbTab & "Gain" & vbTab & "EQ" & vbTab & "AudioTrack" & vbTab & "PakaiAudioTrack" & vbTab & "Reserve1" & vbTab & "Reserve2" & vbTab & "Icon"}
+        Dim baris As New List(Of String) From {String.Join(vbTab, "Judul", "Penyanyi", "Bahasa", "Kategori", "Path", "TglUpdate", "FavCount", "Sumber", "Channel", "Gain", "EQ", "AudioTrack", "PakaiAudioTrack", "Reserve1", "Reserve2", "Icon")}
         For Each l As String() In {({"Kimchi Cinta", "Bintang Korea", "KOREA", "POP", "kopi", "2024-01-02 10:00:00", "0012"}),
                                    ({"Love Song", "Western Star", "ENGLISH", "POP", "rayuan", baru, "0005"}),
                                    ({"Dangdut Lama", "Ratu Koplo", "INDONESIA", "DANGDUT", "bengawan", "2024-01-01 10:00:00", "0000"})}
@@ -293,6 +297,16 @@ Friend Module LayarLagu
         Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("OK", "SolleRex")))
         TekanNama("OK", "SolleRex")
         Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("OK", "SolleRex")))
+    End Sub
+
+    ' Presses tombol of the window holding dalam while that is open (again if the first press only
+    ' brought it to the front).
+    Sub Tutup(tombol As String, dalam As String)
+        For i As Integer = 1 To 3
+            If Not AdaNama(dalam) Then Return
+            TekanNama(tombol, dalam)
+            SolleRexJalan.Tunggu(Function() Not AdaNama(dalam), 2)
+        Next
     End Sub
 
     ' A preview player (muted) of the program in sr's folder runs.
