@@ -201,13 +201,6 @@ Friend Module Kios
         If teks <> "" Then KetikTeks(teks)
     End Sub
 
-    ' A message box opens (its text is no window name); its OK closes it.
-    Sub TutupPesan()
-        Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("OK", "SolleRex")))
-        TekanNama("OK", "SolleRex")
-        Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("OK", "SolleRex")))
-    End Sub
-
     ' The largest unnamed window beside j (j included): a grid beside its buttons, a print preview
     ' beside its tool bar.
     Function Terbesar(j As Jendela) As Jendela

@@ -1,6 +1,7 @@
 Imports System.Text
 Imports System.Text.RegularExpressions
 Imports System.Threading
+Imports Xunit
 
 ' A window of the X display: under Mono every control is a window named by its text.
 Friend Class Jendela
@@ -186,6 +187,13 @@ Friend Module Dialog
             Thread.Sleep(200)
         Next
         Throw New InvalidOperationException("No window " & nama)
+    End Sub
+
+    ' A message box of the program opens (its text is no window name); its OK closes it.
+    Sub TutupPesan()
+        Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("OK", "SolleRex")))
+        TekanNama("OK", "SolleRex")
+        Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("OK", "SolleRex")))
     End Sub
 
     ' Keys as xdotool names them ("Return", "ctrl+a", "F2"), to the window under the pointer.

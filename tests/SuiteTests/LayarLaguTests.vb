@@ -292,13 +292,6 @@ Friend Module LayarLagu
         TekanDi(menu.Kotak.X + menu.Kotak.Width \ 2, menu.Kotak.Y + menu.Kotak.Height * (2 * i + 1) \ 6)
     End Sub
 
-    ' Closes a message box of the program.
-    Sub TutupPesan()
-        Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("OK", "SolleRex")))
-        TekanNama("OK", "SolleRex")
-        Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("OK", "SolleRex")))
-    End Sub
-
     ' Presses tombol of the window holding dalam while that is open (again if the first press only
     ' brought it to the front).
     Sub Tutup(tombol As String, dalam As String)
