@@ -4,8 +4,9 @@ Imports Xunit
 
 ' A program with a song table of its own: a repeated path (kopi), a row whose file is missing
 ' (hilang), two Mandarin songs by one artist, two rows for FormSeleksi, one tag. Paths are relative
-' to the run folder; files other than the three songs are placeholders. The songs last 1000 s, so
-' a song file is over 1 MiB and scrambling reorders its first MiB.
+' to the run folder, whose name is not known yet when the files are given; files other than the
+' three songs are placeholders. The songs last 1000 s, so a song file is over 1 MiB and scrambling
+' reorders its first MiB.
 Public Class DatabaseJalan
     Inherits SolleRexJalan
 
@@ -129,6 +130,7 @@ Public Class DatabaseTests
             ' Stopped, since the now-playing banner lies over the manager's buttons.
             SR.Web("control.htm?next")
             SolleRexJalan.Tunggu(Function() Not BacaLayar().Any(Function(j) j.Nama IsNot Nothing AndAlso j.Nama.StartsWith("PLAY :")))
+            File.Delete(salinan)
         End Try
         ' The play was counted in the table (column 6).
         Simpan()
@@ -306,8 +308,8 @@ Friend Module Basisdata
         TekanDi(640, 700)
         Tombol("ctrl+a")
         TekanNama("PROSES")
-        ' FormSeleksi shows CANCEL while it works, then closes.
-        SolleRexJalan.Tunggu(Function() AdaNama("CANCEL"), 2)
-        Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("CANCEL")))
+        ' FormSeleksi covers the manager while it works, then closes.
+        SolleRexJalan.Tunggu(Function() AdaNama("CANCEL"), 1)
+        Assert.True(SolleRexJalan.Tunggu(AddressOf DatabaseDiAtas))
     End Sub
 End Module
