@@ -9,18 +9,11 @@ Public Class AdminTests
     Sub H1_CloseMengakhiriSolleRexDenganPasswordBenar()
         Using sr As SolleRexJalan = SolleRexJalan.Baru(New Dictionary(Of Integer, String) From {{11, "1"}, {13, "OFF"}, {15, "OFF"}, {17, "1"}}, laguPertama:=False)
             BukaMenuAdmin()
-            ' The password box lies under its label, prefilled with the default.
-            Dim label As Rectangle = Cari("PASSWORD").First().Kotak
-            TekanDi(label.X + label.Width \ 2, label.Bottom + 10)
-            Tombol("ctrl+a")
-            KetikTeks("salah")
+            IsiPassword("salah")
             TekanNama("CLOSE SolleRex")
-            Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("OK")))
-            TekanNama("OK")
+            Oke("PASSWORD")
             Assert.False(sr.Program.HasExited)
-            TekanDi(label.X + label.Width \ 2, label.Bottom + 10)
-            Tombol("ctrl+a")
-            KetikTeks("jaldalia")
+            IsiPassword("jaldalia")
             TekanNama("CLOSE SolleRex")
             Assert.True(sr.Program.WaitForExit(20000))
         End Using
@@ -48,28 +41,6 @@ Public Class MenuAdminTests
 
     Sub New(jalan As MenuAdminJalan)
         SR = jalan
-    End Sub
-
-    ' A tap on the menu button, left of FAVORITE; with shift, Shift is held down in the search box
-    ' (between CLR and ARTIST), where My.Computer.Keyboard sees it, until the tap is handled.
-    Private Shared Sub TapMenu(Optional shift As Boolean = False)
-        Dim pohon As List(Of Jendela) = BacaLayar()
-        Dim cari As Jendela = PanelCari(pohon)
-        Dim clr As Jendela = pohon.First(Function(j) j.Nama = "CLR" AndAlso cari.Memuat(j))
-        Dim kotak As Jendela = pohon.First(Function(j) j.Induk Is cari AndAlso j.Nama Is Nothing AndAlso j.Kotak.X >= clr.Kotak.Right)
-        Dim fav As Jendela = pohon.First(Function(j) j.Nama = "FAVORITE")
-        If shift Then Keluaran("xdotool", "keydown --window " & kotak.Id & " shift")
-        Klik(pohon, New Jendela With {.Induk = fav.Induk, .Kotak = New Rectangle(5, fav.Kotak.Y, fav.Kotak.X - 10, fav.Kotak.Height)})
-        SolleRexJalan.Tunggu(Function() AdaNama("DATABASE"), 3)
-        If shift Then Keluaran("xdotool", "keyup --window " & kotak.Id & " shift")
-    End Sub
-
-    ' Password box under its label.
-    Private Shared Sub IsiPassword(teks As String)
-        Dim label As Rectangle = Cari("PASSWORD").First().Kotak
-        TekanDi(label.X + label.Width \ 2, label.Bottom + 10)
-        Tombol("ctrl+a")
-        KetikTeks(teks)
     End Sub
 
     ' With row 10 "1" a plain tap opens nothing, Shift+tap opens the menu. (With "0" a plain tap
@@ -124,3 +95,28 @@ Public Class MenuAdminTests
         End Try
     End Sub
 End Class
+
+' The admin menu's button on the song screen and its password box.
+Friend Module MenuAdmin
+    ' A tap on the menu button, left of FAVORITE; with shift, Shift is held down in the search box
+    ' (between CLR and ARTIST), where My.Computer.Keyboard sees it, until the tap is handled.
+    Sub TapMenu(Optional shift As Boolean = False)
+        Dim pohon As List(Of Jendela) = BacaLayar()
+        Dim cari As Jendela = PanelCari(pohon)
+        Dim clr As Jendela = pohon.First(Function(j) j.Nama = "CLR" AndAlso cari.Memuat(j))
+        Dim kotak As Jendela = pohon.First(Function(j) j.Induk Is cari AndAlso j.Nama Is Nothing AndAlso j.Kotak.X >= clr.Kotak.Right)
+        Dim fav As Jendela = pohon.First(Function(j) j.Nama = "FAVORITE")
+        If shift Then Keluaran("xdotool", "keydown --window " & kotak.Id & " shift")
+        Klik(pohon, New Jendela With {.Induk = fav.Induk, .Kotak = New Rectangle(5, fav.Kotak.Y, fav.Kotak.X - 10, fav.Kotak.Height)})
+        SolleRexJalan.Tunggu(Function() AdaNama("DATABASE"), 3)
+        If shift Then Keluaran("xdotool", "keyup --window " & kotak.Id & " shift")
+    End Sub
+
+    ' Password box under its label.
+    Sub IsiPassword(teks As String)
+        Dim label As Rectangle = Cari("PASSWORD").First().Kotak
+        TekanDi(label.X + label.Width \ 2, label.Bottom + 10)
+        Tombol("ctrl+a")
+        KetikTeks(teks)
+    End Sub
+End Module
