@@ -136,6 +136,7 @@ Public Class DatabaseTests
         Simpan()
     End Sub
 
+    ' The Mandarin rows only, each with the word counts of its title and singer.
     <Fact>
     Sub I5_JumlahKataMandarinDitulis()
         TekanNama("JUMLAH KATA MANDARIN")
