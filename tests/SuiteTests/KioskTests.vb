@@ -169,6 +169,8 @@ Public Class KioskModeTests
             Assert.True(SolleRexJalan.Tunggu(Function() File.ReadAllLines(sr.Data("option.cfg"))(32) = "Kiosk Mode" & vbTab & "1"))
             TekanNama("X", "KIOSK MODE SETUP")
             Assert.True(SolleRexJalan.Tunggu(Function() AdaNama("LISENSI KIOSK TIDAK DITEMUKAN") AndAlso AdaNama("FmKiosk")))
+            ' The kiosk's password hint is the product name while the admin password is the default.
+            Assert.True(AdaNama("(default: jaldalia)", "FmKiosk"))
             ' Top-level windows, top-most first: the cover lies over the kiosk, as wide as it and
             ' over its middle.
             Dim atas As List(Of Jendela) = BacaLayar().Where(Function(w) w.Induk Is Nothing).ToList()
