@@ -105,9 +105,8 @@ Friend Module MenuAdmin
         Dim cari As Jendela = PanelCari(pohon)
         Dim clr As Jendela = pohon.First(Function(j) j.Nama = "CLR" AndAlso cari.Memuat(j))
         Dim kotak As Jendela = pohon.First(Function(j) j.Induk Is cari AndAlso j.Nama Is Nothing AndAlso j.Kotak.X >= clr.Kotak.Right)
-        Dim fav As Jendela = pohon.First(Function(j) j.Nama = "FAVORITE")
         If shift Then Keluaran("xdotool", "keydown --window " & kotak.Id & " shift")
-        Klik(pohon, New Jendela With {.Induk = fav.Induk, .Kotak = New Rectangle(5, fav.Kotak.Y, fav.Kotak.X - 10, fav.Kotak.Height)})
+        KlikMenu()
         SolleRexJalan.Tunggu(Function() AdaNama("DATABASE"), 3)
         If shift Then Keluaran("xdotool", "keyup --window " & kotak.Id & " shift")
     End Sub

@@ -114,13 +114,18 @@ Friend Module Layar
         Klik(pohon, New Jendela With {.Induk = cari, .Kotak = Rectangle.FromLTRB(clr.Kotak.Right, clr.Kotak.Y, artist.Kotak.X, clr.Kotak.Bottom)})
     End Sub
 
-    ' The admin menu button, the top bar's first, left of FAVORITE (F9). A first tap after the
-    ' song list was hidden only brings it back, so it taps again until the menu is there.
+    ' A tap on the admin menu button, the top bar's first, left of FAVORITE (F9).
+    Sub KlikMenu()
+        Dim pohon As List(Of Jendela) = BacaLayar()
+        Dim fav As Jendela = pohon.First(Function(j) j.Nama = "FAVORITE")
+        Klik(pohon, New Jendela With {.Induk = fav.Induk, .Kotak = New Rectangle(5, fav.Kotak.Y, fav.Kotak.X - 10, fav.Kotak.Height)})
+    End Sub
+
+    ' A first tap after the song list was hidden only brings it back, so it taps again until the
+    ' menu is there.
     Sub BukaMenuAdmin()
         For i As Integer = 1 To 3
-            Dim pohon As List(Of Jendela) = BacaLayar()
-            Dim fav As Jendela = pohon.First(Function(j) j.Nama = "FAVORITE")
-            Klik(pohon, New Jendela With {.Induk = fav.Induk, .Kotak = New Rectangle(5, fav.Kotak.Y, fav.Kotak.X - 10, fav.Kotak.Height)})
+            KlikMenu()
             If SolleRexJalan.Tunggu(Function() AdaNama("DATABASE"), 3) Then Return
         Next
         Throw New InvalidOperationException("No admin menu")

@@ -170,7 +170,7 @@ Public Class LayarLaguTests
 
         Dim layar As String = Keluaran("xwininfo", "-root")
         Using wc As New WebClient With {.Proxy = Nothing},
-              gambar As New Bitmap(New MemoryStream(wc.DownloadData(AlamatWeb() & "stream_player.htm")))
+              gambar As New Bitmap(New MemoryStream(wc.DownloadData(SolleRexJalan.Alamat & "stream_player.htm")))
             Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, gambar.RawFormat.Guid)
             Assert.Equal(New Size(CInt(Regex.Match(layar, "Width: (\d+)").Groups(1).Value), CInt(Regex.Match(layar, "Height: (\d+)").Groups(1).Value)), gambar.Size)
         End Using
@@ -313,10 +313,5 @@ Friend Module LayarLagu
             End Try
         Next
         Return False
-    End Function
-
-    ' The web server's address, as SolleRexJalan finds it.
-    Function AlamatWeb() As String
-        Return "http://" & Dns.GetHostEntry(Environment.MachineName).AddressList.Select(Function(a) a.ToString).First(Function(a) Regex.IsMatch(a, "^\d+\.\d+\.\d+\.\d+$")) & ":14619/"
     End Function
 End Module

@@ -43,11 +43,10 @@ Friend Class PermintaanAwal
     Private ReadOnly Utas As Thread
 
     Sub New()
-        Dim ip As String = Dns.GetHostEntry(Environment.MachineName).AddressList.Select(Function(a) a.ToString).First(Function(a) Regex.IsMatch(a, "^\d+\.\d+\.\d+\.\d+$"))
         Utas = New Thread(Sub()
                               While Not Selesai
                                   For Each jalan As String In {"daftar_lagu.htm?kopi", "nambah_pl.htm?x=tidak_ada"}
-                                      Dim r As HttpWebRequest = CType(WebRequest.Create("http://" & ip & ":14619/" & jalan), HttpWebRequest)
+                                      Dim r As HttpWebRequest = CType(WebRequest.Create(SolleRexJalan.Alamat & jalan), HttpWebRequest)
                                       r.Proxy = Nothing
                                       r.Timeout = 5000
                                       Try

@@ -24,7 +24,8 @@ Public Class SolleRexJalan
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ktv_" & Guid.NewGuid.ToString("N"))
     Public ReadOnly LogPemutar As String = Path.Combine(Folder, "dorreza.log")
     Public ReadOnly LogShutdown As String = Path.Combine(Folder, "shutdown.log")
-    Private ReadOnly Alamat As String
+    ' The web server: the program listens on the host's first address of 4 dotted numbers (StartWebServer).
+    Public Shared ReadOnly Alamat As String = "http://" & Dns.GetHostEntry(Environment.MachineName).AddressList.Select(Function(a) a.ToString).First(Function(a) Regex.IsMatch(a, "^\d+\.\d+\.\d+\.\d+$")) & ":14619/"
     Public ReadOnly Program As Process
 
     ' The settings of the main collection: the idle breaks off (rows 13 and 15).
@@ -56,9 +57,6 @@ Public Class SolleRexJalan
                 File.WriteAllText(Path.Combine(j, b.Key), b.Value)
             Next
 
-            ' The program listens on the host's first address of 4 dotted numbers (StartWebServer).
-            Dim ip As String = Dns.GetHostEntry(Environment.MachineName).AddressList.Select(Function(a) a.ToString).First(Function(a) Regex.IsMatch(a, "^\d+\.\d+\.\d+\.\d+$"))
-            Alamat = "http://" & ip & ":14619/"
             Dim env As New Dictionary(Of String, String) From {
                 {"PATH", Path.Combine(Akar, "stubs") & ":" & Environment.GetEnvironmentVariable("PATH")},
                 {"DORREZA_VO", "null"}, {"DORREZA_LOG", LogPemutar}, {"SHUTDOWN_LOG", LogShutdown}}
