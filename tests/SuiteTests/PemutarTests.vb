@@ -10,8 +10,8 @@ Public Class KoleksiPemutar
 End Class
 
 ' A SolleRex with songs of 3 seconds, nothing queued, the first idle break on after a few seconds
-' (rows 13 and 14) with its video tools\resources\iklan1.mp4, and the update site reached through
-' http_proxy (SitusUpdate). A remote asks for the song list and queues a song from before the start
+' (rows 13 and 14) with its video tools\resources\iklan1.mp4, and the sites reached through
+' http_proxy (SitusLewatProxy). A remote asks for the song list and queues a song from before the start
 ' until the song screen is up.
 Public Class PemutarJalan
     Inherits SolleRexJalan
@@ -27,7 +27,7 @@ Public Class PemutarJalan
 
     Sub New()
         MyBase.New(New Dictionary(Of Integer, String) From {{13, "ON"}, {14, CStr(DetikIdle)}, {15, "OFF"}}, detikLagu:=3, laguPertama:=False,
-                   lingkungan:=New Dictionary(Of String, String) From {{"http_proxy", SitusUpdate.Alamat}})
+                   lingkungan:=New Dictionary(Of String, String) From {{"http_proxy", SitusLewatProxy.Alamat}})
         HasilAwal = Awal.Berhenti()
         Dim resources As String = Path.Combine(Folder, "JaldaLia", "tools", "resources")
         File.Copy(Path.Combine(resources, "intro.mp4"), Path.Combine(resources, "iklan1.mp4"))
@@ -69,8 +69,8 @@ Friend Class PermintaanAwal
     End Function
 End Class
 
-' The player's count of songs without a licence (E5), the idle break (G8) and the web server's
-' requests during the start.
+' The player's count of songs without a licence (E5), the idle break (G8), the web server's
+' requests during the start and the remotes' YouTube search (O8).
 <Collection("Pemutar")>
 Public Class PemutarTests
     Private ReadOnly SR As PemutarJalan
@@ -117,6 +117,21 @@ Public Class PemutarTests
         Assert.Contains("putus", SR.HasilAwal)
         Assert.False(SR.Program.HasExited)
         Assert.Equal("ok", SR.Web("nambah_pl.htm?x=tidak_ada"))
+    End Sub
+
+    ' /cariyt.htm?<keyword> asks the search API for the keyword and answers with its reply.
+    <Fact>
+    Sub O8_CariYTMenjawabDenganBalasanApi()
+        Dim balasan As String = "abcDEF12345<td>Kopi Dangdut<td>245<tr>"
+        Using situs As New SitusLewatProxy("api.example", New Dictionary(Of String, String) From {{"cari_yt.php", balasan}})
+            Assert.Equal(balasan, SR.Web("cariyt.htm?kopi"))
+            ' Python writes the request line once it answers.
+            Assert.True(SolleRexJalan.Tunggu(Function()
+                                                 SyncLock situs.Permintaan
+                                                     Return situs.Permintaan.Any(Function(p) Regex.IsMatch(p, """GET http://api\.example/cari_yt\.php\?.*&key=kopi HTTP/"))
+                                                 End SyncLock
+                                             End Function, 5))
+        End Using
     End Sub
 End Class
 

@@ -2,23 +2,31 @@ Imports System.IO
 Imports System.Net.Sockets
 Imports Xunit
 
-' The update site updates.example as the program reaches it through its http_proxy: python's file
-' server on 127.0.0.1, which maps the proxy-style path http://updates.example/ver/x to the file
-' http:/updates.example/ver/x of its folder.
-Friend Class SitusUpdate
+' A site as the program reaches it through its http_proxy (updates.example for E4, api.example for
+' O8): python's file server on 127.0.0.1, which maps the proxy-style path http://updates.example/ver/x
+' to the file http:/updates.example/ver/x of its folder and logs each request line (Permintaan).
+Friend Class SitusLewatProxy
     Implements IDisposable
 
     Public Const Port As Integer = 14690
     Public Shared ReadOnly Alamat As String = "http://127.0.0.1:" & Port & "/"
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ktv_" & Guid.NewGuid.ToString("N"))
     Private ReadOnly Server As Process
+    Public ReadOnly Permintaan As New List(Of String)
 
-    Sub New(berkas As Dictionary(Of String, String))
-        Dim ver As String = Directory.CreateDirectory(Path.Combine(Folder, "http:", "updates.example", "ver")).FullName
+    ' situs: the host and folder of the files, such as "updates.example/ver".
+    Sub New(situs As String, berkas As Dictionary(Of String, String))
+        Dim folderSitus As String = Directory.CreateDirectory(Path.Combine(Folder, "http:", situs)).FullName
         For Each b As KeyValuePair(Of String, String) In berkas
-            File.WriteAllText(Path.Combine(ver, b.Key), b.Value)
+            File.WriteAllText(Path.Combine(folderSitus, b.Key), b.Value)
         Next
         Server = Process.Start(New ProcessStartInfo("python3", "-m http.server " & Port & " --bind 127.0.0.1 --directory " & Folder) With {.UseShellExecute = False, .RedirectStandardError = True})
+        AddHandler Server.ErrorDataReceived, Sub(s, e)
+                                                 SyncLock Permintaan
+                                                     If e.Data IsNot Nothing Then Permintaan.Add(e.Data)
+                                                 End SyncLock
+                                             End Sub
+        Server.BeginErrorReadLine()
         SolleRexJalan.Tunggu(Function()
                                  Using c As New TcpClient("127.0.0.1", Port)
                                      Return True
@@ -48,7 +56,7 @@ Public Class UpdateTests
     <Fact>
     Sub E4_CekVersiLaluUpdateEkstensi()
         Dim dl As String = Path.Combine(SR.Folder, "JaldaLia", "tools", "cariyt", "_dl.exe")
-        Using situs As New SitusUpdate(New Dictionary(Of String, String) From {
+        Using situs As New SitusLewatProxy("updates.example/ver", New Dictionary(Of String, String) From {
                 {"ver_u.htm", "00020000"}, {"ver_e1.htm", "00010100"}, {"ver_e2.htm", "00010000"}, {"_dl.exe", "_dl baru"}})
             BukaMenuAdmin()
             Try
