@@ -112,11 +112,7 @@ Public Class KlasikTests
         Assert.False(SolleRexJalan.Tunggu(Function() AdaNama("FmOke86Lv1"), 2))
         Tombol("1")
         TombolLalu("2", "ARTIST → INDONESIA → Gesang/Gesang Martohartono", "FmOke86Lv1")
-        SolleRexJalan.TungguSama({"Lagu 3", "Lagu 6"}, Function()
-                                                           Dim pohon As List(Of Jendela) = BacaLayar()
-                                                           Dim lv1 As Jendela = pohon.First(Function(j) j.Nama = "FmOke86Lv1").Puncak
-                                                           Return pohon.Where(Function(j) j.Puncak Is lv1 AndAlso j.Nama IsNot Nothing AndAlso j.Nama.StartsWith("Lagu ")).OrderBy(Function(j) j.Kotak.Y).Select(Function(j) j.Nama).ToArray()
-                                                       End Function)
+        SolleRexJalan.TungguSama({"Lagu 3", "Lagu 6"}, Function() Isi(Function(pohon) pohon.First(Function(j) j.Nama = "FmOke86Lv1")).Where(Function(n) n.StartsWith("Lagu ")).ToArray())
         TutupLv1()
         Tombol("BackSpace")
         Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("FmOkeNamaArtis") AndAlso AdaNama("ARTIST", "FmOkeNegara")))
