@@ -186,18 +186,18 @@ Public Class Form1
                 ' When only new songs are wanted, a row whose icon path in column 15 is longer
                 ' than 10 characters counts as already done and is skipped entirely, without a
                 ' file check or a count.
-                If DtLagu(i)(15).ToString.Length > 10 Then
+                If DtLagu.Rows(i)(15).ToString.Length > 10 Then
                     okefilenya = False
                 End If
             End If
             If okefilenya Then
-                Dim fileaudio As String = DtLagu(i)(4).ToString
+                Dim fileaudio As String = DtLagu.Rows(i)(4).ToString
                 If File.Exists(fileaudio) Then
-                    If Not File.Exists(DtLagu(i)(15).ToString) Then
+                    If Not File.Exists(DtLagu.Rows(i)(15).ToString) Then
                         ' Array Contains compares exactly, so the extension must match in case;
                         ' any other extension, including an upper-case one, goes to ffmpeg.
                         If arrext.Contains(Path.GetExtension(fileaudio)) Then
-                            DtLagu(i)(15) = PathIconCapture & "\audio_file.png"
+                            DtLagu.Rows(i)(15) = PathIconCapture & "\audio_file.png"
                         Else
                             ' The icon is named after the media file name alone, so two songs with
                             ' the same name in different folders share one .jpg, and -y lets the
@@ -215,7 +215,7 @@ Public Class Form1
                                 prosesku.StartInfo.Arguments = "-loglevel quiet -ss 5 -i " & Chr(34) & fileaudio & Chr(34) & " -t 1 -f image2 " & Chr(34) & iconnih & Chr(34) & " -y"
                                 prosesku.Start()
                                 prosesku.WaitForExit()
-                                DtLagu(i)(15) = iconnih
+                                DtLagu.Rows(i)(15) = iconnih
                             End Using
                         End If
                     End If
@@ -285,12 +285,17 @@ Public Class Form1
 
     Private Sub BGWProses_ProgressChanged(sender As Object, e As ComponentModel.ProgressChangedEventArgs) Handles BGWProses.ProgressChanged
         If e.ProgressPercentage < DtLagu.Rows.Count Then
-            Dim namalagu As String = Path.GetFileName(DtLagu(e.ProgressPercentage)(4).ToString)
+            Dim namalagu As String = Path.GetFileName(DtLagu.Rows(e.ProgressPercentage)(4).ToString)
             LblProgress.Text = "(" & CStr(e.ProgressPercentage + 1).ToString & "/" & DtLagu.Rows.Count & ") :-> " & namalagu
         End If
     End Sub
 
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        If BGWProses.IsBusy Then
+            DiStop = True
+            e.Cancel = True
+            Exit Sub
+        End If
         ' DtLagu stays Nothing only when the song table file was missing at load.
         If DtLagu IsNot Nothing Then T2F(PathTabel, vbTab, DtLagu)
     End Sub
