@@ -75,6 +75,7 @@ Public Class Form1
                 For Each nama As Process In aProcName
                     Try
                         nama.Kill()
+                        nama.WaitForExit()
                     Catch
 
                     End Try
