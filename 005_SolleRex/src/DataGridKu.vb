@@ -49,10 +49,10 @@ Public Class DataGridKu
         Dim NewFont As Drawing.Font
         '----------Adjust fontsize LabelAtas
         NewFont = New Drawing.Font(Font.FontFamily, LabelAtas.Height * 70 / 100, Font.Style, GraphicsUnit.Pixel)
-        LabelAtas.Font = NewFont
+        GantiFont(LabelAtas, NewFont)
         '----------Adjust fontsize LabelBawah
         NewFont = New Drawing.Font(Font.FontFamily, LabelBawah.Height * 70 / 100, Font.Style, GraphicsUnit.Pixel)
-        LabelBawah.Font = NewFont
+        GantiFont(LabelBawah, NewFont)
         '---------Panggil Pembuat Font custom
         SetFont()
     End Sub
@@ -64,13 +64,13 @@ Public Class DataGridKu
             ' A failed Font creation is swallowed, so the label keeps its previous font.
             Try
                 NewFont = New Drawing.Font(Fontku, LabelAtas.Height * 40 / 100, Font.Style, GraphicsUnit.Pixel)
-                LabelAtas.Font = NewFont
+                GantiFont(LabelAtas, NewFont)
             Catch
             End Try
             If VIPOke86 And Oke86BigOnMonitor1 Then
                 Try
                     NewFont = New Drawing.Font(Fontku, LabelAtas.Height * 65 / 100, Drawing.FontStyle.Bold, GraphicsUnit.Pixel)
-                    LabelAtas.Font = NewFont
+                    GantiFont(LabelAtas, NewFont)
                 Catch
                 End Try
             End If
@@ -78,13 +78,13 @@ Public Class DataGridKu
             Dim NewFont As Drawing.Font
             Try
                 NewFont = New Drawing.Font(Fontku, LabelAtas.Height * 80 / 100, Font.Style, GraphicsUnit.Pixel)
-                LabelAtas.Font = NewFont
+                GantiFont(LabelAtas, NewFont)
             Catch
             End Try
             If VIPOke86 And Oke86BigOnMonitor1 Then
                 Try
                     NewFont = New Drawing.Font(Fontku, LabelAtas.Height * 85 / 100, Drawing.FontStyle.Bold, GraphicsUnit.Pixel)
-                    LabelAtas.Font = NewFont
+                    GantiFont(LabelAtas, NewFont)
                 Catch
                 End Try
             End If
@@ -94,13 +94,13 @@ Public Class DataGridKu
             Dim NewFont As Drawing.Font
             Try
                 NewFont = New Drawing.Font(Fontku, LabelBawah.Height * 40 / 100, Drawing.FontStyle.Italic, GraphicsUnit.Pixel)
-                LabelBawah.Font = NewFont
+                GantiFont(LabelBawah, NewFont)
             Catch
             End Try
             If VIPOke86 And Oke86BigOnMonitor1 Then
                 Try
-                    NewFont = New Drawing.Font(Fontku, LabelAtas.Height * 65 / 100, Drawing.FontStyle.Bold, GraphicsUnit.Pixel)
-                    LabelBawah.Font = NewFont
+                    NewFont = New Drawing.Font(Fontku, LabelBawah.Height * 65 / 100, Drawing.FontStyle.Bold, GraphicsUnit.Pixel)
+                    GantiFont(LabelBawah, NewFont)
                 Catch
                 End Try
             End If
@@ -108,13 +108,13 @@ Public Class DataGridKu
             Dim NewFont As Drawing.Font
             Try
                 NewFont = New Drawing.Font(Fontku, LabelBawah.Height * 80 / 100, Drawing.FontStyle.Italic, GraphicsUnit.Pixel)
-                LabelBawah.Font = NewFont
+                GantiFont(LabelBawah, NewFont)
             Catch
             End Try
             If VIPOke86 And Oke86BigOnMonitor1 Then
                 Try
-                    NewFont = New Drawing.Font(Fontku, LabelAtas.Height * 85 / 100, Drawing.FontStyle.Bold, GraphicsUnit.Pixel)
-                    LabelBawah.Font = NewFont
+                    NewFont = New Drawing.Font(Fontku, LabelBawah.Height * 85 / 100, Drawing.FontStyle.Bold, GraphicsUnit.Pixel)
+                    GantiFont(LabelBawah, NewFont)
                 Catch
                 End Try
             End If
@@ -131,6 +131,14 @@ Public Class DataGridKu
     ''' </summary>
     Private Sub DataGridKu_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         SetLayout()
+    End Sub
+
+    Private Sub GantiFont(Target As Control, NewFont As Drawing.Font)
+        Dim FontLama As Drawing.Font = Target.Font
+        Target.Font = NewFont
+        If FontLama IsNot Nothing AndAlso FontLama IsNot NewFont AndAlso FontLama IsNot Font Then
+            FontLama.Dispose()
+        End If
     End Sub
 
 End Class
