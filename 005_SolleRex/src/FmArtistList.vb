@@ -49,8 +49,8 @@ Public Class FmArtistList
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnSync.Click
         If Not BGWSynnc.IsBusy Then
-            ' The grid and panel stay disabled while the worker adds rows to DtArtistBaru, the
-            ' table the grid is bound to, so the user cannot edit it meanwhile.
+            ' The grid and panel stay disabled while the worker adds rows to a copy of
+            ' DtArtistBaru, so the user cannot edit the list meanwhile.
             DGVArtist.Enabled = False
             PanelControl.Enabled = False
             lagiproses = True
@@ -69,6 +69,7 @@ Public Class FmArtistList
             ' Clearing happens before the worker starts, so the list is rebuilt only from the song
             ' rows the filter selects.
             If CBHapusDtSebelumnya.Checked Then DtArtistBaru.Rows.Clear()
+            DtArtistBaru = DtArtistBaru.Copy
             BGWSynnc.RunWorkerAsync()
         End If
     End Sub
@@ -132,6 +133,12 @@ Public Class FmArtistList
         PanelControl.Enabled = True
         BtnSave.Enabled = True
         BtnSync.Enabled = True
+        ' The worker filled a copy; its rows go back into the table the grid is bound to, so the
+        ' grid keeps its columns.
+        Dim terikat As DataTable = DGVArtist.DataSource
+        terikat.Clear()
+        terikat.Merge(DtArtistBaru)
+        DtArtistBaru = terikat
         DGVArtist.DataSource = DtArtistBaru
         DGVArtist.Refresh()
         ' The list is written to the same path the load step reads, even after a stop.
@@ -139,6 +146,7 @@ Public Class FmArtistList
         LblLastSave.Text = "Terakhir disimpan : " + Now.ToString("yyyy-MM-dd HH:mm:ss")
         lagiproses = False
         BtnClose.Text = "CLOSE"
+        BtnClose.Enabled = True
         LblSync.Text = "Menyesuaikan nama artis dengan bahasa di data saya : " + CStr(DtArtistBaru.Rows.Count)
     End Sub
 
@@ -154,6 +162,7 @@ Public Class FmArtistList
         Else
             diCancel = True
             BtnClose.Text = "CLOSE"
+            BtnClose.Enabled = False
         End If
     End Sub
 
@@ -204,7 +213,7 @@ Public Class FmArtistList
             End Try
             BGWTambahDariDB.ReportProgress(a)
         Next
-        T2F(Application.StartupPath & "\JaldaLia\data\daftar_artist.dt", vbTab, DtArtistBaru)
+        T2F(Application.StartupPath & "\JaldaLia\data\daftar_artist.dt", vbTab, dtDtTambah)
     End Sub
 
     Private Sub BGWTambahDariDB_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWTambahDariDB.RunWorkerCompleted
@@ -266,7 +275,7 @@ Public Class FmArtistList
             Exit Sub
         End If
         Dim r As DataRow = DtArtistBaru.NewRow
-        r.Item(0) = TBInisialBaru.Text
+        r.Item(0) = s
         r.Item(1) = TBNamaBaru.Text
         r.Item(2) = CMBBahasa.SelectedItem.ToString
         r.Item(3) = CMBJK.SelectedItem.ToString
