@@ -25,7 +25,7 @@ Public Class FmBumper
         ' -wid passes this form's handle so the player draws inside it; -slave makes it read the
         ' commands written in TmrBumper_Tick.
         VidBumper.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -msglevel identify=6" &
-                                        " -quiet -fs -aspect " & Me.Width / Me.Height &
+                                        " -quiet -fs -aspect " & (Me.Width / Me.Height).ToString(Globalization.CultureInfo.InvariantCulture) &
                                           " -ao dsound,win32, -volume 100 -vo direct3d" &
                                           " """ & PathVidBumper & """ -af scaletempo=scale=1:speed=tempo -speed 1"
 
@@ -56,6 +56,14 @@ Public Class FmBumper
     End Sub
 
     Private Sub FmBumper_Click(sender As Object, e As EventArgs) Handles MyBase.Click
+        Try
+            If Not VidBumper.HasExited Then
+                VidBumper.Kill()
+            End If
+        Catch
+
+        End Try
+        VidBumper.Dispose()
         Me.Close()
     End Sub
 
@@ -89,8 +97,14 @@ Public Class FmBumper
 
     Private Sub VidBumper_Exited(sender As Object, e As EventArgs) Handles VidBumper.Exited
         ' Exited is raised off the UI thread, so closing is marshalled back to it.
-        Me.Invoke(Sub()
-                      Me.Close()
-                  End Sub)
+        Try
+            If Not Me.IsDisposed AndAlso Me.IsHandleCreated Then
+                Me.Invoke(Sub()
+                              Me.Close()
+                          End Sub)
+            End If
+        Catch
+
+        End Try
     End Sub
 End Class
