@@ -249,13 +249,14 @@ Partial Public Class FmKiosk
                 dRb(6) = "RUNNING"
                 dRb(7) = "0"
                 dRb(8) = dR(0)(1).ToString
+                dRb(9) = "Voucher Client"
                 ModeBayar = dR(0)(1).ToString
                 DtHistoryKiosk.Rows.Add(dRb)
                 T2F(PathDtHistoryKiosk, vbTab, DtHistoryKiosk)
 
 
                 FmTimerKiosk.StartTime = startTime
-                FmTimerKiosk.TotalWaktu = vvRes
+                FmTimerKiosk.TotalWaktu = nupWaktu.Value
                 FmTimerKiosk.ModeKiosk = "SONG PACKAGE"
                 FmTimerKiosk.PakaiVoucher = True
                 FmTimerKiosk.KodeVoucher = dR(0)(1).ToString
@@ -427,6 +428,14 @@ Partial Public Class FmKiosk
             End Try
             e.Graphics.DrawString(": " & hargaTotal, fontAngkaBold, Brushes.Black, x05, pHeight)
             pHeight += sF.Height
+
+            fontJudul.Dispose()
+            fontJudulKedua.Dispose()
+            fontItem.Dispose()
+            fontAngka.Dispose()
+            fontAngkaBold.Dispose()
+            fontAngkaItalic.Dispose()
+            fontfooter.Dispose()
 
         End If
 
