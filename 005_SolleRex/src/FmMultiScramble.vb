@@ -107,6 +107,7 @@ Public Class FmMultiScramble
     End Sub
     Private Sub BGWScramble_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWScramble.RunWorkerCompleted
         ' This closes the form after both a full run and a cancel.
+        If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message)
         Me.Close()
     End Sub
 
@@ -123,21 +124,22 @@ Public Class FmMultiScramble
             End If
         Else
             ' CtrProses is read here while the worker changes it, so the row shown can lag by one.
-            If CtrProses < dtScramble.Rows.Count Then
-                If LblScramble.Text = "Scramble : " & dtScramble(CtrProses)(1).ToString Then
-                    LblScramble.Text = "Scramble : " & dtScramble(CtrProses)(1).ToString & "."
-                ElseIf LblScramble.Text = "Scramble : " & dtScramble(CtrProses)(1).ToString & "." Then
-                    LblScramble.Text = "Scramble : " & dtScramble(CtrProses)(1).ToString & ".."
-                ElseIf LblScramble.Text = "Scramble : " & dtScramble(CtrProses)(1).ToString & ".." Then
-                    LblScramble.Text = "Scramble : " & dtScramble(CtrProses)(1).ToString & "..."
+            Dim idx As Integer = CtrProses
+            If idx < dtScramble.Rows.Count Then
+                If LblScramble.Text = "Scramble : " & dtScramble(idx)(1).ToString Then
+                    LblScramble.Text = "Scramble : " & dtScramble(idx)(1).ToString & "."
+                ElseIf LblScramble.Text = "Scramble : " & dtScramble(idx)(1).ToString & "." Then
+                    LblScramble.Text = "Scramble : " & dtScramble(idx)(1).ToString & ".."
+                ElseIf LblScramble.Text = "Scramble : " & dtScramble(idx)(1).ToString & ".." Then
+                    LblScramble.Text = "Scramble : " & dtScramble(idx)(1).ToString & "..."
                 Else
-                    LblScramble.Text = "Scramble : " & dtScramble(CtrProses)(1).ToString
+                    LblScramble.Text = "Scramble : " & dtScramble(idx)(1).ToString
                 End If
-                dtScramble(CtrProses)(3) = dtDummy(CtrProses)(3).ToString
-                If DGVData.Rows(CtrProses).Selected = True Then
-                    DGVData.Rows(CtrProses).Selected = False
+                dtScramble(idx)(3) = dtDummy(idx)(3).ToString
+                If DGVData.Rows(idx).Selected = True Then
+                    DGVData.Rows(idx).Selected = False
                 Else
-                    DGVData.Rows(CtrProses).Selected = True
+                    DGVData.Rows(idx).Selected = True
                 End If
             End If
         End If
@@ -221,9 +223,10 @@ Public Class FmMultiScramble
                             Dim Bacalagi As Integer = fs.Read(bufmus, 0, satue)
                             While Bacalagi > 0
                                 Try
-                                    Dim fsdone As New FileStream(_pathna, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
-                                    fsdone.Write(bufmus, 0, Bacalagi)
-                                    fsdone.Close()
+                                    Using fsdone As New FileStream(_pathna, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
+                                        fsdone.Write(bufmus, 0, Bacalagi)
+                                        fsdone.Close()
+                                    End Using
                                     Bacalagi = fs.Read(bufmus, 0, satue)
                                 Catch ex As Exception
                                     HasilScramble = ex.ToString
@@ -233,7 +236,7 @@ Public Class FmMultiScramble
                         End Using
                         Try
                             ' A failed delete does not change the status.
-                            File.Delete(TempPathScr)
+                            If HasilScramble.Equals("OK") Then File.Delete(TempPathScr)
                         Catch
                         End Try
                     End If
@@ -257,9 +260,10 @@ Public Class FmMultiScramble
     ''' </summary>
     Public Function ProsesScramble(ByVal buffer As Byte(), ByVal gedangna As Integer) As String
         Try
-            Dim fsdone As New FileStream(TempPathScr, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
-            fsdone.Write(buffer, 0, gedangna)
-            fsdone.Close()
+            Using fsdone As New FileStream(TempPathScr, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
+                fsdone.Write(buffer, 0, gedangna)
+                fsdone.Close()
+            End Using
             Return "OK"
         Catch ex As Exception
             Return ex.ToString
