@@ -352,6 +352,8 @@ Public Class FmOke86Lv1
                                 dr = TabelJaldaLia.Select("Penyanyi LIKE '" & ssekarang & "%' AND Bahasa LIKE 'Indonesia'", "Penyanyi ASC")
                             ElseIf FmOkeIndeks.Negara.Equals("Inggris") Then
                                 dr = TabelJaldaLia.Select("Penyanyi LIKE '" & ssekarang & "%' AND (Bahasa LIKE 'Inggris' OR Bahasa LIKE 'English' OR Bahasa LIKE 'Barat' OR Bahasa LIKE 'Western')", "Penyanyi ASC")
+                            ElseIf FmOkeIndeks.Negara.Equals("Mandarin") Then
+                                dr = TabelJaldaLia.Select("Penyanyi LIKE '" & ssekarang & "%' AND (Bahasa LIKE 'Mandarin' OR Bahasa LIKE 'Cina' OR Bahasa LIKE 'Chinese' OR Bahasa LIKE 'Kanton')", "Penyanyi ASC")
                             Else
                                 ' "Other languages" means every Bahasa outside the Indonesian and
                                 ' English groups and 'Mandarin'.
@@ -365,6 +367,8 @@ Public Class FmOke86Lv1
                                 dr = TabelJaldaLia.Select("Judul LIKE '" & ssekarang & "%' AND Bahasa LIKE 'Indonesia'", "Judul ASC")
                             ElseIf FmOkeIndeks.Negara.Equals("Inggris") Then
                                 dr = TabelJaldaLia.Select("Judul LIKE '" & ssekarang & "%' AND (Bahasa LIKE 'Inggris' OR Bahasa LIKE 'English' OR Bahasa LIKE 'Barat' OR Bahasa LIKE 'Western')", "Judul ASC")
+                            ElseIf FmOkeIndeks.Negara.Equals("Mandarin") Then
+                                dr = TabelJaldaLia.Select("Judul LIKE '" & ssekarang & "%' AND (Bahasa LIKE 'Mandarin' OR Bahasa LIKE 'Cina' OR Bahasa LIKE 'Chinese' OR Bahasa LIKE 'Kanton')", "Judul ASC")
                             Else
                                 dr = TabelJaldaLia.Select("Judul LIKE '" & ssekarang & "%' AND Bahasa NOT LIKE 'Inggris' AND Bahasa NOT LIKE 'English' AND Bahasa NOT LIKE 'Barat' AND Bahasa NOT LIKE 'Western' AND Bahasa NOT LIKE 'Indonesia' AND Bahasa NOT LIKE 'Mandarin'", "Judul ASC")
                             End If
@@ -386,6 +390,8 @@ Public Class FmOke86Lv1
                                 dr = TabelJaldaLia.Select(text & "AND Bahasa LIKE 'Indonesia'", "Penyanyi ASC")
                             ElseIf FmOkeIndeks.Negara.Equals("Inggris") Then
                                 dr = TabelJaldaLia.Select(text & "AND (Bahasa LIKE 'Inggris' OR Bahasa LIKE 'English' OR Bahasa LIKE 'Barat' OR Bahasa LIKE 'Western')", "Penyanyi ASC")
+                            ElseIf FmOkeIndeks.Negara.Equals("Mandarin") Then
+                                dr = TabelJaldaLia.Select(text & "AND (Bahasa LIKE 'Mandarin' OR Bahasa LIKE 'Cina' OR Bahasa LIKE 'Chinese' OR Bahasa LIKE 'Kanton')", "Penyanyi ASC")
                             Else
                                 dr = TabelJaldaLia.Select(text & "AND Bahasa NOT LIKE 'Inggris' AND Bahasa NOT LIKE 'English' AND Bahasa NOT LIKE 'Barat' AND Bahasa NOT LIKE 'Western' AND Bahasa NOT LIKE 'Indonesia' AND Bahasa NOT LIKE 'Mandarin'", "Penyanyi ASC")
                             End If
@@ -404,6 +410,8 @@ Public Class FmOke86Lv1
                                 dr = TabelJaldaLia.Select(text & "AND Bahasa LIKE 'Indonesia'", "Judul ASC")
                             ElseIf FmOkeIndeks.Negara.Equals("Inggris") Then
                                 dr = TabelJaldaLia.Select(text & "AND (Bahasa LIKE 'Inggris' OR Bahasa LIKE 'English' OR Bahasa LIKE 'Barat' OR Bahasa LIKE 'Western')", "Judul ASC")
+                            ElseIf FmOkeIndeks.Negara.Equals("Mandarin") Then
+                                dr = TabelJaldaLia.Select(text & "AND (Bahasa LIKE 'Mandarin' OR Bahasa LIKE 'Cina' OR Bahasa LIKE 'Chinese' OR Bahasa LIKE 'Kanton')", "Judul ASC")
                             Else
                                 dr = TabelJaldaLia.Select(text & "AND Bahasa NOT LIKE 'Inggris' AND Bahasa NOT LIKE 'English' AND Bahasa NOT LIKE 'Barat' AND Bahasa NOT LIKE 'Western' AND Bahasa NOT LIKE 'Indonesia' AND Bahasa NOT LIKE 'Mandarin'", "Judul ASC")
                             End If
