@@ -12,6 +12,7 @@ Public Class FmOkeIndeks
     Private Puluhan As Integer = -1
     Private Satuan As Integer = -1
     Friend IndeksAwalHuruf As Integer = -1
+    Private gbrLatar As Drawing.Image
 
     Private Sub FmOkeIndeks_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Opacity = 0
@@ -21,7 +22,12 @@ Public Class FmOkeIndeks
         Dim nmFile As String = Application.StartupPath & "\JaldaLia\tools\resources\oke86\bg_indeks.png"
         If IO.File.Exists(nmFile) Then
             Try
-                Me.BackgroundImage = Drawing.Image.FromFile(nmFile)
+                Using fs As New IO.FileStream(nmFile, IO.FileMode.Open, IO.FileAccess.Read)
+                    Using img As Drawing.Image = Drawing.Image.FromStream(fs)
+                        gbrLatar = New Drawing.Bitmap(img)
+                    End Using
+                End Using
+                Me.BackgroundImage = gbrLatar
             Catch
             End Try
         End If
@@ -158,5 +164,13 @@ Public Class FmOkeIndeks
             End If
         End If
 
+    End Sub
+
+    Private Sub FmOkeIndeks_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If gbrLatar IsNot Nothing Then
+            If Me.BackgroundImage Is gbrLatar Then Me.BackgroundImage = Nothing
+            gbrLatar.Dispose()
+            gbrLatar = Nothing
+        End If
     End Sub
 End Class
