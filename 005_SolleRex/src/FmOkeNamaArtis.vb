@@ -4,6 +4,7 @@ Public Class FmOkeNamaArtis
 	Private ListnamaArtis As List(Of Label)
 	Private frArtis() As DataRow
 	Private tTinggi As Integer
+	Private FontBesar As Font, FontKecil As Font
 	Private IndeksAwal As Integer = 0, JumlahHalaman As Integer = 0
 	Friend NamaArtis As String = "", TagArtis As String = ""
 	Private Puluhan As Integer = -1, Satuan As Integer = -1
@@ -110,7 +111,9 @@ Public Class FmOkeNamaArtis
 		Else
 			Dim f_lagu() As DataRow
 			f_lagu = dbaru.Select("Negara LIKE '%'", "ID ASC")
-			dtArtisFilter = f_lagu.CopyToDataTable
+			If f_lagu.Length > 0 Then
+				dtArtisFilter = f_lagu.CopyToDataTable
+			End If
 		End If
 
 		IndeksAwal = 0
@@ -122,7 +125,9 @@ Public Class FmOkeNamaArtis
 
 	Private Sub GenNamaArtis()
 		Dim f As Font
-		f = New Font(Fontku, (tTinggi * 80) / 100, FontStyle.Bold, GraphicsUnit.Pixel)
+		If FontBesar Is Nothing Then FontBesar = New Font(Fontku, (tTinggi * 80) / 100, FontStyle.Bold, GraphicsUnit.Pixel)
+		If FontKecil Is Nothing Then FontKecil = New Font(Fontku, (tTinggi * 60) / 100, FontStyle.Bold, GraphicsUnit.Pixel)
+		f = FontBesar
 		For i = 0 To ListnamaArtis.Count - 1
 			ListnamaArtis(i).Text = ""
 			ListnamaArtis(i).Tag = ""
@@ -135,12 +140,12 @@ Public Class FmOkeNamaArtis
 				' When ID equals NamaAsli one name is shown. Otherwise "ID/NamaAsli" uses a 60%
 				' font so the longer text fits.
 				If dtArtisFilter(i + (IndeksAwal * 20)).Item(0).ToString.Equals(dtArtisFilter(i + (IndeksAwal * 20)).Item(1).ToString) Then
-					f = New Font(Fontku, (tTinggi * 80) / 100, FontStyle.Bold, GraphicsUnit.Pixel)
+					f = FontBesar
 					ListnamaArtis(i).Text = dtArtisFilter(i + (IndeksAwal * 20)).Item(0).ToString
 					ListnamaArtis(i).Font = f
 				Else
 					ListnamaArtis(i).Text = dtArtisFilter(i + (IndeksAwal * 20)).Item(0).ToString & "/" & dtArtisFilter(i + (IndeksAwal * 20)).Item(1).ToString
-					f = New Font(Fontku, (tTinggi * 60) / 100, FontStyle.Bold, GraphicsUnit.Pixel)
+					f = FontKecil
 					ListnamaArtis(i).Font = f
 				End If
 			End If
