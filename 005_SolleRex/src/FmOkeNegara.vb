@@ -8,7 +8,9 @@ Public Class FmOkeNegara
         Dim PathBacground As String = Application.StartupPath & "\JaldaLia\tools\resources\oke86\bg_negara.png"
         If System.IO.File.Exists(PathBacground) Then
             Try
-                Me.BackgroundImage = System.Drawing.Bitmap.FromFile(PathBacground)
+                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(PathBacground)
+                    Me.BackgroundImage = New System.Drawing.Bitmap(img)
+                End Using
             Catch
             End Try
         End If
@@ -130,6 +132,12 @@ Public Class FmOkeNegara
     Private Sub FmOkeNegara_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Every way of closing resets the view to HOME.
         FmOke86ClassicMode.FmView = "HOME"
+    End Sub
+
+    Private Sub FmOkeNegara_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim img As System.Drawing.Image = Me.BackgroundImage
+        Me.BackgroundImage = Nothing
+        If img IsNot Nothing Then img.Dispose()
     End Sub
 
     Private Sub FmOkeNegara_MouseClick(sender As Object, e As MouseEventArgs) Handles Me.MouseClick
