@@ -27,7 +27,7 @@ Public Class FmOperatorKioskSetup
                 tbPassword.Select()
             Else
                 If tbNama.Text <> dgvOperator.Item(0, Nomor).Value.ToString Then ' Nama baru
-                    If DtOperator.Select("OperatorName ='" & SafeFilter(tbNama.Text) & "'").Length > 0 Then
+                    If tbNama.Text = "Admin" OrElse DtOperator.Select("OperatorName ='" & SafeFilter(tbNama.Text) & "'").Length > 0 Then
                         MsgBox("Nama operator harus unik!")
                         tbNama.Select()
                         Exit Sub
