@@ -55,6 +55,9 @@ Public Class FmRegenJlhHuruf
                 ' Stopping takes effect after the current row. Rows done so far are still saved on
                 ' completion.
                 If dicancel Then
+                    For r As Integer = TabelJlhHuruf.Rows.Count - 1 To x + 1 Step -1
+                        TabelJlhHuruf.Rows.RemoveAt(r)
+                    Next
                     Exit For
                 End If
             Next
@@ -101,7 +104,9 @@ Public Class FmRegenJlhHuruf
     End Sub
 
     Private Sub BGWRegen_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWRegen.RunWorkerCompleted
-        T2F(Application.StartupPath & "\JaldaLia\data\mnd_jlh_kata.tbl", vbTab, TabelJlhHuruf)
+        If e.Error Is Nothing Then
+            T2F(Application.StartupPath & "\JaldaLia\data\mnd_jlh_kata.tbl", vbTab, TabelJlhHuruf)
+        End If
         dicancel = True
         BtnStart.Text = "START"
         PnlPilihan.Visible = True
