@@ -27,6 +27,7 @@ Public Class FmScore
         VidIntro.StartInfo.RedirectStandardInput = True
         VidIntro.StartInfo.RedirectStandardOutput = True
         VidIntro.StartInfo.CreateNoWindow = True
+        VidIntro.EnableRaisingEvents = True
 
         FmScoreMask.lblSkor.Visible = False
         FmScoreMask.lblInfoSkor.Visible = False
@@ -38,7 +39,7 @@ Public Class FmScore
         FmScoreMask.lblSkor.Top = 50
         FmScoreMask.lblSkor.Left = (Me.Width - FmScoreMask.lblSkor.Width) / 2
         FmScoreMask.lblInfoSkor.Left = 10
-        AR = (Me.Width / Me.Height).ToString
+        AR = (Me.Width / Me.Height).ToString(System.Globalization.CultureInfo.InvariantCulture)
         FmScoreMask.lblInfoSkor.Width = Me.Width - 20
         FmScoreMask.lblInfoSkor.Top = Me.Height - FmScoreMask.lblInfoSkor.Height - 20
 
@@ -103,6 +104,15 @@ Public Class FmScore
 
     Private Sub FmScore_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         SedangTampilScore = False
+
+        If VidIntro IsNot Nothing Then
+            Try
+                VidIntro.Kill()
+            Catch
+
+            End Try
+            VidIntro.Dispose()
+        End If
 
         FmScoreMask.Close()
     End Sub
