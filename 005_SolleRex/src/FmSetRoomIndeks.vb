@@ -46,16 +46,18 @@ Public Class FmSetRoomIndeks
             Dim DIE = Application.StartupPath & "\JaldaLia\VIPConfig\VIPKaraokeServerIP.txt"
             Try
                 File.WriteAllText(DIE, TBServerIp.Text)
-            Catch
-
+            Catch ex As Exception
+                MsgBox("Gagal menyimpan IP Server: " & ex.Message)
+                Exit Sub
             End Try
         Else
             Dim PathServerIP As String
             PathServerIP = Application.StartupPath & "\serverip.txt"
             Try
                 File.WriteAllText(PathServerIP, TBServerIp.Text)
-            Catch
-
+            Catch ex As Exception
+                MsgBox("Gagal menyimpan IP Server: " & ex.Message)
+                Exit Sub
             End Try
 
             ' Back to zero-based: a displayed 3 is written as "2".
@@ -64,8 +66,9 @@ Public Class FmSetRoomIndeks
             PathIndeksRoom = Application.StartupPath & "\indeks_room.txt"
             Try
                 File.WriteAllText(PathIndeksRoom, NextIndeksRoom)
-            Catch
-
+            Catch ex As Exception
+                MsgBox("Gagal menyimpan indeks room: " & ex.Message)
+                Exit Sub
             End Try
         End If
 
