@@ -36,7 +36,7 @@ Public Class FmSetupCounterKiosk
                 nupWaktu.Value = CInt(dgvTimeTable(1, i).Value.ToString())
             Catch
             End Try
-            Dim aa() As String = dgvTimeTable(2, i).Value.ToString().Split(".")
+            Dim aa() As String = dgvTimeTable(2, i).Value.ToString().Split(New String() {lblKoma1.Text}, StringSplitOptions.None)
             Try
                 nupHarga.Value = CInt(aa(0))
             Catch
