@@ -45,7 +45,7 @@ Public Class FmSetupWaktuKiosk
             Catch
             End Try
 
-            Dim sSplit = dgvTimeTable.Item(2, n).Value.ToString.Split("."c)
+            Dim sSplit = dgvTimeTable.Item(2, n).Value.ToString.Split(("." & tandaKoma).ToCharArray())
 
             Try
                 nupHarga.Value = CInt(sSplit(0))
