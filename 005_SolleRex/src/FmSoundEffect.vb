@@ -65,6 +65,13 @@ Public Class FmSoundEffect
     End Sub
 
     Private Sub FmSoundEffect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+        Try
+            ' Kill throws before the first Start or once the player has exited.
+            VidIntro.Kill()
+        Catch
+
+        End Try
+        VidIntro.Dispose()
         Close()
     End Sub
 
