@@ -26,7 +26,7 @@ Public Class FmVipLock
             VidBreak1.StartInfo.CreateNoWindow = True
             ' Passing this form's handle draws the video inside the lock screen. The aspect is
             ' width over height, e.g. 1920 / 1080 gives 1.777...
-            VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & CInt(Me.Handle) & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString & " -ao dsound,win32, -volume 100 -vo direct3d """ & PathIklan1 & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
+            VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & CInt(Me.Handle) & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString(System.Globalization.CultureInfo.InvariantCulture) & " -ao dsound,win32, -volume 100 -vo direct3d """ & PathIklan1 & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
             VidBreak1.Start()
         End If
         TimerNongol.Start()
@@ -63,6 +63,11 @@ Public Class FmVipLock
         Try
             VidBreak1.Kill()
         Catch
+        Finally
+            If VidBreak1 IsNot Nothing Then
+                VidBreak1.Dispose()
+                VidBreak1 = Nothing
+            End If
         End Try
     End Sub
 
