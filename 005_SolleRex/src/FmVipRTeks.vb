@@ -100,7 +100,7 @@ Public Class FmVipRTeks
                 Catch
                 End Try
                 Dim fon As String = myar(3)
-                Dim style As String = myar(4)
+                Dim style As String = If(myar.Length > 4, myar(4), "")
                 ' Falls back to Fontku when the named family cannot be created.
                 Dim fam As New FontFamily(Fontku.Name)
                 Try
