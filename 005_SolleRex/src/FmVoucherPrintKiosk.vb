@@ -135,10 +135,13 @@ Public Class FmVoucherPrintKiosk
             endX = startX + wQty
             e.Graphics.DrawLine(p, startX, curY, endX, curY)
             curY += 5
+            fnt.Dispose()
             fnt = New Font(namaFont, 11, FontStyle.Regular)
             Print_ln(e.Graphics, FmVoucherKioskSetup.dgvVoucher.Item(0, i).Value.ToString, fnt, sFormat, startX, wQty, Me.Font.Name, curY, Color.Blue)
+            fnt.Dispose()
             fnt = New Font(namaFont, 14, FontStyle.Bold)
             Print_ln(e.Graphics, FmVoucherKioskSetup.dgvVoucher.Item(1, i).Value.ToString, fnt, sFormat, startX, wQty, Me.Font.Name, curY, Color.Black)
+            fnt.Dispose()
             fnt = New Font(namaFont, 11, FontStyle.Italic)
             Print_ln(e.Graphics, FmVoucherKioskSetup.dgvVoucher.Item(2, i).Value.ToString & " " & FmVoucherKioskSetup.dgvVoucher.Item(3, i).Value.ToString & " - " & FormatRibuan(FmVoucherKioskSetup.dgvVoucher.Item(4, i).Value.ToString), fnt, sFormat, startX, wQty, Me.Font.Name, curY, Color.Blue)
 
@@ -148,9 +151,9 @@ Public Class FmVoucherPrintKiosk
 
             curY += 10
             startLoop = i + 1
-            ' The page breaks once curY comes within 100 units of tinggiDocument, which leaves
+            ' At the end of a row, the page breaks once curY comes within 100 units of tinggiDocument, which leaves
             ' room for another row. The rest of the vouchers then go to the next PrintPage call.
-            If curY >= tinggiDocument - 100 Then
+            If (i Mod 4) = 3 AndAlso curY >= tinggiDocument - 100 Then
                 curY = marginAtas
                 e.HasMorePages = True
                 jlhHalaman += 1
@@ -161,18 +164,18 @@ Public Class FmVoucherPrintKiosk
                 Exit For
             End If
         Next
+        fnt.Dispose()
 
     End Sub
 
     Private Sub CetakFooter(e As PrintPageEventArgs, p As Pen)
         If diPreview Then
-            nupHalaman.Maximum = tQuery
-            lblJmlhHalaman.Text = tQuery
+            nupHalaman.Maximum = tQuery + 1
+            lblJmlhHalaman.Text = tQuery + 1
         End If
     End Sub
 
     Private Sub PrintDocument1_BeginPrint(sender As Object, e As PrintEventArgs) Handles PrintDocument1.BeginPrint
-        diPreview = True
         tQuery = 0
         startLoop = 0
         curHalaman = 0
