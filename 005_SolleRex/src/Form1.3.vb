@@ -55,17 +55,17 @@ Partial Public Class _l0023l_
         TinggiBarisPlayList = (PanelTabelPlayList.Height - 20 - JumlahPerBarisPlayList) / JumlahBarisPlaylist
 
         PanelTabelLagu.SuspendLayout()
-        PanelTabelLagu.Controls.Clear()
-        For Each itm As Control In PanelTabelLagu.Controls
+        For Each itm As Control In PanelTabelLagu.Controls.Cast(Of Control)().ToList()
             itm.Dispose()
         Next
+        PanelTabelLagu.Controls.Clear()
         PanelTabelLagu.ResumeLayout()
 
         PanelTabelPlayList.SuspendLayout()
-        PanelTabelPlayList.Controls.Clear()
-        For Each itm As Control In PanelTabelPlayList.Controls
+        For Each itm As Control In PanelTabelPlayList.Controls.Cast(Of Control)().ToList()
             itm.Dispose()
         Next
+        PanelTabelPlayList.Controls.Clear()
         PanelTabelPlayList.ResumeLayout()
 
         ListGridLagu.Clear()
