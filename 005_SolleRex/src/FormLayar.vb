@@ -56,7 +56,6 @@ Partial Public Class _l0023l_
                 For i = 0 To ListTombolKibod.Count - 1
                     ListTombolKibod(i).Font = fontTombol
                 Next
-                fontTombol.Dispose()
             End If
             SetFontCtrl()
             TBCari.Font = New Drawing.Font(Fontku, (PanelCariTB.Height * 48) / 100, FontStyle.Regular, GraphicsUnit.Point)
