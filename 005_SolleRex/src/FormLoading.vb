@@ -13,7 +13,7 @@ Public Class FormLoading
         VidIntro.StartInfo.CreateNoWindow = True
         ' -wid draws the player into this form's window; the aspect ratio comes from the form
         ' size, e.g. 476/290 ≈ 1.64.
-        VidIntro.StartInfo.Arguments = " -nofontconfig -wid " & Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Width / Height) & " -ao dsound,win32, -volume 100 -vo direct3d """ & PathIntro & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
+        VidIntro.StartInfo.Arguments = " -nofontconfig -wid " & Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Width / Height).ToString(System.Globalization.CultureInfo.InvariantCulture) & " -ao dsound,win32, -volume 100 -vo direct3d """ & PathIntro & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
         VidIntro.Start()
 
         wmulai = Now
