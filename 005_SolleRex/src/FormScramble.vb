@@ -106,9 +106,10 @@ Public Class FormScramble
                 Dim RReadBk2 As Integer = f3.Read(buffer2, 0, MxData)
                 Do Until RReadBk2 <= 0
                     Try
-                        Dim FS As System.IO.FileStream = New System.IO.FileStream(PathFileScramble, IO.FileMode.Append, IO.FileAccess.Write, IO.FileShare.ReadWrite)
-                        FS.Write(buffer2, 0, RReadBk2)
-                        FS.Close()
+                        Using FS As System.IO.FileStream = New System.IO.FileStream(PathFileScramble, IO.FileMode.Append, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+                            FS.Write(buffer2, 0, RReadBk2)
+                            FS.Close()
+                        End Using
                         RReadBk2 = f3.Read(buffer2, 0, MxData)
                     Catch ex As Exception
                         HasilScramble = ex.ToString
@@ -117,10 +118,12 @@ Public Class FormScramble
                 Loop
             End Using
 
-            Try
-                System.IO.File.Delete(TempPathScr)
-            Catch
-            End Try
+            If HasilScramble.Equals("OK") = True Then
+                Try
+                    System.IO.File.Delete(TempPathScr)
+                Catch
+                End Try
+            End If
         End If
     End Sub
     ''' <summary>
@@ -128,9 +131,10 @@ Public Class FormScramble
     ''' </summary>
     Function ProsesScramble(buffer() As Byte, gedangna As Integer) As String
         Try
-            Dim FS As System.IO.FileStream = New System.IO.FileStream(TempPathScr, IO.FileMode.Append, IO.FileAccess.Write, IO.FileShare.ReadWrite)
-            FS.Write(buffer, 0, gedangna)
-            FS.Close()
+            Using FS As System.IO.FileStream = New System.IO.FileStream(TempPathScr, IO.FileMode.Append, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+                FS.Write(buffer, 0, gedangna)
+                FS.Close()
+            End Using
             Return "OK"
         Catch ex As Exception
             Return ex.ToString
@@ -139,6 +143,7 @@ Public Class FormScramble
     End Function
 
     Private Sub BGWScramble_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWScramble.RunWorkerCompleted
+        If e.Error IsNot Nothing Then HasilScramble = e.Error.ToString
         If HasilScramble.Equals("OK") = True Then
             Me.Close()
         Else
