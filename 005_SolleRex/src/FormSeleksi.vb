@@ -389,7 +389,7 @@ Public Class FormSeleksi
                 For i = 0 To ListPath.Count - 1
                     Dim DtSelected = DtCopy.Select("Path LIKE '" & SafeFilter(ListPath(i)) & "'")
                     If DtSelected.Length > 0 Then
-                        Dim BufferTag As String = DtSelected(0)(3)
+                        Dim BufferTag As String = DtSelected(0)(3).ToString
 
                         DtSelected(0)(3) = DtSelected(0)(0)
                         DtSelected(0)(0) = BufferTag
@@ -614,7 +614,7 @@ Public Class FormSeleksi
     ''' as it was.
     ''' </summary>
     Private Sub BGWProses_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWProses.RunWorkerCompleted
-        If Not DiSetop Then
+        If Not DiSetop AndAlso e.Error Is Nothing Then
             ' In the large-selection branches the result was built in DtTemp while DtCopy was left
             ' untouched, so DtCopy must be replaced before it is published.
             If BanyakBaris Then
