@@ -19,6 +19,7 @@ Public Class FormUpdate
     Dim pathdl4 As String
 
     Dim err As String = ""
+    Dim ditutup As Boolean = False
 
     Private Sub FormUpdate_Load(sender As Object, e As EventArgs) Handles Me.Load
         RTBPembaharuan.Text = FmPRIVIRIA.PEMBAHARUAN
@@ -62,6 +63,7 @@ Public Class FormUpdate
             wc1.DownloadFileAsync(New Uri(link1), pathdl1)
         Catch ex As Exception
             w1ok = False
+            w1LagiProses = False
             err &= ex.ToString & Environment.NewLine
         End Try
         Try
@@ -72,6 +74,7 @@ Public Class FormUpdate
             wc2.DownloadFileAsync(New Uri(link2), pathdl2)
         Catch ex As Exception
             w2ok = False
+            w2LagiProses = False
             err &= ex.ToString & Environment.NewLine
         End Try
         Try
@@ -82,6 +85,7 @@ Public Class FormUpdate
             wc3.DownloadFileAsync(New Uri(link3), pathdl3)
         Catch ex As Exception
             w3ok = False
+            w3LagiProses = False
             err &= ex.ToString & Environment.NewLine
         End Try
         Try
@@ -92,12 +96,26 @@ Public Class FormUpdate
             wc4.DownloadFileAsync(New Uri(link4), pathdl4)
         Catch ex As Exception
             w4ok = False
+            w4LagiProses = False
             err &= ex.ToString & Environment.NewLine
         End Try
+        Lanjut()
     End Sub
 
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
         Me.Close()
+    End Sub
+
+    Private Sub FormUpdate_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ditutup = True
+        wc1.CancelAsync()
+        wc2.CancelAsync()
+        wc3.CancelAsync()
+        wc4.CancelAsync()
+        wc1.Dispose()
+        wc2.Dispose()
+        wc3.Dispose()
+        wc4.Dispose()
     End Sub
 
 
@@ -172,6 +190,7 @@ Public Class FormUpdate
 
 
     Private Sub Lanjut()
+        If ditutup Then Return
         If w1LagiProses = False And w2LagiProses = False And w3LagiProses = False And w4LagiProses = False Then
             If w1ok And w2ok And w3ok And w4ok Then
                 GabungFile()
