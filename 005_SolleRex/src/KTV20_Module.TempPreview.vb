@@ -172,6 +172,7 @@ Partial Public Class _l0023l_
     Private Sub BGWPreview_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWPreview.RunWorkerCompleted
         ' Used below for the audio check, and kept as the path last previewed.
         LastPreviewPath = _temp_path_preview
+        If e.Error IsNot Nothing Then FileOK = False
 
         If (Rsl = "VIPKARAOKE") And (NAMA_OUTLET.StartsWith("Valhalla")) Then
 
@@ -194,7 +195,7 @@ Partial Public Class _l0023l_
             LagiLoadPreiew = False
         ElseIf isDorreza Then
 
-            If PreviewDorrezaSudahAda Then
+            If PreviewDorrezaSudahAda OrElse Not FileOK Then
 
                 previewrun = True
                 PreviewPose = False
@@ -279,6 +280,7 @@ Partial Public Class _l0023l_
     Private Sub PlayPreviewDariBGW(_path As String)
 
         ' Runs on the worker thread; the output and Exited events are raised off the UI thread.
+        If PreVid IsNot Nothing Then PreVid.Dispose()
         PreVid = New Process
         PreVid.StartInfo.FileName = PathPlayer
 
