@@ -19,13 +19,13 @@ Public Class KaraokeAndaLock
         ' bg_anda.png wins, and bg_01.png is used only when it is absent. With neither file, the
         ' black BackColor shows.
         If IO.File.Exists(lokasi & "bg_anda.png") Then
-            Dim f As New IO.FileStream(lokasi & "bg_anda.png", IO.FileMode.Open, IO.FileAccess.Read)
-            Me.BackgroundImage = Image.FromStream(f)
-            f.Close()
+            Using f As New IO.FileStream(lokasi & "bg_anda.png", IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(f)
+                Me.BackgroundImage = New Bitmap(img)
+            End Using
         ElseIf IO.File.Exists(lokasi & "bg_01.png") Then
-            Dim f As New IO.FileStream(lokasi & "bg_01.png", IO.FileMode.Open, IO.FileAccess.Read)
-            Me.BackgroundImage = Image.FromStream(f)
-            f.Close()
+            Using f As New IO.FileStream(lokasi & "bg_01.png", IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(f)
+                Me.BackgroundImage = New Bitmap(img)
+            End Using
         End If
 
         TimerNongol.Start()
