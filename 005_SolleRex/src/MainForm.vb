@@ -315,8 +315,9 @@ Partial Public Class _l0013l_
             client.Encoding = Encoding.UTF8
             Try
                 adr = client.DownloadString("http://" + VIPKARAOKESERVERIP + ":14600/daftar_lagu.htm")
-            Catch ex As Exception
-                adr = "Error : " + ex.ToString
+            Catch
+                ' A failed download leaves the stored song list and the current table as they are.
+                Exit Sub
             End Try
 
         End Using
@@ -331,7 +332,7 @@ Partial Public Class _l0013l_
             Dim _tab As DataTable = F2T(PathTabelJaldaLia, vbTab)
 
             ' The song table is replaced only when the column count matches the current table. Any
-            ' other response, including the "Error" text, leaves the current table in use.
+            ' other response leaves the current table in use.
             If _tab.Columns.Count = TabelJaldaLia.Columns.Count Then
                 TabelJaldaLia = _tab.Copy
                 ' The backup is written only after a download has been accepted.
