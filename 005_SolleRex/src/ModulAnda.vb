@@ -30,7 +30,7 @@ Module ModulAnda
         ' Waits while another send holds sedangNgirimPesan, so two frames are not written into the
         ' stream at once.
         While sedangNgirimPesan
-            Thread.Sleep(10)
+            Await Task.Delay(10)
         End While
         Try
             ' With no connected client the message is dropped silently. Write errors are swallowed
@@ -57,8 +57,9 @@ Module ModulAnda
     ''' </summary>
     Friend Async Function NgirimPesan(ByVal keterangan As String, ByVal isina As String) As Task
         While sedangNgirimPesan
-            Thread.Sleep(10)
+            Await Task.Delay(10)
         End While
+        sedangNgirimPesan = True
         Try
             If client Is Nothing OrElse client.Connected = False Then Exit Try
             Dim stream As NetworkStream = client.GetStream
@@ -84,16 +85,14 @@ Module ModulAnda
         ' the server time and the next line returns, so repeated calls act as a time refresh.
         PanggilWaktuServerAsync()
 
-        ' A new client is made only when disconnected; a live connection already has its read loop
-        ' running.
+        ' A new client is made only when disconnected; a live or pending connection already has its
+        ' read loop running or starting.
         If terputus Then client = New TcpClient Else Exit Sub
+        terputus = False
         Try
             Await client.ConnectAsync(IPServerKANDA, 55001)
             If client.Connected Then
                 Await NgirimPesan("Login" & vbTab & IndeksRoomKANDA.ToString, New Byte() {0})
-                ' terputus is cleared only after Login is sent, so time requests stay blocked
-                ' until then.
-                terputus = False
                 Dim stream As NetworkStream = client.GetStream
                 While client.Connected
                     Dim data(0 To CInt(client.ReceiveBufferSize - 1)) As Byte
@@ -167,6 +166,7 @@ Module ModulAnda
                     Else
                         ' Marks the link as dropped so the next KoneksiAnda call builds a new
                         ' client.
+                        client.Close()
                         terputus = True
                         Exit While
                     End If
