@@ -174,6 +174,7 @@ Partial Public Class _l0013l_
                 Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
             Else
                 TabelPlayList.Rows.InsertAt(nrow, 0)
+                PLBerubah()
                 Invoke(Sub()
                            _l0023l_.SetIsiGridViewPlayList()
                            If PlayerRunning Then _l0015l_.NextVideo()
@@ -319,8 +320,9 @@ Partial Public Class _l0013l_
             Dim bHeader As Byte() = charEncoder.GetBytes(Convert.ToString(Convert.ToString("HTTP/1.1 ") & responseCode & vbCr & vbLf & "Server: Nimbus Web Server" + vbCr & vbLf & "Content-Length: " & bContent.Length.ToString() & vbCr & vbLf & "Connection: close" & vbCr & vbLf & "Content-Type: ") & contentType & vbCr & vbLf & vbCr & vbLf)
             clientSocket.Send(bHeader)
             clientSocket.Send(bContent)
-            clientSocket.Close()
         Catch
+        Finally
+            clientSocket.Close()
         End Try
     End Sub
 
