@@ -314,7 +314,7 @@ Partial Public Class _l0013l_
                 Catch
 
                 End Try
-                VIPSatuMonitor = True
+                VIPSatuMonitor = False
             End If
 
 
