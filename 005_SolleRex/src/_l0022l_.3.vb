@@ -272,12 +272,14 @@ Partial Public Class _l0022l_
         End With
 
         ' The font is 27% of the key height, in points. A 91 px key gives 24.57 pt.
+        Static FontKibodSebelumnya As Font = Nothing
         Dim Font_TombolKibod As Font = New Font(Fontku, CSng(_l0023l_.ListTombolKibod(0).Height * 27 / 100), FontStyle.Regular, GraphicsUnit.Point)
         Dim jmlh_kibod = _l0023l_.ListTombolKibod.Count - 1
         For hitung = 0 To jmlh_kibod
             _l0023l_.ListTombolKibod(hitung).Font = Font_TombolKibod
         Next
-        Font_TombolKibod.Dispose()
+        If FontKibodSebelumnya IsNot Nothing Then FontKibodSebelumnya.Dispose()
+        FontKibodSebelumnya = Font_TombolKibod
         _l0020l_.SetBGKibodValhalla()
 
     End Sub
