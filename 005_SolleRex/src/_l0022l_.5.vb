@@ -42,6 +42,7 @@ Partial Public Class _l0022l_
                             GridSeret.Left = Cursor.Position.X - CursorX
                             GridSeret.Top = Cursor.Position.Y - CursorY
                             GridSeret.Visible = True
+                            Exit Sub
                         End If
                     End If
 
