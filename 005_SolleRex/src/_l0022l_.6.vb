@@ -236,7 +236,8 @@ Partial Public Class _l0022l_
                     _l0020l_.PanelShadingTombol.Left = _l0023l_.PanelBtnDorreza.Left - 5
                     Exit Sub
                 ElseIf _l0023l_.BtnCW.Visible Then
-                    _l0020l_.PanelShadingTombol.Top = _l0023l_.BtnCW.Top - 5
+                    _l0020l_.PanelShadingTombol.Width = _l0023l_.BtnCW.Width + 10
+                    _l0020l_.PanelShadingTombol.Left = _l0023l_.BtnCW.Left - 5
                     Exit Sub
                 End If
             ElseIf e.X < _l0023l_.BtnPreview.Right And e.X > _l0023l_.BtnPreview.Left Then
