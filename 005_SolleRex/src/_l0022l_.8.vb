@@ -180,14 +180,18 @@ Partial Class _l0022l_
             ChannelVal = 100
             SBBalance.Left = PnlBalance.Right - SBBalance.Width
             Try
+                Dim oldVocalImg = BtnVocal.BackgroundImage
                 BtnVocal.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnVocalOn.png")
+                If oldVocalImg IsNot Nothing Then oldVocalImg.Dispose()
             Catch
             End Try
         Else
             ChannelVal = -100
             SBBalance.Left = PnlBalance.Left
             Try
+                Dim oldVocalImg = BtnVocal.BackgroundImage
                 BtnVocal.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnVocalOff.png")
+                If oldVocalImg IsNot Nothing Then oldVocalImg.Dispose()
             Catch
             End Try
 
@@ -204,12 +208,16 @@ Partial Class _l0022l_
 
         If ScoreON Then
             Try
+                Dim oldSkorImg = BtnSkor.BackgroundImage
                 BtnSkor.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnSkorOn.png")
+                If oldSkorImg IsNot Nothing Then oldSkorImg.Dispose()
             Catch
             End Try
         Else
             Try
+                Dim oldSkorImg = BtnSkor.BackgroundImage
                 BtnSkor.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnSkorOff.png")
+                If oldSkorImg IsNot Nothing Then oldSkorImg.Dispose()
             Catch
             End Try
         End If
@@ -261,7 +269,10 @@ Partial Class _l0022l_
         barcodeWriter.Options.Height = PBQRCode.Height
 
         ' write text and generate a 2-D barcode as a bitmap
-        Dim myImage = New Bitmap(barcodeWriter.Write(ip_str))
+        Dim myImage As Bitmap
+        Using qrSrc = barcodeWriter.Write(ip_str)
+            myImage = New Bitmap(qrSrc)
+        End Using
         PBQRCode.Image = myImage
     End Sub
     Private Sub PnlVolume_Click(sender As Object, e As EventArgs) Handles PnlVolume.Click, LblVolume.Click
