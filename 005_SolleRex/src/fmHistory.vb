@@ -234,6 +234,7 @@ Public Class FmHistory
         e.Graphics.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         e.Graphics.Clear(Color.White)
         curY = marginAtas
+        curHalaman += 1
 
         CetakHeader(e, p)
         curY += 20
@@ -243,11 +244,13 @@ Public Class FmHistory
 
     Private Sub CetakHeader(e As Printing.PrintPageEventArgs, p As Pen)
 
+        If fnt IsNot Nothing Then fnt.Dispose()
         fnt = New Font(namaFont, 18, FontStyle.Regular)
         sFormat.Alignment = StringAlignment.Center
 
         Print_ln(e.Graphics, TabelOption(35)(1).ToString, fnt, sFormat, marginKiri, lebarDocument, Font.Name, curY, Color.Black)
 
+        fnt.Dispose()
         fnt = New Font(namaFont, 12, FontStyle.Regular)
         curY += 4
         Print_ln(e.Graphics, TabelOption(36)(1).ToString, fnt, sFormat, marginKiri, lebarDocument, Font.Name, curY, Color.Blue)
@@ -281,7 +284,7 @@ Public Class FmHistory
         ElseIf cmbPayment.SelectedIndex = 3 Then
             Print_b(e.Graphics, "VOUCHER", fnt, sFormat, marginKiri + 90, lebarDocument - marginKanan, curY)
         Else
-            Print_b(e.Graphics, cmbPayment.SelectedItem.ToString, fnt, sFormat, marginKiri + 70, lebarDocument - marginKanan, curY)
+            Print_b(e.Graphics, cmbPayment.SelectedItem.ToString, fnt, sFormat, marginKiri + 90, lebarDocument - marginKanan, curY)
         End If
 
 
@@ -298,6 +301,7 @@ Public Class FmHistory
         Dim dgvAlign As StringAlignment() = GetDGVAlligment(dgvHistory)
         Dim headerPayment As String() = GetDGVHeader(dgvHistory)
 
+        If fnt IsNot Nothing Then fnt.Dispose()
         fnt = New Font(namaFont, 10, FontStyle.Bold)
 
         ' Column headers are drawn only while data rows remain. With an empty list the page still
@@ -307,6 +311,7 @@ Public Class FmHistory
             Print_row_border(e.Graphics, headerPayment, dgvPos, fnt, dgvAlign, marginKiri, lebarDocument - marginKanan, namaFont, curY, False)
         End If
 
+        fnt.Dispose()
         fnt = New Font(namaFont, 10, FontStyle.Regular)
         ' The footer leaves the shared pen at width 4, so it is reset before the rows are drawn.
         p.Width = 1
@@ -558,6 +563,14 @@ Public Class FmHistory
 
         Y += ukuran.Height
 
+        fntJudul.Dispose()
+        fntJudul2.Dispose()
+        fntRegular.Dispose()
+        fntTotal.Dispose()
+        fntHarga.Dispose()
+        fntItalic.Dispose()
+        fntKecil.Dispose()
+
     End Sub
 
     Private Sub TmrNongol2_Tick(sender As Object, e As EventArgs) Handles tmrNongol2.Tick
@@ -579,6 +592,7 @@ Public Class FmHistory
         e.Graphics.DrawLine(p, marginKiri, footTop, lebarDocument, footTop)
 
         footTop += 10
+        If fnt IsNot Nothing Then fnt.Dispose()
         fnt = New Font(namaFont, 10, FontStyle.Regular)
 
         Print_b(e.Graphics, "Dicetak Tanggal: " & Now.ToString("dd-MM-yyyy HH:mm:ss"), fnt, sFormat, marginKiri, lebarDocument, footTop)
@@ -614,15 +628,16 @@ Public Class FmHistory
     Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         ' BeginPrint fires at the start of every preview render and every print job. Paging state
         ' must be reset here, or a run would resume at the row where the previous one stopped.
-        diPreview = True
         tQuery = 0
         startLoop = 0
         curHalaman = 0
         jlhHalaman = 1
         totalHalaman = 1
-        nupHalaman.Value = 1
-        nupHalaman.Maximum = totalHalaman
-        lblJmlhHalaman.Text = totalHalaman.ToString
+        If diPreview Then
+            nupHalaman.Value = 1
+            nupHalaman.Maximum = totalHalaman
+            lblJmlhHalaman.Text = totalHalaman.ToString
+        End If
 
     End Sub
 
