@@ -26,7 +26,7 @@ Public Class FmBreak1
                 VidBreak1.StartInfo.CreateNoWindow = True
                 ' -wid passes this form's handle so the player draws inside it. -loop 0 repeats
                 ' the video until the form kills the process.
-                VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString & " -ao dsound,win32," & " -volume 100 -vo direct3d " & Chr(34) & PathIklan1 & Chr(34) & " -af scaletempo=scale=1:speed=tempo -speed 1" & " -loop 0"
+                VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString(Globalization.CultureInfo.InvariantCulture) & " -ao dsound,win32," & " -volume 100 -vo direct3d " & Chr(34) & PathIklan1 & Chr(34) & " -af scaletempo=scale=1:speed=tempo -speed 1" & " -loop 0"
                 VidBreak1.Start()
 
                 ' Checks once a second whether song playback has begun.

@@ -19,7 +19,7 @@ Public Class FmBreak2
                 VidBreak1.StartInfo.RedirectStandardInput = True
                 VidBreak1.StartInfo.RedirectStandardOutput = True
                 VidBreak1.StartInfo.CreateNoWindow = True
-                VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString & " -ao dsound,win32," & " -volume 100 -vo direct3d " & Chr(34) & PathIklan2 & Chr(34) & " -af scaletempo=scale=1:speed=tempo -speed 1" & " -loop 0"
+                VidBreak1.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString(Globalization.CultureInfo.InvariantCulture) & " -ao dsound,win32," & " -volume 100 -vo direct3d " & Chr(34) & PathIklan2 & Chr(34) & " -af scaletempo=scale=1:speed=tempo -speed 1" & " -loop 0"
                 VidBreak1.Start()
 
                 TmrIdle.Start()

@@ -19,7 +19,7 @@ Public Class FormLock
             VidLock.StartInfo.RedirectStandardInput = True
             VidLock.StartInfo.RedirectStandardOutput = True
             VidLock.StartInfo.CreateNoWindow = True
-            VidLock.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString & " -ao dsound,win32, -volume 100 -vo direct3d """ & PathVidLock & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
+            VidLock.StartInfo.Arguments = " -nofontconfig -wid " & Me.Handle.ToInt32 & " -osdlevel 0 -slave -really-quiet -fs -aspect " & (Me.Width / Me.Height).ToString(Globalization.CultureInfo.InvariantCulture) & " -ao dsound,win32, -volume 100 -vo direct3d """ & PathVidLock & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
             VidLock.Start()
         End If
         TimerNongol.Start()

@@ -295,7 +295,7 @@ Partial Public Class _l0023l_
         ' -wid embeds the video in the vHandle window, -ao null keeps it silent, and -loop 0
         ' repeats until killed. The path is quoted for spaces.
         PreVid.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & vHandle &
-            " -osdlevel 0 -slave -msglevel identify=6 -quiet -fs -aspect " & AR & " -ao null -vo direct3d """ & _path & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
+            " -osdlevel 0 -slave -msglevel identify=6 -quiet -fs -aspect " & AR.ToString(System.Globalization.CultureInfo.InvariantCulture) & " -ao null -vo direct3d """ & _path & """ -af scaletempo=scale=1:speed=tempo -speed 1 -loop 0"
         PreVid.Start()
         Try
             PreVid.BeginOutputReadLine()

@@ -463,20 +463,20 @@ Public Class _l0015l_
             VidProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & AudHandle & " -vo null -slave -osdlevel 0 -msglevel identify=6 -quiet -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 100 """ & ACT_PATH & """ -af scaletempo=scale=1:speed=pitch" & PathSeek
             VidProcess.Start()
             If File.Exists(SPathAvusual) Then
-                AudProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -really-quiet -fs -aspect " & AspekRasio.ToString & " -ao null -vo direct3d """ & SPathAvusual & """ -loop 0" & PathRotate
+                AudProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -really-quiet -fs -aspect " & AspekRasio.ToString(System.Globalization.CultureInfo.InvariantCulture) & " -ao null -vo direct3d """ & SPathAvusual & """ -loop 0" & PathRotate
                 AudProcess.Start()
             End If
         Else
             AspekRasio = PanelVid.Width / PanelVid.Height
             If PlayDorreza Then
-                VidProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -msglevel identify=6 -quiet -aspect " & AspekRasio.ToString & " -fs -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 100 -vo direct3d """ & ACT_PATH & """ -af scaletempo=scale=1:speed=tempo -speed 1" & PathRotate & PathSeek & " -loop 0"
+                VidProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -msglevel identify=6 -quiet -aspect " & AspekRasio.ToString(System.Globalization.CultureInfo.InvariantCulture) & " -fs -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 100 -vo direct3d """ & ACT_PATH & """ -af scaletempo=scale=1:speed=tempo -speed 1" & PathRotate & PathSeek & " -loop 0"
                 AudProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & AudHandle & " -vo null -slave -osdlevel 0 -really-quiet -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 0 """ & ACT_PATH & """ -af scaletempo=scale=1:speed=pitch" & PathSeek & " -loop 0"
             ElseIf TRACK_MODE Then
-                VidProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -msglevel identify=6 -quiet -aspect " & AspekRasio.ToString & " -aid " & TRK_VCL_OFF & " -fs -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 100 -vo direct3d """ & ACT_PATH & """ -af scaletempo=scale=1:speed=tempo -speed 1" & PathRotate & PathSeek
+                VidProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -msglevel identify=6 -quiet -aspect " & AspekRasio.ToString(System.Globalization.CultureInfo.InvariantCulture) & " -aid " & TRK_VCL_OFF & " -fs -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 100 -vo direct3d """ & ACT_PATH & """ -af scaletempo=scale=1:speed=tempo -speed 1" & PathRotate & PathSeek
                 AudProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & AudHandle & " -vo null -slave -osdlevel 0 -really-quiet -aid " & TRK_VCL_ON & " -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 0 """ & ACT_PATH & """ -af scaletempo=scale=1:speed=pitch" & PathSeek
                 AudProcess2.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & AudHandle2 & " -vo null -slave -osdlevel 0 -really-quiet -aid " & TRK_VCL_OFF & " -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 0 """ & ACT_PATH & """ -af scaletempo=scale=1:speed=pitch" & PathSeek
             Else
-                VidProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -msglevel identify=6 -quiet -aspect " & AspekRasio.ToString & " -fs -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 100 -vo direct3d """ & ACT_PATH & """ -af scaletempo=scale=1:speed=tempo -speed 1" & PathRotate & PathSeek
+                VidProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & VidHandle & " -slave -osdlevel 0 -msglevel identify=6 -quiet -aspect " & AspekRasio.ToString(System.Globalization.CultureInfo.InvariantCulture) & " -fs -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 100 -vo direct3d """ & ACT_PATH & """ -af scaletempo=scale=1:speed=tempo -speed 1" & PathRotate & PathSeek
                 AudProcess.StartInfo.Arguments = " -nofontconfig -noautosub -nosub -wid " & AudHandle & " -vo null -slave -osdlevel 0 -really-quiet -ao dsound,win32, -softvol -softvol-max " & SOFTVOLMAX & " -volume 0 """ & ACT_PATH & """ -af scaletempo=scale=1:speed=pitch" & PathSeek
             End If
             VidProcess.Start()
