@@ -42,9 +42,9 @@ Public Class FmBreak2
             ' Kill fails when the process never started. The empty Catch lets the form close
             ' anyway.
             VidBreak1.Kill()
-            VidBreak1.Dispose()
         Catch
         End Try
+        If VidBreak1 IsNot Nothing Then VidBreak1.Dispose()
     End Sub
 
     Private Sub TmrIdle_Tick(sender As Object, e As EventArgs) Handles TmrIdle.Tick

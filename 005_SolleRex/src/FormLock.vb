@@ -43,5 +43,6 @@ Public Class FormLock
             VidLock.Kill()
         Catch
         End Try
+        If VidLock IsNot Nothing Then VidLock.Dispose()
     End Sub
 End Class
