@@ -249,7 +249,7 @@ Partial Public Class FmKiosk
                 nupWaktu.Value = CInt(dgvTimeTable(1, NmrSlctn).Value.ToString)
             Catch
             End Try
-            Dim FloatHarga() As String = dgvTimeTable(2, NmrSlctn).Value.ToString.Split(".")
+            Dim FloatHarga() As String = dgvTimeTable(2, NmrSlctn).Value.ToString.Split(("." & tandaKoma).ToCharArray())
             Try
                 nupHarga.Value = CInt(FloatHarga(0))
             Catch
@@ -539,7 +539,7 @@ Partial Public Class FmKiosk
                 nupPaketCounter.Value = CInt(dgvCounter(1, NmrSlctn).Value.ToString)
             Catch
             End Try
-            Dim FloatHarga() As String = dgvCounter(2, NmrSlctn).Value.ToString.Split(".")
+            Dim FloatHarga() As String = dgvCounter(2, NmrSlctn).Value.ToString.Split(("." & tandaKoma).ToCharArray())
             Try
                 nupHargaPaketCounter.Value = CInt(FloatHarga(0))
             Catch
