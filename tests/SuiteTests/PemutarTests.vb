@@ -11,8 +11,8 @@ End Class
 
 ' A SolleRex with songs of 3 seconds, nothing queued, the first idle break on after a few seconds
 ' (rows 13 and 14) with its video tools\resources\iklan1.mp4, and the sites reached through
-' http_proxy (SitusLewatProxy). A remote asks for the song list and queues a song from before the start
-' until the song screen is up.
+' http_proxy (SitusLewatProxy), in the Indonesian culture (a comma before decimals). A remote asks
+' for the song list and queues a song from before the start until the song screen is up.
 Public Class PemutarJalan
     Inherits SolleRexJalan
 
@@ -27,7 +27,7 @@ Public Class PemutarJalan
 
     Sub New()
         MyBase.New(New Dictionary(Of Integer, String) From {{13, "ON"}, {14, CStr(DetikIdle)}, {15, "OFF"}}, detikLagu:=3, laguPertama:=False,
-                   lingkungan:=New Dictionary(Of String, String) From {{"http_proxy", SitusLewatProxy.Alamat}})
+                   lingkungan:=New Dictionary(Of String, String) From {{"http_proxy", SitusLewatProxy.Alamat}, {"LC_ALL", "id_ID.UTF-8"}})
         HasilAwal = Awal.Berhenti()
         Dim resources As String = Path.Combine(Folder, "JaldaLia", "tools", "resources")
         File.Copy(Path.Combine(resources, "intro.mp4"), Path.Combine(resources, "iklan1.mp4"))
@@ -80,7 +80,8 @@ Public Class PemutarTests
     End Sub
 
     ' Three songs play (two players each); then the fourth stays in the playlist and the
-    ' registration notice comes back, saying that only a few songs play without a licence.
+    ' registration notice comes back, saying that only a few songs play without a licence. Every
+    ' player gets its aspect ratio with a dot, as it reads it.
     <Fact>
     Sub E5_TanpaLisensiLaguKeempatDitahanDanPemberitahuanTampil()
         SR.PlayListBaru("bengawan", "kopi", "rayuan", "bengawan")
@@ -88,6 +89,7 @@ Public Class PemutarTests
         Assert.True(AdaNama("REGISTRASI"))
         Thread.Sleep(3000)
         Assert.Equal(6, SR.BarisLog().Count(Function(b) b.StartsWith("ARGS ") AndAlso b.Contains("/songs/")))
+        Assert.All(SR.BarisLog().Where(Function(b) b.StartsWith("ARGS ") AndAlso b.Contains(" -aspect ")), Sub(b) Assert.Matches(" -aspect \d+(\.\d+)? ", b))
         Assert.Equal({"Bengawan Solo"}, SR.JudulPlayList())
         TekanNama("OK", "REGISTRASI")
     End Sub
