@@ -209,7 +209,7 @@ Partial Public Class _l0022l_
 
     ''' <summary>
     ''' Favourite and new-song filters exclude each other, so turning one on turns the other off.
-    ''' The button images are on _l0020l_ in VALHALLA_MODE and on _l0023l_ otherwise.
+    ''' The button images are on FormShading in VALHALLA_MODE and on _l0023l_ otherwise.
     ''' </summary>
     Friend Sub SetNewEntry()
 
@@ -217,15 +217,15 @@ Partial Public Class _l0022l_
 
             If ModeFAV Then
                 ModeFAV = False
-                _l0020l_.PnlFav.BackgroundImage = TombolFavOFF_Rsc
+                FormShading.PnlFav.BackgroundImage = TombolFavOFF_Rsc
             End If
 
             ModeNEW = Not ModeNEW
 
             If ModeNEW Then
-                _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryON_Rsc
+                FormShading.PnlNewEntry.BackgroundImage = TombolNewEntryON_Rsc
             Else
-                _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                FormShading.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
         Else
 
@@ -252,15 +252,15 @@ Partial Public Class _l0022l_
         If VALHALLA_MODE Then
             If ModeNEW Then
                 ModeNEW = False
-                _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                FormShading.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
 
             ModeFAV = Not ModeFAV
 
             If ModeFAV Then
-                _l0020l_.PnlFav.BackgroundImage = TombolFavON_Rsc
+                FormShading.PnlFav.BackgroundImage = TombolFavON_Rsc
             Else
-                _l0020l_.PnlFav.BackgroundImage = TombolFavOFF_Rsc
+                FormShading.PnlFav.BackgroundImage = TombolFavOFF_Rsc
             End If
 
         Else

@@ -235,9 +235,9 @@ Public Class FmFlag
 
                 If (VALHALLA_MODE = True) Then
                     If (ModeFlag = "ALL") Then
-                        _l0020l_.PnlFlag.BackgroundImage = TombolFlagOFF_Rsc
+                        FormShading.PnlFlag.BackgroundImage = TombolFlagOFF_Rsc
                     Else
-                        _l0020l_.PnlFlag.BackgroundImage = TombolFlagON_Rsc
+                        FormShading.PnlFlag.BackgroundImage = TombolFlagON_Rsc
                     End If
                 Else
                     If (ModeFlag = "ALL") Then
@@ -264,9 +264,9 @@ Public Class FmFlag
                 Else
                     If (VALHALLA_MODE = True) Then
                         If (ModeTag = "ALL") Then
-                            _l0020l_.PnlTag.BackgroundImage = TombolTagOFF_Rsc
+                            FormShading.PnlTag.BackgroundImage = TombolTagOFF_Rsc
                         Else
-                            _l0020l_.PnlTag.BackgroundImage = TombolTagON_Rsc
+                            FormShading.PnlTag.BackgroundImage = TombolTagON_Rsc
                         End If
                     Else
                         If (ModeTag = "ALL") Then

@@ -32,18 +32,18 @@ Partial Public Class _l0023l_
         ' The title label fills the space from 20 px up to the leftmost button.
         LabelPlaylist.Width = LblDnPL.Left - LabelPlaylist.Left
 
-        ' The _l0020l_ panels are given the same bounds so they line up over these labels.
-        _l0020l_.PnlClrPL.Bounds = LblClrPL.Bounds
-        _l0020l_.PnlDelPL.Bounds = LabelDelPlayList.Bounds
-        _l0020l_.PnlTopPL.Bounds = LabelTopPlayList.Bounds
-        _l0020l_.PnlUPPL.Bounds = LabelUpPlayList.Bounds
-        _l0020l_.PnlDownPL.Bounds = LblDnPL.Bounds
+        ' The FormShading panels are given the same bounds so they line up over these labels.
+        FormShading.PnlClrPL.Bounds = LblClrPL.Bounds
+        FormShading.PnlDelPL.Bounds = LabelDelPlayList.Bounds
+        FormShading.PnlTopPL.Bounds = LabelTopPlayList.Bounds
+        FormShading.PnlUPPL.Bounds = LabelUpPlayList.Bounds
+        FormShading.PnlDownPL.Bounds = LblDnPL.Bounds
 
-        _l0020l_.PnlClrPL.BackgroundImage = PlayListButton_Rsc
-        _l0020l_.PnlDelPL.BackgroundImage = PlayListButton_Rsc
-        _l0020l_.PnlTopPL.BackgroundImage = PlayListButton_Rsc
-        _l0020l_.PnlUPPL.BackgroundImage = PlayListButton_Rsc
-        _l0020l_.PnlDownPL.BackgroundImage = PlayListButton_Rsc
+        FormShading.PnlClrPL.BackgroundImage = PlayListButton_Rsc
+        FormShading.PnlDelPL.BackgroundImage = PlayListButton_Rsc
+        FormShading.PnlTopPL.BackgroundImage = PlayListButton_Rsc
+        FormShading.PnlUPPL.BackgroundImage = PlayListButton_Rsc
+        FormShading.PnlDownPL.BackgroundImage = PlayListButton_Rsc
     End Sub
 
     Friend Sub AturGridTabel()
@@ -92,9 +92,9 @@ Partial Public Class _l0023l_
             End If
             ListGridLagu(i).BackgroundImage = Nothing
 
-            ' _l0020l_.ListGridLagu must already hold at least JumlahBarisData entries, matched
+            ' FormShading.ListGridLagu must already hold at least JumlahBarisData entries, matched
             ' by the same index.
-            _l0020l_.ListGridLagu(i).Bounds = ListGridLagu(i).Bounds
+            FormShading.ListGridLagu(i).Bounds = ListGridLagu(i).Bounds
             PanelTabelLagu.Controls.Add(ListGridLagu(i))
         Next
 
@@ -113,7 +113,7 @@ Partial Public Class _l0023l_
             End If
             ListGridPlayList(i).BackgroundImage = Nothing
 
-            _l0020l_.ListGridPlayList(i).Bounds = ListGridPlayList(i).Bounds
+            FormShading.ListGridPlayList(i).Bounds = ListGridPlayList(i).Bounds
             PanelTabelPlayList.Controls.Add(ListGridPlayList(i))
         Next
     End Sub
@@ -160,8 +160,8 @@ Partial Public Class _l0023l_
         PanelInnerPreview.Width = PanelPreview.Width - 10
         PanelInnerPreview.Height = PanelPreview.Height - 10
 
-        _l0020l_.PanelPreview.Bounds = PanelPreview.Bounds
-        _l0020l_.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
+        FormShading.PanelPreview.Bounds = PanelPreview.Bounds
+        FormShading.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
 
         PanelTombolPlayList.Height = TinggiBarisLagu
         PanelTombolPlayList.Left = PanelTabelLagu.Right + 5
@@ -316,13 +316,13 @@ Partial Public Class _l0023l_
 
     Friend Sub SelectBarisLagu(ByVal tIdx As Integer)
         ' Indexes out of range are ignored, and picking the current row does nothing.
-        ' IndeksTabelLagu must be a valid index in both this form's grid list and _l0020l_'s
+        ' IndeksTabelLagu must be a valid index in both this form's grid list and FormShading's
         ' grid list.
         If tIdx >= 0 And tIdx < ListGridLagu.Count Then
             If tIdx <> IndeksTabelLagu Then
                 ' The old row's highlight is cleared before IndeksTabelLagu changes. After the
                 ' change, the old index can no longer be reached.
-                _l0020l_.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGrid_Rsc
+                FormShading.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGrid_Rsc
                 ListGridLagu(IndeksTabelLagu).LabelAtas.ForeColor = Color.White
                 If Rsl = "SELVANIX" And NAMA_OUTLET.StartsWith("Valhalla") Then
                     ListGridLagu(IndeksTabelLagu).LabelBawah.ForeColor = Color.WhiteSmoke
@@ -331,9 +331,9 @@ Partial Public Class _l0023l_
                 End If
 
                 IndeksTabelLagu = tIdx
-                ' The selection background is drawn on _l0020l_'s grid, not on the grid in this
+                ' The selection background is drawn on FormShading's grid, not on the grid in this
                 ' form.
-                _l0020l_.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGridSelect_Rsc
+                FormShading.ListGridLagu(IndeksTabelLagu).BackgroundImage = TabelGridSelect_Rsc
                 ListGridLagu(IndeksTabelLagu).LabelAtas.ForeColor = Color.White
                 ListGridLagu(IndeksTabelLagu).LabelBawah.ForeColor = Color.White
             End If
@@ -501,8 +501,8 @@ Partial Public Class _l0023l_
             ListGridPlayList(i).Channel = "-1"
             ListGridPlayList(i).AudioTrack = "-1"
             ListGridPlayList(i).EQ = "0"
-            ' This also clears the selection background on _l0020l_'s playlist rows.
-            _l0020l_.ListGridPlayList(i).BackgroundImage = TabelGrid_Rsc
+            ' This also clears the selection background on FormShading's playlist rows.
+            FormShading.ListGridPlayList(i).BackgroundImage = TabelGrid_Rsc
         Next
     End Sub
 

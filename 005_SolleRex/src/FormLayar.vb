@@ -13,11 +13,11 @@ Partial Public Class _l0023l_
         If tIdx = IndeksTabelPlayList Then Exit Sub
         ' The old row is restored before the index is overwritten, so the current index must be
         ' valid here. At most one row stays highlighted.
-        _l0020l_.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGrid_Rsc
+        FormShading.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGrid_Rsc
         ListGridPlayList(IndeksTabelPlayList).LabelAtas.ForeColor = Color.White
         ListGridPlayList(IndeksTabelPlayList).LabelBawah.ForeColor = Color.White
         IndeksTabelPlayList = tIdx
-        _l0020l_.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGridSelect_Rsc
+        FormShading.ListGridPlayList(IndeksTabelPlayList).BackgroundImage = TabelGridSelect_Rsc
         ListGridPlayList(IndeksTabelPlayList).LabelAtas.ForeColor = Color.Wheat
         ListGridPlayList(IndeksTabelPlayList).LabelBawah.ForeColor = Color.Wheat
     End Sub
@@ -183,16 +183,16 @@ Partial Public Class _l0023l_
         ' marks.
         If Date.Now.Subtract(WNambahKuPlayList).TotalMilliseconds >= 2000 Then
             TimerNambahKuPlayList.Stop()
-            _l0020l_.PanelShadingTombol.Visible = False
+            FormShading.PanelShadingTombol.Visible = False
         Else
             If Rsl = "Northwind Reseller" Then
-                _l0020l_.PanelShadingTombol.Width = _l0022l_.BtnControl.Width + 10
-                _l0020l_.PanelShadingTombol.Left = _l0022l_.BtnControl.Left - 5
+                FormShading.PanelShadingTombol.Width = _l0022l_.BtnControl.Width + 10
+                FormShading.PanelShadingTombol.Left = _l0022l_.BtnControl.Left - 5
             Else
-                _l0020l_.PanelShadingTombol.Width = BtnPLayList.Width + 10
-                _l0020l_.PanelShadingTombol.Left = BtnPLayList.Left - 5
+                FormShading.PanelShadingTombol.Width = BtnPLayList.Width + 10
+                FormShading.PanelShadingTombol.Left = BtnPLayList.Left - 5
             End If
-            _l0020l_.PanelShadingTombol.Visible = Not _l0020l_.PanelShadingTombol.Visible
+            FormShading.PanelShadingTombol.Visible = Not FormShading.PanelShadingTombol.Visible
         End If
     End Sub
 
@@ -393,14 +393,14 @@ Partial Public Class _l0023l_
 
         SetFontCtrl()
         ' The keyboard is shrunk to end 5 px above the control panel before its keys are laid out
-        ' again. The result is then copied to _l0020l_'s panels.
+        ' again. The result is then copied to FormShading's panels.
         PanelKeyboard.Height = PanelControl.Top - PanelKeyboard.Top - 5
         ResetTinggiKeyboard()
-        _l0020l_.PanelKeyboard.Bounds = PanelKeyboard.Bounds
-        _l0020l_.PanelControl.Bounds = PanelControl.Bounds
-        ' With a single screen, _l0020l_'s keyboard spans the whole width.
+        FormShading.PanelKeyboard.Bounds = PanelKeyboard.Bounds
+        FormShading.PanelControl.Bounds = PanelControl.Bounds
+        ' With a single screen, FormShading's keyboard spans the whole width.
         If (JumlahLayar <= 1 Or Force1Screen) Then
-            _l0020l_.PanelKeyboard.Width = Me.Width
+            FormShading.PanelKeyboard.Width = Me.Width
         End If
         PanelTutupControl.Visible = False
     End Sub

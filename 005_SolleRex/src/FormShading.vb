@@ -1,4 +1,4 @@
-Public Class _l0020l_
+Public Class FormShading
     Friend ListGridLagu As List(Of DataGridKu)
     Friend ListGridPlayList As List(Of DataGridKu)
     Friend ListTombolKibod As List(Of Button)

@@ -3,7 +3,7 @@
     ''' <summary>
     ''' FormLoading calls this when the intro has run. It goes on from Lanjutkan, which has chosen
     ''' this form's screen and the player's: loads the tables, lays out the song screen's layers on
-    ''' this form's bounds (_l0020l_ shading, _l0023l_ songs, _l0018l_ scroll strip, _l0022l_ input on
+    ''' this form's bounds (FormShading shading, _l0023l_ songs, _l0018l_ scroll strip, _l0022l_ input on
     ''' top) and the player, shows them and starts what the edition and the mode need.
     ''' </summary>
     Friend Sub LanjutInit()
@@ -20,14 +20,14 @@
         Catch
         End Try
 
-        _l0020l_.Bounds = Bounds
+        FormShading.Bounds = Bounds
         _l0023l_.Bounds = Bounds
         _l0018l_.Bounds = Bounds
         _l0022l_.Bounds = Bounds
 
-        ' _l0020l_ makes its row grids first: _l0023l_'s layout gives them their bounds. The scroll
+        ' FormShading makes its row grids first: _l0023l_'s layout gives them their bounds. The scroll
         ' strip and the small keyboard follow the song list, and _l0022l_ copies them all.
-        _l0020l_.AturTampilan()
+        FormShading.AturTampilan()
         _l0023l_.AturTampilan()
         _l0023l_.SetKibodKitik()
         _l0018l_.AturTampilan()
@@ -37,8 +37,8 @@
 
         ' Each layer is owned by the one below it, so they stay in this order.
         _l0015l_.Show(Me)
-        _l0020l_.Show(_l0015l_)
-        _l0023l_.Show(_l0020l_)
+        FormShading.Show(_l0015l_)
+        _l0023l_.Show(FormShading)
         _l0018l_.Show(_l0023l_)
         _l0022l_.Show(_l0018l_)
         ' With a screen of its own for the player, _l0011l_ is the song screen's backdrop; the

@@ -211,7 +211,7 @@ Public Class _l0015l_
                     _l0023l_.BtnPlay.Text = "PLAYLIST EMPTY"
                     If _l0023l_.BtnPlay.Tag.ToString = "1" Then
                         If VALHALLA_MODE Then
-                            _l0020l_.PnlPlay.BackgroundImage = TombolPlay_Rsc
+                            FormShading.PnlPlay.BackgroundImage = TombolPlay_Rsc
                         Else
                             _l0023l_.BtnPlay.BackgroundImage = TombolPlay_Rsc
                         End If
@@ -223,7 +223,7 @@ Public Class _l0015l_
 
                     Else
                         If VALHALLA_MODE Then
-                            _l0020l_.PnlPlay.BackgroundImage = TombolPause_Rsc
+                            FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
                         Else
                             _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
                         End If
@@ -954,7 +954,7 @@ Public Class _l0015l_
                       _l0023l_.BtnPlay.Text = "PAUSE"
 
                       If VALHALLA_MODE Then
-                          _l0020l_.PnlPlay.BackgroundImage = TombolPause_Rsc
+                          FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
                       Else
                           _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
                       End If
@@ -1091,7 +1091,7 @@ Public Class _l0015l_
         _l0023l_.BtnPlay.Text = "PAUSE"
 
         If VALHALLA_MODE Then
-            _l0020l_.PnlPlay.BackgroundImage = TombolPause_Rsc
+            FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
         Else
             _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
         End If
@@ -1283,7 +1283,7 @@ Public Class _l0015l_
                               _l0023l_.BtnPlay.Text = "PLAY"
 
                               If VALHALLA_MODE Then
-                                  _l0020l_.PnlPlay.BackgroundImage = TombolPlay_Rsc
+                                  FormShading.PnlPlay.BackgroundImage = TombolPlay_Rsc
                               Else
                                   _l0023l_.BtnPlay.BackgroundImage = TombolPlay_Rsc
                               End If

@@ -9,19 +9,19 @@ Partial Public Class _l0022l_
     Inherits System.Windows.Forms.Form
 
     Sub AturValhallaView()
-        _l0020l_.PnlTransparan.Left = 0
-        _l0020l_.PnlTransparan.Top = 0
-        _l0020l_.PnlTransparan.Width = _l0020l_.Width
-        _l0020l_.PnlTransparan.Height = _l0020l_.Height
+        FormShading.PnlTransparan.Left = 0
+        FormShading.PnlTransparan.Top = 0
+        FormShading.PnlTransparan.Width = FormShading.Width
+        FormShading.PnlTransparan.Height = FormShading.Height
         ' The panel covers the whole form, so it is sent to the back to leave the other controls
         ' drawn over it.
-        _l0020l_.PnlTransparan.SendToBack()
-        _l0020l_.PnlTransparan.Visible = True
+        FormShading.PnlTransparan.SendToBack()
+        FormShading.PnlTransparan.Visible = True
 
         ' Filling a panel with its form's TransparencyKey makes it see-through, so whatever is
         ' behind that form shows in the preview area.
         _l0023l_.PanelPreview.BackColor = _l0023l_.TransparencyKey
-        _l0020l_.PanelPreview.BackColor = _l0020l_.TransparencyKey
+        FormShading.PanelPreview.BackColor = FormShading.TransparencyKey
         Me.PanelPreview.BackColor = Me.TransparencyKey
 
         Me.PanelTblMenu.Visible = True
@@ -84,16 +84,16 @@ Partial Public Class _l0022l_
         _l0023l_.TBCari.Width = _l0023l_.PanelCariTB.Width - 4
 
 
-        _l0020l_.PanelPencarian.Bounds = Me.PanelPencarian.Bounds
-        _l0020l_.PanelPencarian.Visible = True
+        FormShading.PanelPencarian.Bounds = Me.PanelPencarian.Bounds
+        FormShading.PanelPencarian.Visible = True
         ' These copies must come after the sizes above are set, or they take stale bounds.
-        _l0020l_.BtnCLR.Bounds = _l0023l_.BtnCLR.Bounds
-        _l0020l_.PanelCariTB.Bounds = _l0023l_.PanelCariTB.Bounds
+        FormShading.BtnCLR.Bounds = _l0023l_.BtnCLR.Bounds
+        FormShading.PanelCariTB.Bounds = _l0023l_.PanelCariTB.Bounds
         _l0023l_.PanelCariTB.BorderStyle = Windows.Forms.BorderStyle.None
 
         _l0023l_.BtnCLR.BackgroundImage = Nothing
-        _l0020l_.BtnCLR.BackgroundImage = My.Resources.BtnClearVhl
-        _l0020l_.PanelCariTB.BackgroundImage = My.Resources.PnlCariVhl
+        FormShading.BtnCLR.BackgroundImage = My.Resources.BtnClearVhl
+        FormShading.PanelCariTB.BackgroundImage = My.Resources.PnlCariVhl
 
 
         _l0023l_.PanelPreview.Bounds = Me.PanelPreview.Bounds
@@ -105,31 +105,31 @@ Partial Public Class _l0022l_
 
 
         _l0023l_.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
-        _l0020l_.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
-        _l0020l_.PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
+        FormShading.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
+        FormShading.PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
 
-        _l0020l_.PnlLogoValhalla.Visible = True
-        _l0020l_.PnlLogoValhalla.BackgroundImage = PanelLOGOValhalla_Rsc
-        _l0020l_.PnlLogoValhalla.Left = Me.PanelHelp.Right + 10
-        _l0020l_.PnlLogoValhalla.Top = 0
+        FormShading.PnlLogoValhalla.Visible = True
+        FormShading.PnlLogoValhalla.BackgroundImage = PanelLOGOValhalla_Rsc
+        FormShading.PnlLogoValhalla.Left = Me.PanelHelp.Right + 10
+        FormShading.PnlLogoValhalla.Top = 0
         ' The logo spans from 10 px right of the help button to 10 px from the form's right edge.
-        _l0020l_.PnlLogoValhalla.Width = Me.Width - _l0020l_.PnlLogoValhalla.Left - 10
-        _l0020l_.PnlLogoValhalla.Height = Me.Height * 15 / 100
+        FormShading.PnlLogoValhalla.Width = Me.Width - FormShading.PnlLogoValhalla.Left - 10
+        FormShading.PnlLogoValhalla.Height = Me.Height * 15 / 100
 
         Me.PanelTombolPlayList.Width = Me.Width * 32 / 100
         ' Right-aligned with a 10 px margin.
         Me.PanelTombolPlayList.Left = Me.Width - Me.PanelTombolPlayList.Width - 10
-        Me.PanelTombolPlayList.Top = _l0020l_.PnlLogoValhalla.Bottom + 10
+        Me.PanelTombolPlayList.Top = FormShading.PnlLogoValhalla.Bottom + 10
         Me.PanelTombolPlayList.Height = Me.Height * 6 / 100
 
-        _l0020l_.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
+        FormShading.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
         _l0023l_.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
 
-        _l0020l_.PanelPreview.Bounds = _l0023l_.PanelPreview.Bounds
-        _l0020l_.PanelInnerPreview.Bounds = _l0023l_.PanelInnerPreview.Bounds
+        FormShading.PanelPreview.Bounds = _l0023l_.PanelPreview.Bounds
+        FormShading.PanelInnerPreview.Bounds = _l0023l_.PanelInnerPreview.Bounds
 
 
-        _l0020l_.PanelPreview.BackgroundImage = TabelFrame_Rsc
+        FormShading.PanelPreview.BackgroundImage = TabelFrame_Rsc
 
         ' Both calls read PnlLogoValhalla and PanelTombolPlayList, so those two must be placed
         ' first. They also read PanelControl.Top as it stands at this point.
@@ -142,14 +142,14 @@ Partial Public Class _l0022l_
         _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         _l0018l_.AturTampilan()
         _l0008l_.AturTampilan()
-        _l0020l_.PanelShadingLagu.BackgroundImage = TabelGridSelect_Rsc
+        FormShading.PanelShadingLagu.BackgroundImage = TabelGridSelect_Rsc
         ' The highlight is placed from the first song row as it stands after the calls above. It
         ' extends 5 px beyond the row on every side.
-        _l0020l_.PanelShadingLagu.Left = _l0023l_.ListGridLagu(0).Left - 5
-        _l0020l_.PanelShadingLagu.Width = _l0023l_.ListGridLagu(0).Width + 10
-        _l0020l_.PanelShadingLagu.Top = _l0023l_.ListGridLagu(0).Top - 5
-        _l0020l_.PanelShadingLagu.Height = _l0023l_.ListGridLagu(0).Height + 10
-        _l0020l_.PanelShadingLagu.BringToFront()
+        FormShading.PanelShadingLagu.Left = _l0023l_.ListGridLagu(0).Left - 5
+        FormShading.PanelShadingLagu.Width = _l0023l_.ListGridLagu(0).Width + 10
+        FormShading.PanelShadingLagu.Top = _l0023l_.ListGridLagu(0).Top - 5
+        FormShading.PanelShadingLagu.Height = _l0023l_.ListGridLagu(0).Height + 10
+        FormShading.PanelShadingLagu.BringToFront()
 
         ' This must follow _l0018l_.AturTampilan so the bounds copied here are the ones it set.
         PnlScrollAll.Bounds = _l0018l_.PnlScrollAll.Bounds
@@ -175,32 +175,32 @@ Partial Public Class _l0022l_
 
 
         _l0023l_.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
-        _l0020l_.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
+        FormShading.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
 
 
-        _l0020l_.AturTampilan()
+        FormShading.AturTampilan()
         _l0023l_.AturGridTabel()
-        _l0020l_.PanelTabelPlayList.BackgroundImage = My.Resources.PLFrame_Rsc
-        _l0020l_.PanelTombolPlayList.BackgroundImage = My.Resources.PLTombolFrameRsc
-        _l0020l_.PanelShadingPL.BackgroundImage = TabelGridSelect_Rsc
-        _l0020l_.PanelShadingPL.Left = _l0023l_.ListGridPlayList(0).Left - 5
-        _l0020l_.PanelShadingPL.Width = _l0023l_.ListGridPlayList(0).Width + 10
-        _l0020l_.PanelShadingPL.Top = _l0023l_.ListGridPlayList(0).Top - 5
-        _l0020l_.PanelShadingPL.Height = _l0023l_.ListGridPlayList(0).Height + 10
-        _l0020l_.PanelShadingPL.SendToBack()
+        FormShading.PanelTabelPlayList.BackgroundImage = My.Resources.PLFrame_Rsc
+        FormShading.PanelTombolPlayList.BackgroundImage = My.Resources.PLTombolFrameRsc
+        FormShading.PanelShadingPL.BackgroundImage = TabelGridSelect_Rsc
+        FormShading.PanelShadingPL.Left = _l0023l_.ListGridPlayList(0).Left - 5
+        FormShading.PanelShadingPL.Width = _l0023l_.ListGridPlayList(0).Width + 10
+        FormShading.PanelShadingPL.Top = _l0023l_.ListGridPlayList(0).Top - 5
+        FormShading.PanelShadingPL.Height = _l0023l_.ListGridPlayList(0).Height + 10
+        FormShading.PanelShadingPL.SendToBack()
         _l0023l_.AturTombolPL()
 
 
-        _l0020l_.PnlClrPL.BackgroundImage = Nothing
-        _l0020l_.PnlDelPL.BackgroundImage = Nothing
-        _l0020l_.PnlTopPL.BackgroundImage = Nothing
-        _l0020l_.PnlUPPL.BackgroundImage = Nothing
-        _l0020l_.PnlDownPL.BackgroundImage = Nothing
+        FormShading.PnlClrPL.BackgroundImage = Nothing
+        FormShading.PnlDelPL.BackgroundImage = Nothing
+        FormShading.PnlTopPL.BackgroundImage = Nothing
+        FormShading.PnlUPPL.BackgroundImage = Nothing
+        FormShading.PnlDownPL.BackgroundImage = Nothing
     End Sub
     Sub ValhalaPanelAtas()
 
-        PanelAtas.Left = _l0020l_.PnlLogoValhalla.Left
-        PanelAtas.Top = _l0020l_.PnlLogoValhalla.Bottom + 10
+        PanelAtas.Left = FormShading.PnlLogoValhalla.Left
+        PanelAtas.Top = FormShading.PnlLogoValhalla.Bottom + 10
         ' Fills the gap between the logo's left edge and the playlist buttons, less 10 px. Height
         ' is replaced below by the fitted height.
         PanelAtas.Width = Me.PanelTombolPlayList.Left - PanelAtas.Left - 10
@@ -229,10 +229,10 @@ Partial Public Class _l0022l_
 
         ' PanelTombol is placed from this height, so this must come before it.
         PanelAtas.Height = _l0023l_.PanelAtas.Height
-        _l0020l_.PanelAtas.Bounds = PanelAtas.Bounds
+        FormShading.PanelAtas.Bounds = PanelAtas.Bounds
 
 
-        _l0020l_.BackColor = _l0020l_.TransparencyKey
+        FormShading.BackColor = FormShading.TransparencyKey
 
         PanelTombol.Left = PanelAtas.Left
         PanelTombol.Width = PanelAtas.Width
@@ -248,38 +248,38 @@ Partial Public Class _l0022l_
 
         ' Copied back so all three forms share the fitted bounds.
         PanelTombol.Bounds = _l0023l_.PanelTombol.Bounds
-        _l0020l_.PanelTombol.Bounds = PanelTombol.Bounds
+        FormShading.PanelTombol.Bounds = PanelTombol.Bounds
 
-        _l0020l_.PnlAtasVhl.Top = 0
-        _l0020l_.PnlAtasVhl.Left = 0
-        _l0020l_.PnlAtasVhl.Width = _l0020l_.PanelAtas.Width
-        _l0020l_.PnlAtasVhl.Height = _l0020l_.PanelAtas.Height
-        _l0020l_.PnlAtasVhl.Visible = True
+        FormShading.PnlAtasVhl.Top = 0
+        FormShading.PnlAtasVhl.Left = 0
+        FormShading.PnlAtasVhl.Width = FormShading.PanelAtas.Width
+        FormShading.PnlAtasVhl.Height = FormShading.PanelAtas.Height
+        FormShading.PnlAtasVhl.Visible = True
 
 
-        _l0020l_.PnlFav.Bounds = _l0023l_.PanelTblFav.Bounds
-        _l0020l_.PnlFav.BackgroundImage = TombolFavOFF_Rsc
+        FormShading.PnlFav.Bounds = _l0023l_.PanelTblFav.Bounds
+        FormShading.PnlFav.BackgroundImage = TombolFavOFF_Rsc
 
-        _l0020l_.PnlNewEntry.Bounds = _l0023l_.PanelTblNewEntry.Bounds
-        _l0020l_.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+        FormShading.PnlNewEntry.Bounds = _l0023l_.PanelTblNewEntry.Bounds
+        FormShading.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
 
-        _l0020l_.PnlTag.Bounds = _l0023l_.PanelTblTag.Bounds
-        _l0020l_.PnlTag.BackgroundImage = TombolTagOFF_Rsc
-        _l0020l_.PnlFlag.Bounds = _l0023l_.PanelTblFlag.Bounds
-        _l0020l_.PnlFlag.BackgroundImage = TombolFlagOFF_Rsc
+        FormShading.PnlTag.Bounds = _l0023l_.PanelTblTag.Bounds
+        FormShading.PnlTag.BackgroundImage = TombolTagOFF_Rsc
+        FormShading.PnlFlag.Bounds = _l0023l_.PanelTblFlag.Bounds
+        FormShading.PnlFlag.BackgroundImage = TombolFlagOFF_Rsc
 
-        ' Only _l0020l_ carries the button images. These panels keep matching bounds with no
+        ' Only FormShading carries the button images. These panels keep matching bounds with no
         ' image.
         _l0023l_.PanelTblFav.BackgroundImage = Nothing
         _l0023l_.PanelTblNewEntry.BackgroundImage = Nothing
         _l0023l_.PanelTblTag.BackgroundImage = Nothing
         _l0023l_.PanelTblFlag.BackgroundImage = Nothing
 
-        _l0020l_.PanelBtnPC.Bounds = _l0023l_.PanelBtnPC.Bounds
-        _l0020l_.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputerON
-        _l0020l_.PanelBtnPC.BackColor = Color.Transparent
-        _l0020l_.PanelBtnYT.Bounds = _l0023l_.PanelBtnYT.Bounds
-        _l0020l_.PanelBtnYT.BackgroundImage = My.Resources.TombolCloud
+        FormShading.PanelBtnPC.Bounds = _l0023l_.PanelBtnPC.Bounds
+        FormShading.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputerON
+        FormShading.PanelBtnPC.BackColor = Color.Transparent
+        FormShading.PanelBtnYT.Bounds = _l0023l_.PanelBtnYT.Bounds
+        FormShading.PanelBtnYT.BackgroundImage = My.Resources.TombolCloud
 
         _l0023l_.PanelBtnPC.BackgroundImage = Nothing
         _l0023l_.PanelBtnYT.BackgroundImage = Nothing
@@ -311,25 +311,25 @@ Partial Public Class _l0022l_
         _l0023l_.LblUserVhl.Font = _l0023l_.LblSearchVhl.Font
 
 
-        _l0020l_.PnlUserVhl.Visible = True
-        _l0020l_.PnlUserVhl.Bounds = _l0023l_.PnlUserVhl.Bounds
-        _l0020l_.PnlLblUserVhl.Bounds = _l0023l_.LblUserVhl.Bounds
-        _l0020l_.PnlLblSearchVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
-        _l0020l_.PnlLblKaraokeVhl.Bounds = _l0023l_.LblKaraokeVhl.Bounds
+        FormShading.PnlUserVhl.Visible = True
+        FormShading.PnlUserVhl.Bounds = _l0023l_.PnlUserVhl.Bounds
+        FormShading.PnlLblUserVhl.Bounds = _l0023l_.LblUserVhl.Bounds
+        FormShading.PnlLblSearchVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
+        FormShading.PnlLblKaraokeVhl.Bounds = _l0023l_.LblKaraokeVhl.Bounds
 
         ' The shader sits exactly over the search label and is brought in front of it.
-        _l0020l_.PnlUserShading.Bounds = _l0020l_.PnlLblSearchVhl.Bounds
-        _l0020l_.PnlUserShading.BackgroundImage = My.Resources.VhlShader
-        _l0020l_.PnlUserShading.BringToFront()
+        FormShading.PnlUserShading.Bounds = FormShading.PnlLblSearchVhl.Bounds
+        FormShading.PnlUserShading.BackgroundImage = My.Resources.VhlShader
+        FormShading.PnlUserShading.BringToFront()
 
         PnlUserVhl.Visible = True
         PnlUserVhl.Bounds = _l0023l_.PnlUserVhl.Bounds
         PnlLblSearchVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
         PnlLblKaraokeVhl.Bounds = _l0023l_.LblKaraokeVhl.Bounds
 
-        _l0020l_.PnlLblUserVhl.BackgroundImage = My.Resources.TombolUser
-        _l0020l_.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl
-        _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
+        FormShading.PnlLblUserVhl.BackgroundImage = My.Resources.TombolUser
+        FormShading.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl
+        FormShading.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
 
     End Sub
 

@@ -116,80 +116,80 @@ Partial Public Class _l0022l_
 
         ' PanelControl takes the form's TransparencyKey colour, so it shows through to the
         ' PanelCtrlValhalla overlay sized to match below.
-        _l0020l_.PanelControl.BackColor = _l0020l_.TransparencyKey
-        _l0020l_.PanelCtrlValhalla.Left = 0
-        _l0020l_.PanelCtrlValhalla.Top = 0
-        _l0020l_.PanelCtrlValhalla.Width = _l0020l_.PanelControl.Width
-        _l0020l_.PanelCtrlValhalla.Height = _l0020l_.PanelControl.Height
-        _l0020l_.PanelCtrlValhalla.Visible = True
+        FormShading.PanelControl.BackColor = FormShading.TransparencyKey
+        FormShading.PanelCtrlValhalla.Left = 0
+        FormShading.PanelCtrlValhalla.Top = 0
+        FormShading.PanelCtrlValhalla.Width = FormShading.PanelControl.Width
+        FormShading.PanelCtrlValhalla.Height = FormShading.PanelControl.Height
+        FormShading.PanelCtrlValhalla.Visible = True
 
         ''Button kiri bawah-atas
-        _l0020l_.PnlMoreLeft.Bounds = _l0023l_.BtnMoreLeft.Bounds
-        _l0020l_.PnlMoreLeft.BackgroundImage = TombolKibod_Rsc
+        FormShading.PnlMoreLeft.Bounds = _l0023l_.BtnMoreLeft.Bounds
+        FormShading.PnlMoreLeft.BackgroundImage = TombolKibod_Rsc
 
-        _l0020l_.PnlPitchMin.Bounds = _l0023l_.LblPitchMin.Bounds
+        FormShading.PnlPitchMin.Bounds = _l0023l_.LblPitchMin.Bounds
         ' The labels' bounds are relative to PnlPitch. Adding PnlPitch's offset puts the overlay
         ' in PanelControl coordinates, so it lines up with the label on the other screen.
-        _l0020l_.PnlPitchMin.Left += _l0023l_.PnlPitch.Left
-        _l0020l_.PnlPitchMin.Top += _l0023l_.PnlPitch.Top
-        _l0020l_.PnlPitchMin.BackgroundImage = TombolKibod_Rsc
+        FormShading.PnlPitchMin.Left += _l0023l_.PnlPitch.Left
+        FormShading.PnlPitchMin.Top += _l0023l_.PnlPitch.Top
+        FormShading.PnlPitchMin.BackgroundImage = TombolKibod_Rsc
 
-        _l0020l_.PnlPitch.Bounds = _l0023l_.LblPitchLbl.Bounds
-        _l0020l_.PnlPitch.Left += _l0023l_.PnlPitch.Left
-        _l0020l_.PnlPitch.Top += _l0023l_.PnlPitch.Top
+        FormShading.PnlPitch.Bounds = _l0023l_.LblPitchLbl.Bounds
+        FormShading.PnlPitch.Left += _l0023l_.PnlPitch.Left
+        FormShading.PnlPitch.Top += _l0023l_.PnlPitch.Top
         ' One background covers both the label and the value, because LblPitchVal starts right at
         ' LblPitchLbl.Right with no gap.
-        _l0020l_.PnlPitch.Width = _l0023l_.LblPitchVal.Right - _l0023l_.LblPitchLbl.Left
-        _l0020l_.PnlPitch.BackgroundImage = TombolSpasi_Rsc
+        FormShading.PnlPitch.Width = _l0023l_.LblPitchVal.Right - _l0023l_.LblPitchLbl.Left
+        FormShading.PnlPitch.BackgroundImage = TombolSpasi_Rsc
 
-        _l0020l_.PnlPitchPlus.Bounds = _l0023l_.LblPitchPlus.Bounds
-        _l0020l_.PnlPitchPlus.Left += _l0023l_.PnlPitch.Left
-        _l0020l_.PnlPitchPlus.Top += _l0023l_.PnlPitch.Top
-        _l0020l_.PnlPitchPlus.BackgroundImage = TombolKibod_Rsc
+        FormShading.PnlPitchPlus.Bounds = _l0023l_.LblPitchPlus.Bounds
+        FormShading.PnlPitchPlus.Left += _l0023l_.PnlPitch.Left
+        FormShading.PnlPitchPlus.Top += _l0023l_.PnlPitch.Top
+        FormShading.PnlPitchPlus.BackgroundImage = TombolKibod_Rsc
 
         'tombol vokal, rewind play next mute
-        _l0020l_.PnlVokal.Bounds = _l0023l_.BtnVokal.Bounds
-        _l0020l_.PnlVokal.BackgroundImage = TombolSpasi_Rsc
+        FormShading.PnlVokal.Bounds = _l0023l_.BtnVokal.Bounds
+        FormShading.PnlVokal.BackgroundImage = TombolSpasi_Rsc
 
-        _l0020l_.PnlRewind.Bounds = _l0023l_.BtnRewind.Bounds
-        _l0020l_.PnlRewind.BackgroundImage = TombolSpasi_Rsc
+        FormShading.PnlRewind.Bounds = _l0023l_.BtnRewind.Bounds
+        FormShading.PnlRewind.BackgroundImage = TombolSpasi_Rsc
 
-        _l0020l_.PnlPlay.Bounds = _l0023l_.BtnPlay.Bounds
-        _l0020l_.PnlPlay.BackgroundImage = TombolSpasi_Rsc
+        FormShading.PnlPlay.Bounds = _l0023l_.BtnPlay.Bounds
+        FormShading.PnlPlay.BackgroundImage = TombolSpasi_Rsc
 
-        _l0020l_.PnlNext.Bounds = _l0023l_.BtnNext.Bounds
-        _l0020l_.PnlNext.BackgroundImage = TombolSpasi_Rsc
+        FormShading.PnlNext.Bounds = _l0023l_.BtnNext.Bounds
+        FormShading.PnlNext.BackgroundImage = TombolSpasi_Rsc
 
         'PnlMute
-        _l0020l_.PnlMute.Bounds = _l0023l_.BtnMute.Bounds
-        _l0020l_.PnlMute.BackgroundImage = TombolSpasi_Rsc
+        FormShading.PnlMute.Bounds = _l0023l_.BtnMute.Bounds
+        FormShading.PnlMute.BackgroundImage = TombolSpasi_Rsc
 
 
         ''Button kanan bawah-atas
 
-        _l0020l_.PnlVolMin.Bounds = _l0023l_.LblVolMin.Bounds
-        _l0020l_.PnlVolMin.Left += _l0023l_.PnlVolume.Left
-        _l0020l_.PnlVolMin.Top += _l0023l_.PnlVolume.Top
-        _l0020l_.PnlVolMin.BackgroundImage = TombolKibod_Rsc
+        FormShading.PnlVolMin.Bounds = _l0023l_.LblVolMin.Bounds
+        FormShading.PnlVolMin.Left += _l0023l_.PnlVolume.Left
+        FormShading.PnlVolMin.Top += _l0023l_.PnlVolume.Top
+        FormShading.PnlVolMin.BackgroundImage = TombolKibod_Rsc
 
-        _l0020l_.PnlVolume.Bounds = _l0023l_.LblVolLbl.Bounds
-        _l0020l_.PnlVolume.Left += _l0023l_.PnlVolume.Left
-        _l0020l_.PnlVolume.Top += _l0023l_.PnlVolume.Top
-        _l0020l_.PnlVolume.Width = _l0023l_.LblVolVal.Right - _l0023l_.LblVolLbl.Left
-        _l0020l_.PnlVolume.BackgroundImage = TombolSpasi_Rsc
+        FormShading.PnlVolume.Bounds = _l0023l_.LblVolLbl.Bounds
+        FormShading.PnlVolume.Left += _l0023l_.PnlVolume.Left
+        FormShading.PnlVolume.Top += _l0023l_.PnlVolume.Top
+        FormShading.PnlVolume.Width = _l0023l_.LblVolVal.Right - _l0023l_.LblVolLbl.Left
+        FormShading.PnlVolume.BackgroundImage = TombolSpasi_Rsc
 
-        _l0020l_.PnlVolPlus.Bounds = _l0023l_.LblVolPlus.Bounds
-        _l0020l_.PnlVolPlus.Left += _l0023l_.PnlVolume.Left
-        _l0020l_.PnlVolPlus.Top += _l0023l_.PnlVolume.Top
-        _l0020l_.PnlVolPlus.BackgroundImage = TombolKibod_Rsc
+        FormShading.PnlVolPlus.Bounds = _l0023l_.LblVolPlus.Bounds
+        FormShading.PnlVolPlus.Left += _l0023l_.PnlVolume.Left
+        FormShading.PnlVolPlus.Top += _l0023l_.PnlVolume.Top
+        FormShading.PnlVolPlus.BackgroundImage = TombolKibod_Rsc
 
-        _l0020l_.PnlMoreRight.Bounds = _l0023l_.BtnMoreRight.Bounds
-        _l0020l_.PnlMoreRight.BackgroundImage = TombolKibod_Rsc
+        FormShading.PnlMoreRight.Bounds = _l0023l_.BtnMoreRight.Bounds
+        FormShading.PnlMoreRight.BackgroundImage = TombolKibod_Rsc
 
         _l0023l_.PanelShadingAtas.Left = (_l0023l_.PanelAtas.Width - _l0023l_.PanelShadingAtas.Width) / 2
-        _l0020l_.PanelShadingTombol.Bounds = _l0023l_.PanelShadingAtas.Bounds
+        FormShading.PanelShadingTombol.Bounds = _l0023l_.PanelShadingAtas.Bounds
         ' The shading is recentred within PanelTombol's own width, not PanelAtas's.
-        _l0020l_.PanelShadingTombol.Left = (_l0020l_.PanelTombol.Width - _l0020l_.PanelShadingTombol.Width) / 2
+        FormShading.PanelShadingTombol.Left = (FormShading.PanelTombol.Width - FormShading.PanelShadingTombol.Width) / 2
     End Sub
 
     Private Sub ResetKibodValhalla()
@@ -204,12 +204,12 @@ Partial Public Class _l0022l_
 
         ' Both companion screens get the same bounds, so the keys and their backgrounds line up.
         _l0023l_.PanelKeyboard.Bounds = PanelKeyboard.Bounds
-        _l0020l_.PanelKeyboard.Bounds = PanelKeyboard.Bounds
+        FormShading.PanelKeyboard.Bounds = PanelKeyboard.Bounds
 
         _l0023l_.PanelKeyboard.BackgroundImage = Nothing
         _l0023l_.PanelKeyboard.BackColor = _l0023l_.TransparencyKey
-        _l0020l_.PanelKeyboard.BackgroundImage = Nothing
-        _l0020l_.PanelKeyboard.BackColor = _l0020l_.TransparencyKey
+        FormShading.PanelKeyboard.BackgroundImage = Nothing
+        FormShading.PanelKeyboard.BackColor = FormShading.TransparencyKey
 
         Dim KlrncatasBwh As Integer = 7, KlrncatasKrn As Integer = 3
         Dim KolomKiri As Integer = 10
@@ -280,7 +280,7 @@ Partial Public Class _l0022l_
         Next
         If FontKibodSebelumnya IsNot Nothing Then FontKibodSebelumnya.Dispose()
         FontKibodSebelumnya = Font_TombolKibod
-        _l0020l_.SetBGKibodValhalla()
+        FormShading.SetBGKibodValhalla()
 
     End Sub
 

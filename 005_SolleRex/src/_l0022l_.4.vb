@@ -180,17 +180,17 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub PanelTombolPlayList_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTombolPlayList.MouseEnter
-        _l0020l_.PnlShadingTombolPL.Visible = True
+        FormShading.PnlShadingTombolPL.Visible = True
     End Sub
 
     Private Sub PanelTombolPlayList_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTombolPlayList.MouseLeave
-        _l0020l_.PnlShadingTombolPL.Visible = False
+        FormShading.PnlShadingTombolPL.Visible = False
     End Sub
 
     Private Sub PanelTombolPlayList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTombolPlayList.MouseDown
         BunikenKbdKtk()
         SetTabelLaguFokus(False)
-        _l0020l_.PnlShadingTombolPL.BackColor = Color.DarkGoldenrod
+        FormShading.PnlShadingTombolPL.BackColor = Color.DarkGoldenrod
     End Sub
 
     Friend Sub SetPLDown()
@@ -316,22 +316,22 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub PanelTombolPlayList_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTombolPlayList.MouseUp
-        _l0020l_.PnlShadingTombolPL.BackColor = Color.Blue
+        FormShading.PnlShadingTombolPL.BackColor = Color.Blue
 
         ' Playlist buttons act on release, and the label's area starts at X 0.
         If e.X >= 0 And e.X < _l0023l_.LabelPlaylist.Right Then
             ' In VALHALLA_MODE the playlist menu is never shown. Otherwise it opens just below the
             ' label.
             If VALHALLA_MODE = False Then CMSPlayList.Show(_l0023l_.LabelPlaylist, 0, _l0023l_.LabelPlaylist.Height)
-        ElseIf e.X >= _l0020l_.PnlDownPL.Left And e.X < _l0020l_.PnlDownPL.Right Then
+        ElseIf e.X >= FormShading.PnlDownPL.Left And e.X < FormShading.PnlDownPL.Right Then
             SetPLDown()
-        ElseIf e.X >= _l0020l_.PnlUPPL.Left And e.X < _l0020l_.PnlUPPL.Right Then
+        ElseIf e.X >= FormShading.PnlUPPL.Left And e.X < FormShading.PnlUPPL.Right Then
             SetPLUp()
-        ElseIf e.X >= _l0020l_.PnlTopPL.Left And e.X < _l0020l_.PnlTopPL.Right Then
+        ElseIf e.X >= FormShading.PnlTopPL.Left And e.X < FormShading.PnlTopPL.Right Then
             SetPLTop()
-        ElseIf e.X >= _l0020l_.PnlDelPL.Left And e.X < _l0020l_.PnlDelPL.Right Then
+        ElseIf e.X >= FormShading.PnlDelPL.Left And e.X < FormShading.PnlDelPL.Right Then
             SetDelPL()
-        ElseIf e.X >= _l0020l_.PnlClrPL.Left And e.X < _l0020l_.PnlClrPL.Right Then
+        ElseIf e.X >= FormShading.PnlClrPL.Left And e.X < FormShading.PnlClrPL.Right Then
             SetClrPL()
         End If
     End Sub
@@ -341,17 +341,17 @@ Partial Public Class _l0022l_
 
         If e.X >= 0 And e.X < _l0023l_.LabelPlaylist.Right Then
             ' The shading takes the full bounds of the hovered button.
-            _l0020l_.PnlShadingTombolPL.Bounds = _l0023l_.LabelPlaylist.Bounds
-        ElseIf e.X >= _l0020l_.PnlDownPL.Left And e.X < _l0020l_.PnlDownPL.Right Then
-            _l0020l_.PnlShadingTombolPL.Bounds = _l0020l_.PnlDownPL.Bounds
-        ElseIf e.X >= _l0020l_.PnlUPPL.Left And e.X < _l0020l_.PnlUPPL.Right Then
-            _l0020l_.PnlShadingTombolPL.Bounds = _l0020l_.PnlUPPL.Bounds
-        ElseIf e.X >= _l0020l_.PnlTopPL.Left And e.X < _l0020l_.PnlTopPL.Right Then
-            _l0020l_.PnlShadingTombolPL.Bounds = _l0020l_.PnlTopPL.Bounds
-        ElseIf e.X >= _l0020l_.PnlDelPL.Left And e.X < _l0020l_.PnlDelPL.Right Then
-            _l0020l_.PnlShadingTombolPL.Bounds = _l0020l_.PnlDelPL.Bounds
-        ElseIf e.X >= _l0020l_.PnlClrPL.Left And e.X < _l0020l_.PnlClrPL.Right Then
-            _l0020l_.PnlShadingTombolPL.Bounds = _l0020l_.PnlClrPL.Bounds
+            FormShading.PnlShadingTombolPL.Bounds = _l0023l_.LabelPlaylist.Bounds
+        ElseIf e.X >= FormShading.PnlDownPL.Left And e.X < FormShading.PnlDownPL.Right Then
+            FormShading.PnlShadingTombolPL.Bounds = FormShading.PnlDownPL.Bounds
+        ElseIf e.X >= FormShading.PnlUPPL.Left And e.X < FormShading.PnlUPPL.Right Then
+            FormShading.PnlShadingTombolPL.Bounds = FormShading.PnlUPPL.Bounds
+        ElseIf e.X >= FormShading.PnlTopPL.Left And e.X < FormShading.PnlTopPL.Right Then
+            FormShading.PnlShadingTombolPL.Bounds = FormShading.PnlTopPL.Bounds
+        ElseIf e.X >= FormShading.PnlDelPL.Left And e.X < FormShading.PnlDelPL.Right Then
+            FormShading.PnlShadingTombolPL.Bounds = FormShading.PnlDelPL.Bounds
+        ElseIf e.X >= FormShading.PnlClrPL.Left And e.X < FormShading.PnlClrPL.Right Then
+            FormShading.PnlShadingTombolPL.Bounds = FormShading.PnlClrPL.Bounds
         End If
     End Sub
 

@@ -129,7 +129,7 @@ Partial Public Class _l0022l_
             Dim i As Integer = Int((e.Y - 10) / TinggiBarisLagu)
             If i >= 0 And i < TabelLagu.Rows.Count - IndeksAwalTabelLagu And i < My.Forms._l0023l_.ListGridLagu.Count Then 'memastikan nanti ada isinya
                 If i < My.Forms._l0023l_.ListGridLagu.Count Then
-                    My.Forms._l0020l_.PanelShadingLagu.Top = My.Forms._l0023l_.ListGridLagu.Item(i).Top - 5
+                    My.Forms.FormShading.PanelShadingLagu.Top = My.Forms._l0023l_.ListGridLagu.Item(i).Top - 5
                 End If
             End If
         End If
@@ -317,11 +317,11 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub PanelTabelPlayList_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTabelPlayList.MouseEnter
-        My.Forms._l0020l_.PanelShadingPL.Visible = True
+        My.Forms.FormShading.PanelShadingPL.Visible = True
     End Sub
 
     Private Sub PanelTabelPlayList_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTabelPlayList.MouseLeave
-        My.Forms._l0020l_.PanelShadingPL.Visible = False
+        My.Forms.FormShading.PanelShadingPL.Visible = False
     End Sub
 
     Private Sub PanelTabelPlayList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTabelPlayList.MouseDown
@@ -470,7 +470,7 @@ Partial Public Class _l0022l_
             Dim i As Integer = Int((e.Y - 10) / TinggiBarisPlayList)
             If i >= 0 And i < TabelPlayList.Rows.Count - IndeksAwalTabelPlayList And i < My.Forms._l0023l_.ListGridPlayList.Count Then 'memastikan nanti ada isinya
                 If i < My.Forms._l0023l_.ListGridPlayList.Count Then
-                    My.Forms._l0020l_.PanelShadingPL.Top = My.Forms._l0023l_.ListGridPlayList.Item(i).Top - 5
+                    My.Forms.FormShading.PanelShadingPL.Top = My.Forms._l0023l_.ListGridPlayList.Item(i).Top - 5
                 End If
             End If
         End If
@@ -486,7 +486,7 @@ Partial Public Class _l0022l_
 
         BunikenKbdKtk()
 
-        My.Forms._l0020l_.PanelShadingTombol.BackgroundImage = My.Resources.shading
+        My.Forms.FormShading.PanelShadingTombol.BackgroundImage = My.Resources.shading
         Dim PCSwitch As Boolean = False
 
         ' With two screens, the mode buttons are stacked and hit-tested by e.Y, edges included.
@@ -609,7 +609,7 @@ Partial Public Class _l0022l_
     End Sub
 
     ''' <summary>
-    ''' Switches one shared area between the preview and the playlist on _l0023l_, on _l0020l_ and
+    ''' Switches one shared area between the preview and the playlist on _l0023l_, on FormShading and
     ''' on this form. The Play image marks the active button.
     ''' </summary>
     Friend Sub SetPreview1Layar()
@@ -622,8 +622,8 @@ Partial Public Class _l0022l_
             My.Forms._l0023l_.PanelPreview.Visible = True
             My.Forms._l0023l_.PanelTabelPlayList.Visible = False
             My.Forms._l0023l_.PanelTombolPlayList.Visible = False
-            My.Forms._l0020l_.PanelTabelPlayList.Visible = False
-            My.Forms._l0020l_.PanelTombolPlayList.Visible = False
+            My.Forms.FormShading.PanelTabelPlayList.Visible = False
+            My.Forms.FormShading.PanelTombolPlayList.Visible = False
 
 
             PanelPreview.Visible = True
@@ -638,8 +638,8 @@ Partial Public Class _l0022l_
             My.Forms._l0023l_.PanelPreview.Visible = False
             My.Forms._l0023l_.PanelTabelPlayList.Visible = True
             My.Forms._l0023l_.PanelTombolPlayList.Visible = True
-            My.Forms._l0020l_.PanelTabelPlayList.Visible = True
-            My.Forms._l0020l_.PanelTombolPlayList.Visible = True
+            My.Forms.FormShading.PanelTabelPlayList.Visible = True
+            My.Forms.FormShading.PanelTombolPlayList.Visible = True
 
             PanelPreview.Visible = False
             PanelTombolPlayList.Visible = True
@@ -658,8 +658,8 @@ Partial Public Class _l0022l_
         My.Forms._l0023l_.PanelBtnYT.BackgroundImage = TombolPause_Rsc
         My.Forms._l0023l_.PanelBtnDorreza.BackgroundImage = TombolPlay_Rsc
 
-        My.Forms._l0020l_.PanelBtnPC.BackColor = Color.Transparent
-        My.Forms._l0020l_.PanelBtnYT.BackColor = Color.Transparent
+        My.Forms.FormShading.PanelBtnPC.BackColor = Color.Transparent
+        My.Forms.FormShading.PanelBtnYT.BackColor = Color.Transparent
 
         My.Forms._l0023l_.BtnTitle.Visible = False
         My.Forms._l0023l_.BtnArtist.Visible = False

@@ -4,13 +4,13 @@ Partial Public Class _l0022l_
 #Region "PILIHAN SERVER"
     Private Sub SetYTView()
         If VALHALLA_MODE Then
-            _l0020l_.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputer
-            _l0020l_.PanelBtnYT.BackgroundImage = My.Resources.TombolCloudON
-            _l0020l_.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhlON
+            FormShading.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputer
+            FormShading.PanelBtnYT.BackgroundImage = My.Resources.TombolCloudON
+            FormShading.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhlON
             If KaraokeKeyword Then
-                _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhlON
+                FormShading.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhlON
             Else
-                _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
+                FormShading.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
             End If
             ' The first switch to online runs a fresh search. Later switches rebuild the grid from
             ' the existing list and select its first row.
@@ -34,9 +34,9 @@ Partial Public Class _l0022l_
             _l0023l_.PanelBtnYT.BackgroundImage = TombolPlay_Rsc
             _l0023l_.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
 
-            _l0020l_.PanelBtnPC.BackColor = Color.Transparent
-            _l0020l_.PanelBtnYT.BackColor = Color.Blue
-            _l0020l_.PanelBtnWeb.BackColor = Color.Transparent
+            FormShading.PanelBtnPC.BackColor = Color.Transparent
+            FormShading.PanelBtnYT.BackColor = Color.Blue
+            FormShading.PanelBtnWeb.BackColor = Color.Transparent
 
             _l0023l_.BtnTitle.Visible = False
             _l0023l_.BtnArtist.Visible = False
@@ -53,8 +53,8 @@ Partial Public Class _l0022l_
                 _l0023l_.BtnCLR.Left = _l0023l_.PanelPencarian.Width - _l0023l_.BtnCLR.Width - 10
                 _l0023l_.PanelCariTB.Width = _l0023l_.BtnCLR.Left - _l0023l_.PanelCariTB.Left - 10
 
-                _l0020l_.PanelBtnPC.BackColor = Color.Transparent
-                _l0020l_.PanelBtnYT.BackColor = Color.Transparent
+                FormShading.PanelBtnPC.BackColor = Color.Transparent
+                FormShading.PanelBtnYT.BackColor = Color.Transparent
             Else
                 _l0023l_.BtnKaraokeSearch.Visible = True
                 ' BtnSmart is 140% of BtnTitle's width, so a 100 px title button gives 140.
@@ -99,10 +99,10 @@ Partial Public Class _l0022l_
 
     Private Sub SetPCView()
         If VALHALLA_MODE Then
-            _l0020l_.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputerON
-            _l0020l_.PanelBtnYT.BackgroundImage = My.Resources.TombolCloud
-            _l0020l_.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl
-            _l0020l_.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
+            FormShading.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputerON
+            FormShading.PanelBtnYT.BackgroundImage = My.Resources.TombolCloud
+            FormShading.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl
+            FormShading.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
         Else
             _l0023l_.BtnKaraokeSearch.Visible = False
             If _l0023l_.PnlQROke86.Visible Then
@@ -137,9 +137,9 @@ Partial Public Class _l0022l_
                 _l0023l_.PanelBtnYT.BackgroundImage = TombolPause_Rsc
                 _l0023l_.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
 
-                _l0020l_.PanelBtnPC.BackColor = Color.Blue
-                _l0020l_.PanelBtnYT.BackColor = Color.Transparent
-                _l0020l_.PanelBtnWeb.BackColor = Color.Transparent
+                FormShading.PanelBtnPC.BackColor = Color.Blue
+                FormShading.PanelBtnYT.BackColor = Color.Transparent
+                FormShading.PanelBtnWeb.BackColor = Color.Transparent
 
                 _l0023l_.PanelCariTB.Left = _l0023l_.BtnCLR.Right
                 _l0023l_.PanelCariTB.Width = _l0023l_.BtnArtist.Left - _l0023l_.PanelCariTB.Left
@@ -170,15 +170,15 @@ Partial Public Class _l0022l_
 #End Region
 
     Private Sub PanelTombol_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTombol.MouseEnter
-        _l0020l_.PanelShadingTombol.Visible = True
+        FormShading.PanelShadingTombol.Visible = True
     End Sub
 
     Private Sub PanelTombol_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelTombol.MouseLeave
-        _l0020l_.PanelShadingTombol.Visible = False
+        FormShading.PanelShadingTombol.Visible = False
     End Sub
 
     Private Sub PanelTombol_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PanelTombol.MouseUp
-        _l0020l_.PanelShadingTombol.BackgroundImage = My.Resources.shading2
+        FormShading.PanelShadingTombol.BackgroundImage = My.Resources.shading2
     End Sub
 
     Private Sub PanelTombol_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTombol.MouseMove
@@ -194,7 +194,7 @@ Partial Public Class _l0022l_
             ' The bounds are strict, so the top and bottom edge pixels of a button do not count as
             ' a hit.
             If e.Y < _l0023l_.PanelBtnPC.Bottom And e.Y > _l0023l_.PanelBtnPC.Top Then
-                _l0020l_.PanelShadingTombol.Top = _l0023l_.PanelBtnPC.Top - 5
+                FormShading.PanelShadingTombol.Top = _l0023l_.PanelBtnPC.Top - 5
                 Exit Sub
             End If
 
@@ -202,15 +202,15 @@ Partial Public Class _l0022l_
             ' chain, so the Dorreza button is not tested for that position.
             If e.Y < _l0023l_.PanelBtnYT.Bottom And e.Y > _l0023l_.PanelBtnYT.Top Then
                 If YoutubeEnable Then
-                    _l0020l_.PanelShadingTombol.Top = _l0023l_.PanelBtnYT.Top - 5
+                    FormShading.PanelShadingTombol.Top = _l0023l_.PanelBtnYT.Top - 5
                     Exit Sub
                 End If
             ElseIf e.Y < _l0023l_.PanelBtnDorreza.Bottom And e.Y > _l0023l_.PanelBtnDorreza.Top Then
                 If DriveEnable Then
-                    _l0020l_.PanelShadingTombol.Top = _l0023l_.PanelBtnDorreza.Top - 5
+                    FormShading.PanelShadingTombol.Top = _l0023l_.PanelBtnDorreza.Top - 5
                     Exit Sub
                 ElseIf _l0023l_.BtnCW.Visible Then
-                    _l0020l_.PanelShadingTombol.Top = _l0023l_.BtnCW.Top - 5
+                    FormShading.PanelShadingTombol.Top = _l0023l_.BtnCW.Top - 5
                     Exit Sub
                 End If
             End If
@@ -219,34 +219,34 @@ Partial Public Class _l0022l_
             If e.X < _l0023l_.PanelBtnPC.Right And e.X > _l0023l_.PanelBtnPC.Left Then
                 ' The shading is 10 px wider than the button and starts 5 px to its left, giving a
                 ' 5 px margin on each side. For a 60 px button it becomes 70 px wide.
-                _l0020l_.PanelShadingTombol.Width = _l0023l_.PanelBtnPC.Width + 10
-                _l0020l_.PanelShadingTombol.Left = _l0023l_.PanelBtnPC.Left - 5
+                FormShading.PanelShadingTombol.Width = _l0023l_.PanelBtnPC.Width + 10
+                FormShading.PanelShadingTombol.Left = _l0023l_.PanelBtnPC.Left - 5
                 Exit Sub
             End If
 
             If e.X < _l0023l_.PanelBtnYT.Right And e.X > _l0023l_.PanelBtnYT.Left Then
                 If YoutubeEnable Then
-                    _l0020l_.PanelShadingTombol.Width = _l0023l_.PanelBtnYT.Width + 10
-                    _l0020l_.PanelShadingTombol.Left = _l0023l_.PanelBtnYT.Left - 5
+                    FormShading.PanelShadingTombol.Width = _l0023l_.PanelBtnYT.Width + 10
+                    FormShading.PanelShadingTombol.Left = _l0023l_.PanelBtnYT.Left - 5
                     Exit Sub
                 End If
             ElseIf e.X < _l0023l_.PanelBtnDorreza.Right And e.X > _l0023l_.PanelBtnDorreza.Left Then
                 If DriveEnable Or ClientMode Then
-                    _l0020l_.PanelShadingTombol.Width = _l0023l_.PanelBtnDorreza.Width + 10
-                    _l0020l_.PanelShadingTombol.Left = _l0023l_.PanelBtnDorreza.Left - 5
+                    FormShading.PanelShadingTombol.Width = _l0023l_.PanelBtnDorreza.Width + 10
+                    FormShading.PanelShadingTombol.Left = _l0023l_.PanelBtnDorreza.Left - 5
                     Exit Sub
                 ElseIf _l0023l_.BtnCW.Visible Then
-                    _l0020l_.PanelShadingTombol.Width = _l0023l_.BtnCW.Width + 10
-                    _l0020l_.PanelShadingTombol.Left = _l0023l_.BtnCW.Left - 5
+                    FormShading.PanelShadingTombol.Width = _l0023l_.BtnCW.Width + 10
+                    FormShading.PanelShadingTombol.Left = _l0023l_.BtnCW.Left - 5
                     Exit Sub
                 End If
             ElseIf e.X < _l0023l_.BtnPreview.Right And e.X > _l0023l_.BtnPreview.Left Then
-                _l0020l_.PanelShadingTombol.Width = _l0023l_.BtnPreview.Width + 10
-                _l0020l_.PanelShadingTombol.Left = _l0023l_.BtnPreview.Left - 5
+                FormShading.PanelShadingTombol.Width = _l0023l_.BtnPreview.Width + 10
+                FormShading.PanelShadingTombol.Left = _l0023l_.BtnPreview.Left - 5
                 Exit Sub
             ElseIf e.X < _l0023l_.BtnPLayList.Right And e.X > _l0023l_.BtnPLayList.Left Then
-                _l0020l_.PanelShadingTombol.Width = _l0023l_.BtnPLayList.Width + 10
-                _l0020l_.PanelShadingTombol.Left = _l0023l_.BtnPLayList.Left - 5
+                FormShading.PanelShadingTombol.Width = _l0023l_.BtnPLayList.Width + 10
+                FormShading.PanelShadingTombol.Left = _l0023l_.BtnPLayList.Left - 5
                 Exit Sub
             End If
         End If

@@ -377,7 +377,7 @@ Partial Public Class _l0022l_
                     _l0023l_.SetMore(True)
                     PanelControl.Bounds = _l0023l_.PanelControl.Bounds
                     If JumlahLayar <= 1 Or Force1Screen Then
-                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, _l0020l_.PanelKeyboard.Bounds, Me.Bounds)
+                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, FormShading.PanelKeyboard.Bounds, Me.Bounds)
                     End If
                 End If
             ElseIf e.X >= _l0023l_.PnlPitch.Left And e.X <= _l0023l_.PnlPitch.Right Then
@@ -385,9 +385,9 @@ Partial Public Class _l0022l_
                     ' The left half of the pitch panel means minus and the right half means plus.
                     ' The same split is used again below to choose the action.
                     If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
-                        _l0020l_.PnlPitchMin.BackgroundImage = TombolMinus_Rsc
+                        FormShading.PnlPitchMin.BackgroundImage = TombolMinus_Rsc
                     Else
-                        _l0020l_.PnlPitchPlus.BackgroundImage = TombolPlus_Rsc
+                        FormShading.PnlPitchPlus.BackgroundImage = TombolPlus_Rsc
                     End If
                 Else
                     If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
@@ -405,7 +405,7 @@ Partial Public Class _l0022l_
                 SwitchVokal()
             ElseIf e.X >= _l0023l_.BtnRewind.Left And e.X <= _l0023l_.BtnRewind.Right Then
                 If VALHALLA_MODE Then
-                    _l0020l_.PnlRewind.BackgroundImage = TombolPlay_Rsc
+                    FormShading.PnlRewind.BackgroundImage = TombolPlay_Rsc
                 Else
                     _l0023l_.BtnRewind.BackgroundImage = TombolPlay_Rsc
                 End If
@@ -417,7 +417,7 @@ Partial Public Class _l0022l_
                 SetPlayPause()
             ElseIf e.X >= _l0023l_.BtnNext.Left And e.X <= _l0023l_.BtnNext.Right Then
                 If VALHALLA_MODE Then
-                    _l0020l_.PnlNext.BackgroundImage = TombolPlay_Rsc
+                    FormShading.PnlNext.BackgroundImage = TombolPlay_Rsc
                 Else
                     _l0023l_.BtnNext.BackgroundImage = TombolPlay_Rsc
                 End If
@@ -443,7 +443,7 @@ Partial Public Class _l0022l_
                     _l0023l_.SetMore(False)
                     PanelControl.Bounds = _l0023l_.PanelControl.Bounds
                     If JumlahLayar <= 1 Or Force1Screen Then
-                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, _l0020l_.PanelKeyboard.Bounds, Me.Bounds)
+                        PanelKeyboard.Bounds = If(DATA_KELIHATAN, FormShading.PanelKeyboard.Bounds, Me.Bounds)
                     End If
                 End If
             End If
@@ -475,8 +475,8 @@ Partial Public Class _l0022l_
     End Sub
     Private Sub PanelControl_MouseUp(sender As Object, e As MouseEventArgs) Handles PanelControl.MouseUp
         If VALHALLA_MODE Then
-            _l0020l_.PnlNext.BackgroundImage = TombolPause_Rsc
-            _l0020l_.PnlRewind.BackgroundImage = TombolPause_Rsc
+            FormShading.PnlNext.BackgroundImage = TombolPause_Rsc
+            FormShading.PnlRewind.BackgroundImage = TombolPause_Rsc
             _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         Else
             _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.shading2

@@ -463,26 +463,26 @@ Partial Class _l0022l_
     End Sub
 
     Private Sub PnlLblSearchVhl_MouseLeave(sender As Object, e As EventArgs) Handles PnlLblSearchVhl.MouseLeave
-        _l0020l_.PnlUserShading.Visible = False
+        FormShading.PnlUserShading.Visible = False
     End Sub
 
     Private Sub PnlLblSearchVhl_MouseMove(sender As Object, e As MouseEventArgs) Handles PnlLblSearchVhl.MouseMove
         ' Highlighting happens only in YTMode, but leaving always hides it.
         If YTMode Then
-            _l0020l_.PnlUserShading.Bounds = _l0020l_.PnlLblSearchVhl.Bounds
-            _l0020l_.PnlUserShading.Visible = True
+            FormShading.PnlUserShading.Bounds = FormShading.PnlLblSearchVhl.Bounds
+            FormShading.PnlUserShading.Visible = True
         End If
     End Sub
 
     Private Sub PnlLblKaraokeVhl_MouseMove(sender As Object, e As MouseEventArgs) Handles PnlLblKaraokeVhl.MouseMove
         If YTMode Then
-            _l0020l_.PnlUserShading.Bounds = _l0020l_.PnlLblKaraokeVhl.Bounds
-            _l0020l_.PnlUserShading.Visible = True
+            FormShading.PnlUserShading.Bounds = FormShading.PnlLblKaraokeVhl.Bounds
+            FormShading.PnlUserShading.Visible = True
         End If
     End Sub
 
     Private Sub PnlLblKaraokeVhl_MouseLeave(sender As Object, e As EventArgs) Handles PnlLblKaraokeVhl.MouseLeave
-        _l0020l_.PnlUserShading.Visible = False
+        FormShading.PnlUserShading.Visible = False
     End Sub
 
     Private Sub PnlLblKaraokeVhl_MouseDown(sender As Object, e As MouseEventArgs) Handles PnlLblKaraokeVhl.MouseDown

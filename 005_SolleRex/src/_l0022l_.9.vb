@@ -20,7 +20,7 @@ Partial Public Class _l0022l_
             If PlayerPose Then
                 _l0023l_.BtnPlay.Text = "PLAY"
                 If VALHALLA_MODE Then
-                    _l0020l_.PnlPlay.BackgroundImage = TombolPlay_Rsc
+                    FormShading.PnlPlay.BackgroundImage = TombolPlay_Rsc
                 Else
                     _l0023l_.BtnPlay.BackgroundImage = TombolPlay_Rsc
                 End If
@@ -31,7 +31,7 @@ Partial Public Class _l0022l_
             Else
                 _l0023l_.BtnPlay.Text = "PAUSE"
                 If VALHALLA_MODE Then
-                    _l0020l_.PnlPlay.BackgroundImage = TombolPause_Rsc
+                    FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
                 Else
                     _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
                 End If
@@ -213,10 +213,10 @@ Partial Public Class _l0022l_
         jlhShake = 0
         tEx = -1
         tEy = -1
-        _l0020l_.Opacity = 0.8
+        FormShading.Opacity = 0.8
         _l0023l_.Opacity = 1
         If JumlahLayar <= 1 Or Force1Screen Then
-            PanelKeyboard.Bounds = _l0020l_.PanelKeyboard.Bounds
+            PanelKeyboard.Bounds = FormShading.PanelKeyboard.Bounds
         End If
         LagiSetDataKelihatan = False
     End Sub
@@ -229,7 +229,7 @@ Partial Public Class _l0022l_
         DATA_KELIHATAN = False
         BunikenKbdKtk()
         _l0018l_.Nutup()
-        _l0020l_.Opacity = 0
+        FormShading.Opacity = 0
         _l0023l_.Opacity = 0
         jlhShake = 0
         tEx = -1
@@ -487,13 +487,13 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub PanelTabelLagu_MouseEnter(sender As Object, e As EventArgs) Handles PanelTabelLagu.MouseEnter
-        _l0020l_.PanelShadingLagu.Visible = True
+        FormShading.PanelShadingLagu.Visible = True
         SetPersenScroll()
         _l0018l_.BukaScroll()
     End Sub
 
     Private Sub PanelTabelLagu_MouseLeave(sender As Object, e As EventArgs) Handles PanelTabelLagu.MouseLeave
-        _l0020l_.PanelShadingLagu.Visible = False
+        FormShading.PanelShadingLagu.Visible = False
     End Sub
 
     ''' <summary>

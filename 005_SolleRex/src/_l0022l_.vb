@@ -106,24 +106,24 @@ Partial Class _l0022l_
         ' forced.
         If JumlahLayar <= 1 Or Force1Screen Then
             _l0023l_.PanelKeyboard.Visible = False
-            ' The keyboard moves onto _l0020l_ and spans this form's full width.
-            _l0020l_.PanelKeyboard.Left = 0
-            _l0020l_.PanelKeyboard.Width = Me.Width
+            ' The keyboard moves onto FormShading and spans this form's full width.
+            FormShading.PanelKeyboard.Left = 0
+            FormShading.PanelKeyboard.Width = Me.Width
             ' Using the form's TransparencyKey as the back colour makes the panel's background
-            ' see-through on _l0020l_.
-            _l0020l_.PanelKeyboard.BackColor = _l0020l_.TransparencyKey
+            ' see-through on FormShading.
+            FormShading.PanelKeyboard.BackColor = FormShading.TransparencyKey
             ' This must follow the Left and Width changes above, so this form's keyboard takes the
             ' adjusted bounds.
-            PanelKeyboard.Bounds = _l0020l_.PanelKeyboard.Bounds
+            PanelKeyboard.Bounds = FormShading.PanelKeyboard.Bounds
 
             _l0023l_.PanelTabelPlayList.Visible = True
-            _l0020l_.PanelTombolPlayList.Visible = True
-            _l0020l_.PanelTabelPlayList.Visible = True
+            FormShading.PanelTombolPlayList.Visible = True
+            FormShading.PanelTabelPlayList.Visible = True
             _l0023l_.PanelTombolPlayList.Visible = True
 
             _l0023l_.BtnPLayList.BackgroundImage = TombolPlay_Rsc
             _l0023l_.BtnPreview.BackgroundImage = TombolPause_Rsc
-            _l0020l_.PanelPreview.Visible = False
+            FormShading.PanelPreview.Visible = False
             _l0023l_.PanelPreview.Visible = False
             PanelPreview.Visible = False
 
@@ -145,7 +145,7 @@ Partial Class _l0022l_
         GridSeret.BringToFront()
 
         _l0023l_.PanelTabelPlayList.BackgroundImage = Nothing
-        _l0020l_.PanelTombolPlayList.BackgroundImage = Nothing
+        FormShading.PanelTombolPlayList.BackgroundImage = Nothing
         _l0008l_.AturTampilan()
         SetVolVal()
         JalankanSubProgram()

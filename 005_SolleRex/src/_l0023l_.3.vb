@@ -87,8 +87,8 @@ Partial Public Class _l0023l_
             PanelTblNewEntry.Left = PanelTblFav.Right + 10
         End If
 
-        ' _l0020l_ receives the same bounds so its panels line up with the ones laid out here.
-        My.Forms._l0020l_.PanelAtas.Bounds = PanelAtas.Bounds
+        ' FormShading receives the same bounds so its panels line up with the ones laid out here.
+        My.Forms.FormShading.PanelAtas.Bounds = PanelAtas.Bounds
 
         PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
         PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
@@ -219,8 +219,8 @@ Partial Public Class _l0023l_
 
         SetKibodChar()
 
-        My.Forms._l0020l_.PanelKeyboard.Bounds = PanelKeyboard.Bounds
-        My.Forms._l0020l_.PanelControl.Bounds = PanelControl.Bounds
+        My.Forms.FormShading.PanelKeyboard.Bounds = PanelKeyboard.Bounds
+        My.Forms.FormShading.PanelControl.Bounds = PanelControl.Bounds
 
         If JumlahLayar > 1 And Not Force1Screen Then
             If Rsl = "MelreRix" Then
@@ -244,8 +244,8 @@ Partial Public Class _l0023l_
                 PanelInnerPreview.Width = PanelPreview.Width - 10
                 PanelInnerPreview.Height = PanelPreview.Height - 10
 
-                My.Forms._l0020l_.PanelPreview.Bounds = PanelPreview.Bounds
-                My.Forms._l0020l_.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
+                My.Forms.FormShading.PanelPreview.Bounds = PanelPreview.Bounds
+                My.Forms.FormShading.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
 
                 PanelTombolPlayList.Top = PanelPreview.Bottom + 10
                 PanelTombolPlayList.Height = TinggiBarisLagu
@@ -278,8 +278,8 @@ Partial Public Class _l0023l_
             PanelInnerPreview.Width = PanelPreview.Width - 10
             PanelInnerPreview.Height = PanelPreview.Height - 10
 
-            My.Forms._l0020l_.PanelPreview.Bounds = PanelPreview.Bounds
-            My.Forms._l0020l_.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
+            My.Forms.FormShading.PanelPreview.Bounds = PanelPreview.Bounds
+            My.Forms.FormShading.PanelInnerPreview.Bounds = PanelInnerPreview.Bounds
 
             PanelTombolPlayList.Top = PanelTombol.Bottom
             PanelTombolPlayList.Height = TinggiBarisLagu
@@ -325,12 +325,12 @@ Partial Public Class _l0023l_
             PanelPreview.BackgroundImage = Nothing
         End If
 
-        My.Forms._l0020l_.PanelTabelLagu.Bounds = PanelTabelLagu.Bounds
-        My.Forms._l0020l_.PanelTombol.Bounds = PanelTombol.Bounds
-        My.Forms._l0020l_.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
+        My.Forms.FormShading.PanelTabelLagu.Bounds = PanelTabelLagu.Bounds
+        My.Forms.FormShading.PanelTombol.Bounds = PanelTombol.Bounds
+        My.Forms.FormShading.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
 
-        ' IndeksTabelLagu was reset to 0 above, so this marks the first grid of _l0020l_.
-        My.Forms._l0020l_.ListGridLagu.Item(IndeksTabelLagu).BackgroundImage = TabelGridSelect_Rsc
+        ' IndeksTabelLagu was reset to 0 above, so this marks the first grid of FormShading.
+        My.Forms.FormShading.ListGridLagu.Item(IndeksTabelLagu).BackgroundImage = TabelGridSelect_Rsc
         PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
         If JumlahLayar <= 1 Or Force1Screen Then
             PanelPreview.BackgroundImage = TabelFrame_Rsc
@@ -442,39 +442,39 @@ Partial Public Class _l0023l_
 
         OnOffYoutubeDanDrive()
 
-        My.Forms._l0020l_.PanelTombolPlayList.Bounds = PanelTombolPlayList.Bounds
+        My.Forms.FormShading.PanelTombolPlayList.Bounds = PanelTombolPlayList.Bounds
 
         If JumlahLayar > 1 And Not Force1Screen Then
-            My.Forms._l0020l_.PanelBtnPC.BackColor = Color.Blue
-            My.Forms._l0020l_.PanelBtnPC.Bounds = PanelBtnPC.Bounds
-            My.Forms._l0020l_.PanelBtnPC.Left = 0
-            ' _l0020l_.PanelTombol already received this form's PanelTombol bounds, so on two
+            My.Forms.FormShading.PanelBtnPC.BackColor = Color.Blue
+            My.Forms.FormShading.PanelBtnPC.Bounds = PanelBtnPC.Bounds
+            My.Forms.FormShading.PanelBtnPC.Left = 0
+            ' FormShading.PanelTombol already received this form's PanelTombol bounds, so on two
             ' monitors the mirrored source buttons span its full width from x = 0.
-            My.Forms._l0020l_.PanelBtnPC.Width = My.Forms._l0020l_.PanelTombol.Width
-            My.Forms._l0020l_.PanelBtnYT.Bounds = PanelBtnYT.Bounds
-            My.Forms._l0020l_.PanelBtnYT.Left = 0
-            My.Forms._l0020l_.PanelBtnYT.Width = My.Forms._l0020l_.PanelTombol.Width
+            My.Forms.FormShading.PanelBtnPC.Width = My.Forms.FormShading.PanelTombol.Width
+            My.Forms.FormShading.PanelBtnYT.Bounds = PanelBtnYT.Bounds
+            My.Forms.FormShading.PanelBtnYT.Left = 0
+            My.Forms.FormShading.PanelBtnYT.Width = My.Forms.FormShading.PanelTombol.Width
         Else
-            My.Forms._l0020l_.PanelBtnPC.BackColor = Color.Blue
-            My.Forms._l0020l_.PanelBtnPC.Bounds = PanelBtnPC.Bounds
-            My.Forms._l0020l_.PanelBtnYT.Bounds = PanelBtnYT.Bounds
+            My.Forms.FormShading.PanelBtnPC.BackColor = Color.Blue
+            My.Forms.FormShading.PanelBtnPC.Bounds = PanelBtnPC.Bounds
+            My.Forms.FormShading.PanelBtnYT.Bounds = PanelBtnYT.Bounds
         End If
 
-        My.Forms._l0020l_.PanelTombolPlayList.BackgroundImage = My.Resources.Resources.tbl_atas
+        My.Forms.FormShading.PanelTombolPlayList.BackgroundImage = My.Resources.Resources.tbl_atas
 
         PanelShadingKibod.BackgroundImage = My.Resources.Resources.shading2
         PanelShadingKibod.Left = 0
         PanelShadingKibod.Top = 0
         PanelShadingKibod.SendToBack()
 
-        My.Forms._l0020l_.PanelShadingTombol.BackgroundImage = My.Resources.Resources.shading2
+        My.Forms.FormShading.PanelShadingTombol.BackgroundImage = My.Resources.Resources.shading2
         ' This is sized from PanelBtnPC's final bounds, so it must stay after every PanelBtnPC
         ' change above.
-        My.Forms._l0020l_.PanelShadingTombol.Height = PanelBtnPC.Height + 10
-        My.Forms._l0020l_.PanelShadingTombol.Width = PanelBtnPC.Width + 10
-        My.Forms._l0020l_.PanelShadingTombol.Left = 0
-        My.Forms._l0020l_.PanelShadingTombol.Top = 0
-        My.Forms._l0020l_.PanelShadingTombol.SendToBack()
+        My.Forms.FormShading.PanelShadingTombol.Height = PanelBtnPC.Height + 10
+        My.Forms.FormShading.PanelShadingTombol.Width = PanelBtnPC.Width + 10
+        My.Forms.FormShading.PanelShadingTombol.Left = 0
+        My.Forms.FormShading.PanelShadingTombol.Top = 0
+        My.Forms.FormShading.PanelShadingTombol.SendToBack()
 
         BtnCLR.Height = PanelPencarian.Height - 10
         BtnCLR.Width = BtnCLR.Height * 180 / 100
@@ -545,8 +545,8 @@ Partial Public Class _l0023l_
                 BtnTitle.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnLabelKategori.png")
             Catch ex As Exception
             End Try
-            My.Forms._l0020l_.PanelBtnPC.BackColor = Color.Transparent
-            My.Forms._l0020l_.PanelBtnYT.BackColor = Color.Transparent
+            My.Forms.FormShading.PanelBtnPC.BackColor = Color.Transparent
+            My.Forms.FormShading.PanelBtnYT.BackColor = Color.Transparent
         End If
 
         PanelShadingCari.BackgroundImage = My.Resources.Resources.shading2
@@ -562,26 +562,26 @@ Partial Public Class _l0023l_
         PanelShadingControl.SendToBack()
 
 
-        My.Forms._l0020l_.PanelShadingLagu.BackgroundImage = My.Resources.Resources.shading2
+        My.Forms.FormShading.PanelShadingLagu.BackgroundImage = My.Resources.Resources.shading2
         ' ListGridLagu and ListGridPlayList were replaced with empty lists at the start. Item 0
         ' exists here only if the calls above added a grid; otherwise Item(0) throws
         ' ArgumentOutOfRangeException.
-        My.Forms._l0020l_.PanelShadingLagu.Left = ListGridLagu.Item(0).Left - 5
-        My.Forms._l0020l_.PanelShadingLagu.Width = ListGridLagu.Item(0).Width + 10
-        My.Forms._l0020l_.PanelShadingLagu.Top = ListGridLagu.Item(0).Top - 5
-        My.Forms._l0020l_.PanelShadingLagu.Height = ListGridLagu.Item(0).Height + 10
-        My.Forms._l0020l_.PanelShadingLagu.SendToBack()
+        My.Forms.FormShading.PanelShadingLagu.Left = ListGridLagu.Item(0).Left - 5
+        My.Forms.FormShading.PanelShadingLagu.Width = ListGridLagu.Item(0).Width + 10
+        My.Forms.FormShading.PanelShadingLagu.Top = ListGridLagu.Item(0).Top - 5
+        My.Forms.FormShading.PanelShadingLagu.Height = ListGridLagu.Item(0).Height + 10
+        My.Forms.FormShading.PanelShadingLagu.SendToBack()
 
-        My.Forms._l0020l_.PanelShadingPL.BackgroundImage = My.Resources.Resources.shading2
-        My.Forms._l0020l_.PanelShadingPL.Left = ListGridPlayList.Item(0).Left - 5
-        My.Forms._l0020l_.PanelShadingPL.Width = ListGridPlayList.Item(0).Width + 10
-        My.Forms._l0020l_.PanelShadingPL.Top = ListGridPlayList.Item(0).Top - 5
-        My.Forms._l0020l_.PanelShadingPL.Height = ListGridPlayList.Item(0).Height + 10
-        My.Forms._l0020l_.PanelShadingPL.SendToBack()
+        My.Forms.FormShading.PanelShadingPL.BackgroundImage = My.Resources.Resources.shading2
+        My.Forms.FormShading.PanelShadingPL.Left = ListGridPlayList.Item(0).Left - 5
+        My.Forms.FormShading.PanelShadingPL.Width = ListGridPlayList.Item(0).Width + 10
+        My.Forms.FormShading.PanelShadingPL.Top = ListGridPlayList.Item(0).Top - 5
+        My.Forms.FormShading.PanelShadingPL.Height = ListGridPlayList.Item(0).Height + 10
+        My.Forms.FormShading.PanelShadingPL.SendToBack()
 
-        My.Forms._l0020l_.PnlShadingTombolPL.BackgroundImage = PlayListButton_Rsc
-        My.Forms._l0020l_.PnlShadingTombolPL.Bounds = My.Forms._l0020l_.PnlDownPL.Bounds
-        My.Forms._l0020l_.PnlShadingTombolPL.BringToFront()
+        My.Forms.FormShading.PnlShadingTombolPL.BackgroundImage = PlayListButton_Rsc
+        My.Forms.FormShading.PnlShadingTombolPL.Bounds = My.Forms.FormShading.PnlDownPL.Bounds
+        My.Forms.FormShading.PnlShadingTombolPL.BringToFront()
 
 
         PanelTutupControl.Bounds = PanelControl.Bounds
