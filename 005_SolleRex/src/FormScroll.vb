@@ -1,4 +1,4 @@
-Public Class _l0018l_
+Public Class FormScroll
     Friend WBukaScroll As DateTime
     Friend Sub Kudatas()
         ' Stops any repeat already running so only one direction scrolls at a time.

@@ -3,7 +3,7 @@
     ''' <summary>
     ''' FormLoading calls this when the intro has run. It goes on from Lanjutkan, which has chosen
     ''' this form's screen and the player's: loads the tables, lays out the song screen's layers on
-    ''' this form's bounds (FormShading shading, _l0023l_ songs, _l0018l_ scroll strip, _l0022l_ input on
+    ''' this form's bounds (FormShading shading, _l0023l_ songs, FormScroll scroll strip, _l0022l_ input on
     ''' top) and the player, shows them and starts what the edition and the mode need.
     ''' </summary>
     Friend Sub LanjutInit()
@@ -22,7 +22,7 @@
 
         FormShading.Bounds = Bounds
         _l0023l_.Bounds = Bounds
-        _l0018l_.Bounds = Bounds
+        FormScroll.Bounds = Bounds
         _l0022l_.Bounds = Bounds
 
         ' FormShading makes its row grids first: _l0023l_'s layout gives them their bounds. The scroll
@@ -30,7 +30,7 @@
         FormShading.AturTampilan()
         _l0023l_.AturTampilan()
         _l0023l_.SetKibodKitik()
-        _l0018l_.AturTampilan()
+        FormScroll.AturTampilan()
         _l0022l_.AturTampilan()
         _l0023l_.InitPreveiewVid()
         _l0015l_.AturTampilan()
@@ -39,8 +39,8 @@
         _l0015l_.Show(Me)
         FormShading.Show(_l0015l_)
         _l0023l_.Show(FormShading)
-        _l0018l_.Show(_l0023l_)
-        _l0022l_.Show(_l0018l_)
+        FormScroll.Show(_l0023l_)
+        _l0022l_.Show(FormScroll)
         ' With a screen of its own for the player, _l0011l_ is the song screen's backdrop; the
         ' player fades it in with itself.
         If JumlahLayar > 1 And Not Force1Screen Then

@@ -140,7 +140,7 @@ Partial Public Class _l0022l_
         LayoutPanelControlValhalla()
 
         _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
-        _l0018l_.AturTampilan()
+        FormScroll.AturTampilan()
         _l0008l_.AturTampilan()
         FormShading.PanelShadingLagu.BackgroundImage = TabelGridSelect_Rsc
         ' The highlight is placed from the first song row as it stands after the calls above. It
@@ -151,8 +151,8 @@ Partial Public Class _l0022l_
         FormShading.PanelShadingLagu.Height = _l0023l_.ListGridLagu(0).Height + 10
         FormShading.PanelShadingLagu.BringToFront()
 
-        ' This must follow _l0018l_.AturTampilan so the bounds copied here are the ones it set.
-        PnlScrollAll.Bounds = _l0018l_.PnlScrollAll.Bounds
+        ' This must follow FormScroll.AturTampilan so the bounds copied here are the ones it set.
+        PnlScrollAll.Bounds = FormScroll.PnlScrollAll.Bounds
 
     End Sub
     Sub ValhalaPLLayout()

@@ -75,7 +75,7 @@ Partial Public Class _l0022l_
         ' forced. Otherwise this does nothing.
         If JumlahLayar <= 1 Or Force1Screen = True Then
             _l0023l_.PnlKibodKitik.Visible = True
-            _l0018l_.Nutup()
+            FormScroll.Nutup()
 
             ' The keyboard panels on both forms are shown, and this one is brought to the front.
             PnlKibodKitik.Visible = True : PnlKibodKitik.BringToFront()

@@ -215,9 +215,9 @@ Partial Public Class _l0022l_
                 IndeksAwalTabelLagu = IndeksAwalTabelLagu + 1
                 'isi ulang gridviewnya
                 My.Forms._l0023l_.SetIsiGridViewLagu()
-                ' The scroll percentage is updated only while the scroll panel on _l0018l_ is
+                ' The scroll percentage is updated only while the scroll panel on FormScroll is
                 ' shown.
-                If My.Forms._l0018l_.PnlScrollAll.Visible Then
+                If My.Forms.FormScroll.PnlScrollAll.Visible Then
                     SetPersenScroll()
                 End If
             Else
@@ -231,7 +231,7 @@ Partial Public Class _l0022l_
                 IndeksAwalTabelLagu = IndeksAwalTabelLagu - 1
                 'isi ulang gridviewnya
                 My.Forms._l0023l_.SetIsiGridViewLagu()
-                If My.Forms._l0018l_.PnlScrollAll.Visible Then
+                If My.Forms.FormScroll.PnlScrollAll.Visible Then
                     SetPersenScroll()
                 End If
             Else

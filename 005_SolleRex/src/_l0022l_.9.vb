@@ -228,7 +228,7 @@ Partial Public Class _l0022l_
     Friend Sub SetDataNgilang()
         DATA_KELIHATAN = False
         BunikenKbdKtk()
-        _l0018l_.Nutup()
+        FormScroll.Nutup()
         FormShading.Opacity = 0
         _l0023l_.Opacity = 0
         jlhShake = 0
@@ -252,24 +252,24 @@ Partial Public Class _l0022l_
     End Sub
 
     ''' <summary>
-    ''' Places the scroll thumb of _l0018l_ between its arrows by the first shown row's place in
+    ''' Places the scroll thumb of FormScroll between its arrows by the first shown row's place in
     ''' the song list.
     ''' </summary>
     Friend Sub SetPersenScroll()
-        Dim Jarak As Integer = _l0018l_.BtnDown.Top - _l0018l_.BtnUp.Bottom - _l0018l_.BtnScroll.Height
+        Dim Jarak As Integer = FormScroll.BtnDown.Top - FormScroll.BtnUp.Bottom - FormScroll.BtnScroll.Height
         Dim Persen As Double = 0
         If TabelLagu.Rows.Count > 1 Then Persen = IndeksAwalTabelLagu / (TabelLagu.Rows.Count - 1)
         If Persen > 1 Then Persen = 1
-        _l0018l_.BtnScroll.Top = _l0018l_.BtnUp.Bottom + CInt(Jarak * Persen)
+        FormScroll.BtnScroll.Top = FormScroll.BtnUp.Bottom + CInt(Jarak * Persen)
     End Sub
 
     ''' <summary>
     ''' Dragging the thumb: the pointer height between the arrows picks the first shown row.
     ''' </summary>
     Private Sub GeserScroll(_y As Integer)
-        Dim Jarak As Integer = _l0018l_.BtnDown.Top - _l0018l_.BtnUp.Bottom - _l0018l_.BtnScroll.Height
+        Dim Jarak As Integer = FormScroll.BtnDown.Top - FormScroll.BtnUp.Bottom - FormScroll.BtnScroll.Height
         If Jarak <= 0 Or TabelLagu.Rows.Count <= 1 Then Exit Sub
-        Dim Persen As Double = (_y - _l0018l_.BtnUp.Bottom - _l0018l_.BtnScroll.Height / 2) / Jarak
+        Dim Persen As Double = (_y - FormScroll.BtnUp.Bottom - FormScroll.BtnScroll.Height / 2) / Jarak
         If Persen < 0 Then Persen = 0
         If Persen > 1 Then Persen = 1
         Dim Idx As Integer = CInt(Persen * (TabelLagu.Rows.Count - 1))
@@ -489,7 +489,7 @@ Partial Public Class _l0022l_
     Private Sub PanelTabelLagu_MouseEnter(sender As Object, e As EventArgs) Handles PanelTabelLagu.MouseEnter
         FormShading.PanelShadingLagu.Visible = True
         SetPersenScroll()
-        _l0018l_.BukaScroll()
+        FormScroll.BukaScroll()
     End Sub
 
     Private Sub PanelTabelLagu_MouseLeave(sender As Object, e As EventArgs) Handles PanelTabelLagu.MouseLeave
@@ -524,21 +524,21 @@ Partial Public Class _l0022l_
 
     Private Sub PnlScrollAll_MouseEnter(sender As Object, e As EventArgs) Handles PnlScrollAll.MouseEnter
         SetPersenScroll()
-        _l0018l_.BukaScroll()
+        FormScroll.BukaScroll()
     End Sub
 
     ''' <summary>
-    ''' This panel lies over the scroll strip of _l0018l_ with the same bounds: the arrows scroll
+    ''' This panel lies over the scroll strip of FormScroll with the same bounds: the arrows scroll
     ''' row by row (repeating while held), the part between them moves the thumb.
     ''' </summary>
     Private Sub PnlScrollAll_MouseDown(sender As Object, e As MouseEventArgs) Handles PnlScrollAll.MouseDown
         If DATA_KELIHATAN = False Then SetDataKelihatan() : Exit Sub
         BunikenKbdKtk()
-        _l0018l_.BukaScroll()
-        If e.Y < _l0018l_.BtnUp.Bottom Then
-            _l0018l_.Kudatas()
-        ElseIf e.Y >= _l0018l_.BtnDown.Top Then
-            _l0018l_.Kuteruh()
+        FormScroll.BukaScroll()
+        If e.Y < FormScroll.BtnUp.Bottom Then
+            FormScroll.Kudatas()
+        ElseIf e.Y >= FormScroll.BtnDown.Top Then
+            FormScroll.Kuteruh()
         Else
             BtnScrollDiDown = True
             GeserScroll(e.Y)
@@ -548,12 +548,12 @@ Partial Public Class _l0022l_
     Private Sub PnlScrollAll_MouseMove(sender As Object, e As MouseEventArgs) Handles PnlScrollAll.MouseMove
         WIdle = Now
         JmlhIdleB1 = 0
-        _l0018l_.BukaScroll()
+        FormScroll.BukaScroll()
         If BtnScrollDiDown Then GeserScroll(e.Y)
     End Sub
 
     Private Sub PnlScrollAll_MouseUp(sender As Object, e As MouseEventArgs) Handles PnlScrollAll.MouseUp
-        _l0018l_.StopScroll()
+        FormScroll.StopScroll()
         BtnScrollDiDown = False
     End Sub
 

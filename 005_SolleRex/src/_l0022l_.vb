@@ -135,7 +135,7 @@ Partial Class _l0022l_
         GridSeret.BackColor = Color.Black
         GridSeret.LabelAtas.TextAlign = ContentAlignment.BottomRight
         GridSeret.LabelBawah.TextAlign = ContentAlignment.TopRight
-        PnlScrollAll.Bounds = _l0018l_.PnlScrollAll.Bounds
+        PnlScrollAll.Bounds = FormScroll.PnlScrollAll.Bounds
         PnlScrollAll.BringToFront()
 
         _l0023l_.SetFont()
