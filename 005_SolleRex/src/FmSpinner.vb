@@ -1,4 +1,4 @@
-Public Class _l0009l_
+Public Class FmSpinner
     Dim WMulai As Date
     Friend ModeSpin As String = "NyariYT"
 

@@ -124,8 +124,8 @@ Public Class _l0015l_
                             R90 = False
                             RM90 = False
                             _l0022l_.SetRBtnView()
-                            If _l0009l_.Visible Then
-                                _l0009l_.Close()
+                            If FmSpinner.Visible Then
+                                FmSpinner.Close()
                             End If
                             AUDIO_MODE = False
                             If TabelPlayList(0).Item(2).ToString.StartsWith("/storage") Then
@@ -195,13 +195,13 @@ Public Class _l0015l_
                                         FmBumper.Show(Me)
                                     End If
                                 Else
-                                    _l0009l_.ModeSpin = "PlayVid"
-                                    _l0009l_.Show(Me)
+                                    FmSpinner.ModeSpin = "PlayVid"
+                                    FmSpinner.Show(Me)
                                     BGWPlayVideo.RunWorkerAsync()
                                 End If
                             Else
-                                _l0009l_.ModeSpin = "PlayVid"
-                                _l0009l_.Show(Me)
+                                FmSpinner.ModeSpin = "PlayVid"
+                                FmSpinner.Show(Me)
                                 BGWPlayVideo.RunWorkerAsync()
                             End If
                         End If

@@ -293,8 +293,8 @@ Partial Public Class _l0022l_
         tSearchYt = _l0023l_.TBCari.Text.Trim
         If KaraokeKeyword Then tSearchYt &= " karaoke"
         LagiNyariYT = True
-        _l0009l_.ModeSpin = "NyariYT"
-        If Not _l0009l_.Visible Then _l0009l_.Show(Me)
+        FmSpinner.ModeSpin = "NyariYT"
+        If Not FmSpinner.Visible Then FmSpinner.Show(Me)
         ' The main form's own search (the one the web server answers /cariyt.htm with) does the
         ' request; the worker gets the form itself, not a default instance of its thread.
         BGwCariYT.RunWorkerAsync(_l0013l_)
@@ -337,8 +337,8 @@ Partial Public Class _l0022l_
         If BGWLoadDaftarUpdate.IsBusy Then Exit Sub
         KeywordCariUpdate = _l0023l_.TBCari.Text.Trim
         LagiLoadDorreza = True
-        _l0009l_.ModeSpin = "LoadDorreza"
-        If Not _l0009l_.Visible Then _l0009l_.Show(Me)
+        FmSpinner.ModeSpin = "LoadDorreza"
+        If Not FmSpinner.Visible Then FmSpinner.Show(Me)
         BGWLoadDaftarUpdate.RunWorkerAsync()
     End Sub
 
