@@ -42,7 +42,7 @@ Partial Public Class _l0022l_
 
                         ' How the admin menu opens depends on the setup. For "VIPKARAOKE", Ctrl is
                         ' needed. In ClientMode, Shift+Ctrl+Alt opens it, and Shift alone sets
-                        ' Tuhu2Ndarat and closes _l0013l_. When TabelOption(10)(1) is "0", a plain
+                        ' Tuhu2Ndarat and closes FormSolleRex. When TabelOption(10)(1) is "0", a plain
                         ' tap opens it. Otherwise Ctrl+Alt+Shift is needed here and Shift alone in
                         ' the other mode.
                         If Rsl = "VIPKARAOKE" Then
@@ -59,7 +59,7 @@ Partial Public Class _l0022l_
                                     End If
                                 Else
                                     Tuhu2Ndarat = True
-                                    _l0013l_.Close()
+                                    FormSolleRex.Close()
                                 End If
                             End If
                         ElseIf TabelOption(10)(1).ToString = "0" Then
@@ -93,7 +93,7 @@ Partial Public Class _l0022l_
                                     End If
                                 Else
                                     Tuhu2Ndarat = True
-                                    _l0013l_.Close()
+                                    FormSolleRex.Close()
                                 End If
                             End If
                         ElseIf TabelOption(10)(1).ToString = "0" Then

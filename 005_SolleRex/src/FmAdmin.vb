@@ -134,23 +134,23 @@ Public Class FmAdmin
     End Sub
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCloseJaldaLia.Click
         ' A password is asked for only when rows 11 and 17 are both "1" and the panel is showing.
-        ' Every other case closes _l0013l_ directly.
+        ' Every other case closes FormSolleRex directly.
         If ElementAtOrDefault(TabelOption.AsEnumerable(), 11)(1).ToString = "1" Then
             If ElementAtOrDefault(TabelOption.AsEnumerable(), 17)(1).ToString = "1" Then
                 If PanelPassword.Visible = True Then
                     If TBPassword.Text = PassAdmin Then
-                        Tuhu2Ndarat = True : _l0013l_.Close()
+                        Tuhu2Ndarat = True : FormSolleRex.Close()
                     Else
                         MsgBox("Password tidak sesuai!")
                     End If
                 Else
-                    Tuhu2Ndarat = True : _l0013l_.Close()
+                    Tuhu2Ndarat = True : FormSolleRex.Close()
                 End If
             Else
-                Tuhu2Ndarat = True : _l0013l_.Close()
+                Tuhu2Ndarat = True : FormSolleRex.Close()
             End If
         Else
-            Tuhu2Ndarat = True : _l0013l_.Close()
+            Tuhu2Ndarat = True : FormSolleRex.Close()
         End If
     End Sub
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click

@@ -7,7 +7,7 @@ Public Class FmBreak1
     Private Sub FmBreak1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Bounds must be set before the Arguments line, which reads Width and Height for the
         ' aspect ratio. For example, 1920x1080 gives 1.777...
-        Me.Bounds = _l0013l_.Bounds
+        Me.Bounds = FormSolleRex.Bounds
 
         Dim plyr As String = Application.StartupPath & "\" & "JaldaLia" & "\tools" & "\player\DorrezaLite.exe"
         If System.IO.File.Exists(plyr) Then

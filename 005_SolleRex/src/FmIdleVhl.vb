@@ -61,7 +61,7 @@ Public Class FmIdleVhl
     End Sub
 
     Private Sub TmrSS_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrSS.Tick
-        _l0013l_.SS_VHL()
+        FormSolleRex.SS_VHL()
 
     End Sub
 

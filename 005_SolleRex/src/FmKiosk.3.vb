@@ -20,7 +20,7 @@ Partial Public Class FmKiosk
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2
         PanelUtama.BackgroundImage = My.Resources.tabel_lagu_border
-        Me.BackgroundImage = _l0013l_.BackgroundImage
+        Me.BackgroundImage = FormSolleRex.BackgroundImage
 
         btnAdmin.BackgroundImage = My.Resources.btnKiriKel
         btnCounter.BackgroundImage = My.Resources.btnKiriKel
@@ -377,16 +377,16 @@ Partial Public Class FmKiosk
             End If
             KioskNggoDanciNdarat = True
             Tuhu2Ndarat = True
-            _l0013l_.Close()
+            FormSolleRex.Close()
         Else
             KioskNggoDanciNdarat = True
             Tuhu2Ndarat = True
-            _l0013l_.Close()
+            FormSolleRex.Close()
         End If
     End Sub
 
     ''' <summary>
-    ''' Only the admin password may shut down. The flags are set and _l0013l_ closes even when the
+    ''' Only the admin password may shut down. The flags are set and FormSolleRex closes even when the
     ''' prompt is cancelled.
     ''' </summary>
     Private Sub BtnShutDown_Click(sender As System.Object, e As System.EventArgs) Handles btnShutDown.Click
@@ -401,7 +401,7 @@ Partial Public Class FmKiosk
             ' Windows "shutdown -s -t 00" powers off with no delay.
             Process.Start("shutdown", "-s -t 00")
         End If
-        _l0013l_.Close()
+        FormSolleRex.Close()
     End Sub
 
     ''' <summary>

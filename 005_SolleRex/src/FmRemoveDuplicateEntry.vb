@@ -43,7 +43,7 @@ Public Class FmRemoveDuplicateEntry
             Me.Opacity = 1
             TimerCron.Start()
 
-            _l0013l_.HandleCronDB()
+            FormSolleRex.HandleCronDB()
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Public Class FmRemoveDuplicateEntry
         End If
 
         Dim hh As String
-        Dim maran As TimeSpan = Now.Subtract(_l0013l_.wBenakenCron)
+        Dim maran As TimeSpan = Now.Subtract(FormSolleRex.wBenakenCron)
         ' Rounds to whole seconds so the label shows hh:mm:ss without a fraction, e.g. 75.6 s
         ' becomes "00:01:16".
         maran = TimeSpan.FromSeconds(CInt(maran.TotalSeconds))

@@ -30,7 +30,7 @@ Public Class FmShutDown
 
             System.Diagnostics.Process.Start("shutdown", "-s -t 00")
 
-            _l0013l_.Close()
+            FormSolleRex.Close()
         End If
     End Sub
 

@@ -25,7 +25,7 @@ Public Class FmTambahWaktu
         btnStop.BackgroundImage = My.Resources.btnKiriKel
         btnTambahWaktu.BackgroundImage = My.Resources.btnKiriKel
         btnSwitch.BackgroundImage = My.Resources.btnKiriKel
-        BackgroundImage = _l0013l_.BackgroundImage
+        BackgroundImage = FormSolleRex.BackgroundImage
 
         ' The comma labels show tandaKoma so the strings built for CDbl use the separator it
         ' expects.

@@ -161,7 +161,7 @@ Public Class FmVersion
         If _sukses.Equals("ok") Then
             Dim pathDorrezaUpdater As String = Application.StartupPath & "\sollerexupdater.exe"
             Try : System.Diagnostics.Process.Start(pathDorrezaUpdater) : Catch ex As Exception : _sukses = ex.ToString : End Try
-            Tuhu2Ndarat = True : _l0013l_.Close()
+            Tuhu2Ndarat = True : FormSolleRex.Close()
         Else : LblVUtama.Text = "Err : " & _sukses : BtnUtama.Visible = False : Me.Opacity = 1 : End If
     End Sub
 

@@ -41,26 +41,26 @@ Public Class FmVipRTeks
 
     Friend Sub SetTeks()
         If VIPZensavik Then
-            If _l0013l_.StatusRoomVip.Equals("0") Then
+            If FormSolleRex.StatusRoomVip.Equals("0") Then
                 LabelRT.Text = "Room lock. Please wait..."
-            ElseIf _l0013l_.StatusRoomVip.Equals("2") Then
+            ElseIf FormSolleRex.StatusRoomVip.Equals("2") Then
                 LabelRT.Text = "Room IP belum terdaftar pada Zensavik Karaoke server: " & IPADDRESS
-            ElseIf _l0013l_.StatusRoomVip.Equals("3") Then
+            ElseIf FormSolleRex.StatusRoomVip.Equals("3") Then
                 LabelRT.Text = "Tidak tersambung ke program Zensavik Karaoke Server"
-            ElseIf _l0013l_.StatusRoomVip.Equals("5") Then
+            ElseIf FormSolleRex.StatusRoomVip.Equals("5") Then
                 LabelRT.Text = "Waktu habis..."
             Else
-                LabelRT.Text = _l0013l_.StatusRoomVip
+                LabelRT.Text = FormSolleRex.StatusRoomVip
             End If
         Else
             ' Unlike the branch above, an unknown status here leaves the current text unchanged.
-            If _l0013l_.StatusRoomVip.Equals("0") Then
+            If FormSolleRex.StatusRoomVip.Equals("0") Then
                 LabelRT.Text = "Room lock. Please wait..."
-            ElseIf _l0013l_.StatusRoomVip.Equals("2") Then
+            ElseIf FormSolleRex.StatusRoomVip.Equals("2") Then
                 LabelRT.Text = "Room IP belum terdaftar pada " & NAMA_OUTLET & " server: " & IPADDRESS
-            ElseIf _l0013l_.StatusRoomVip.Equals("3") Then
+            ElseIf FormSolleRex.StatusRoomVip.Equals("3") Then
                 LabelRT.Text = "Tidak tersambung ke program " & NAMA_OUTLET & " Server"
-            ElseIf _l0013l_.StatusRoomVip.Equals("5") Then
+            ElseIf FormSolleRex.StatusRoomVip.Equals("5") Then
                 LabelRT.Text = "Waktu habis..."
             End If
         End If

@@ -1,4 +1,4 @@
-Partial Class _l0013l_
+Partial Class FormSolleRex
     Inherits Form
 
     Public Sub InitTabelOption()

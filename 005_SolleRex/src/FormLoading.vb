@@ -50,7 +50,7 @@ Public Class FormLoading
             ' Stopping the timer here means LanjutInit is called only once.
             If Now.Subtract(wmulai).TotalSeconds > 8 Then
                 TimerNongol.Stop()
-                _l0013l_.LanjutInit()
+                FormSolleRex.LanjutInit()
             End If
         End If
     End Sub

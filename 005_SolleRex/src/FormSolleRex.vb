@@ -12,7 +12,7 @@ Imports System.Data.SqlClient
 Imports System.Collections.Generic
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Public Class _l0013l_
+Partial Public Class FormSolleRex
     Inherits System.Windows.Forms.Form
 
     Private components As System.ComponentModel.IContainer

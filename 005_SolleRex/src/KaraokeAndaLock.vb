@@ -2,11 +2,11 @@ Public Class KaraokeAndaLock
 
     ''' <summary>
     ''' Opacity starts at 0 so the screen doesn't flash before TimerNongol fades it in. It takes
-    ''' _l0013l_'s bounds so the lock covers exactly the same area.
+    ''' FormSolleRex's bounds so the lock covers exactly the same area.
     ''' </summary>
     Private Sub KaraokeAndaLock_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Opacity = 0
-        Me.Bounds = _l0013l_.Bounds
+        Me.Bounds = FormSolleRex.Bounds
 
         LabelStatus.Width = Me.ClientSize.Width
         LabelStatus.Left = 0
@@ -33,10 +33,10 @@ Public Class KaraokeAndaLock
 
     Private Sub KaraokeAndaLock_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles Me.MouseDoubleClick
         ' Ctrl, Alt and Shift must all be held during the double-click. Tuhu2Ndarat is set first
-        ' so it is already true while _l0013l_ closes.
+        ' so it is already true while FormSolleRex closes.
         If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.AltKeyDown AndAlso My.Computer.Keyboard.ShiftKeyDown Then
             Tuhu2Ndarat = True
-            _l0013l_.Close()
+            FormSolleRex.Close()
         End If
     End Sub
 
@@ -56,7 +56,7 @@ Public Class KaraokeAndaLock
         ' that land on it.
         If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.AltKeyDown AndAlso My.Computer.Keyboard.ShiftKeyDown Then
             Tuhu2Ndarat = True
-            _l0013l_.Close()
+            FormSolleRex.Close()
         End If
     End Sub
 

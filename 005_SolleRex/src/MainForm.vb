@@ -20,7 +20,7 @@ Imports ZXing.QrCode
 Imports System.Management
 
 
-Partial Public Class _l0013l_
+Partial Public Class FormSolleRex
     Inherits System.Windows.Forms.Form
 
 

@@ -7,7 +7,7 @@
 Public Class _l0011l_
     Private Sub _l0011l__Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Opacity = 0
-        Bounds = _l0013l_.Bounds
+        Bounds = FormSolleRex.Bounds
         Cursor = KURSOR
         ' A missing or unreadable image leaves the black BackColor.
         If IO.File.Exists(PathBG2) Then

@@ -10,7 +10,7 @@ Imports System.Data.OleDb
 Imports System.Text
 Imports System.Drawing.Imaging
 
-Partial Public Class _l0013l_
+Partial Public Class FormSolleRex
     Inherits Form
 
     Friend Function StartWebServer() As Boolean

@@ -6,7 +6,7 @@ Imports System.Text
 Imports System.Net.Sockets
 Imports System.Text.RegularExpressions
 
-Partial Public Class _l0013l_
+Partial Public Class FormSolleRex
     Inherits System.Windows.Forms.Form
 
 

@@ -1,4 +1,4 @@
-﻿Partial Public Class _l0013l_
+﻿Partial Public Class FormSolleRex
 
     ''' <summary>
     ''' FormLoading calls this when the intro has run. It goes on from Lanjutkan, which has chosen

@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 Imports NAudio.Wave
 
 
-Partial Public Class _l0013l_
+Partial Public Class FormSolleRex
     Inherits Form
 
 

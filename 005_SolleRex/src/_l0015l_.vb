@@ -873,7 +873,7 @@ Public Class _l0015l_
                 _l0012l_._Index = True
                 _l0012l_.Show(Me)
             End If
-            _l0013l_.CatatBuena()
+            FormSolleRex.CatatBuena()
         End If
     End Sub
 #End Region

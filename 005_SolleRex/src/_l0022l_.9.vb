@@ -297,12 +297,12 @@ Partial Public Class _l0022l_
         If Not FmSpinner.Visible Then FmSpinner.Show(Me)
         ' The main form's own search (the one the web server answers /cariyt.htm with) does the
         ' request; the worker gets the form itself, not a default instance of its thread.
-        BGwCariYT.RunWorkerAsync(_l0013l_)
+        BGwCariYT.RunWorkerAsync(FormSolleRex)
     End Sub
 
     Private Sub BGwCariYT_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGwCariYT.DoWork
         HasilCariYT = ""
-        HasilCariYT = CType(e.Argument, _l0013l_).CariYT(tSearchYt)
+        HasilCariYT = CType(e.Argument, FormSolleRex).CariYT(tSearchYt)
     End Sub
 
     Private Sub BGwCariYT_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGwCariYT.RunWorkerCompleted

@@ -66,7 +66,7 @@ Module modul_printer
         pathFont = PathJaldaLia & "\Data\font.txt"
         ' The form's current font name is the fallback. It is written to the file on the first
         ' run, and later runs take the file's whole text as the font name.
-        namaFont = My.Forms._l0013l_.Font.Name
+        namaFont = My.Forms.FormSolleRex.Font.Name
 
         If Not File.Exists(pathFont) Then
             File.WriteAllText(pathFont, namaFont)

@@ -17,7 +17,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.SolleRex._l0013l_
+            Me.MainForm = Global.SolleRex.FormSolleRex
         End Sub
     End Class
 End Namespace
