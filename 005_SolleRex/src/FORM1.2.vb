@@ -13,21 +13,21 @@ Partial Public Class _l0022l_
         End If
         BunikenKbdKtk()
         ' Pressed look. MouseUp restores shading2.
-        _l0023l_.PanelShadingAtas.BackgroundImage = My.Resources.shading
+        FormLayar.PanelShadingAtas.BackgroundImage = My.Resources.shading
 
         ' In VALHALLA_MODE the buttons are hit-tested by Y, as a vertical strip. Otherwise they
         ' are hit-tested by X along the bar.
         If VALHALLA_MODE Then
-            If e.Y >= _l0023l_.PanelTblFav.Top And e.Y <= _l0023l_.PanelTblFav.Bottom Then
+            If e.Y >= FormLayar.PanelTblFav.Top And e.Y <= FormLayar.PanelTblFav.Bottom Then
                 SetFAV()
                 Exit Sub
-            ElseIf e.Y >= _l0023l_.PanelTblNewEntry.Top And e.Y <= _l0023l_.PanelTblNewEntry.Bottom Then
+            ElseIf e.Y >= FormLayar.PanelTblNewEntry.Top And e.Y <= FormLayar.PanelTblNewEntry.Bottom Then
                 SetNewEntry()
                 Exit Sub
-            ElseIf e.Y >= _l0023l_.PanelTblFlag.Top And e.Y <= _l0023l_.PanelTblFlag.Bottom Then
+            ElseIf e.Y >= FormLayar.PanelTblFlag.Top And e.Y <= FormLayar.PanelTblFlag.Bottom Then
                 SetMenuFlag()
                 Exit Sub
-            ElseIf e.Y >= _l0023l_.PanelTblTag.Top And e.Y <= _l0023l_.PanelTblTag.Bottom Then
+            ElseIf e.Y >= FormLayar.PanelTblTag.Top And e.Y <= FormLayar.PanelTblTag.Bottom Then
                 SetMenuTag()
                 Exit Sub
             End If
@@ -38,7 +38,7 @@ Partial Public Class _l0022l_
                 ' In YTMode only the menu button reacts.
                 If YTMode Then
 
-                    If e.X > _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
+                    If e.X > FormLayar.PanelTblMenu.Left And e.X < FormLayar.PanelTblMenu.Right Then
 
                         ' How the admin menu opens depends on the setup. For "VIPKARAOKE", Ctrl is
                         ' needed. In ClientMode, Shift+Ctrl+Alt opens it, and Shift alone sets
@@ -79,7 +79,7 @@ Partial Public Class _l0022l_
 
                 Else
 
-                    If e.X > _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
+                    If e.X > FormLayar.PanelTblMenu.Left And e.X < FormLayar.PanelTblMenu.Right Then
 
                         If Rsl = "VIPKARAOKE" Then
                             If My.Computer.Keyboard.CtrlKeyDown Then
@@ -110,22 +110,22 @@ Partial Public Class _l0022l_
                             End If
                         End If
 
-                    ElseIf e.X >= _l0023l_.PanelTblFav.Left And e.X < _l0023l_.PanelTblFav.Right Then
+                    ElseIf e.X >= FormLayar.PanelTblFav.Left And e.X < FormLayar.PanelTblFav.Right Then
 
                         SetFAV()
 
 
-                    ElseIf e.X >= _l0023l_.PanelTblNewEntry.Left And e.X < _l0023l_.PanelTblNewEntry.Right Then
+                    ElseIf e.X >= FormLayar.PanelTblNewEntry.Left And e.X < FormLayar.PanelTblNewEntry.Right Then
 
                         SetNewEntry()
 
 
-                    ElseIf e.X >= _l0023l_.PanelTblFlag.Left And e.X < _l0023l_.PanelTblFlag.Right Then
+                    ElseIf e.X >= FormLayar.PanelTblFlag.Left And e.X < FormLayar.PanelTblFlag.Right Then
 
                         SetMenuFlag()
 
 
-                    ElseIf e.X >= _l0023l_.PanelTblTag.Left And e.X < _l0023l_.PanelTblTag.Right Then
+                    ElseIf e.X >= FormLayar.PanelTblTag.Left And e.X < FormLayar.PanelTblTag.Right Then
 
                         ' For this one Rsl value the tag button does nothing.
                         If Rsl <> "Circle Multimedia" Then
@@ -133,7 +133,7 @@ Partial Public Class _l0022l_
 
                         End If
 
-                    ElseIf e.X >= _l0023l_.PanelHelp.Left And e.X < _l0023l_.PanelHelp.Right Then
+                    ElseIf e.X >= FormLayar.PanelHelp.Left And e.X < FormLayar.PanelHelp.Right Then
 
 
                         SetHelpKibod()
@@ -209,7 +209,7 @@ Partial Public Class _l0022l_
 
     ''' <summary>
     ''' Favourite and new-song filters exclude each other, so turning one on turns the other off.
-    ''' The button images are on FormShading in VALHALLA_MODE and on _l0023l_ otherwise.
+    ''' The button images are on FormShading in VALHALLA_MODE and on FormLayar otherwise.
     ''' </summary>
     Friend Sub SetNewEntry()
 
@@ -231,15 +231,15 @@ Partial Public Class _l0022l_
 
             If ModeFAV Then
                 ModeFAV = False
-                _l0023l_.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
+                FormLayar.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
             End If
 
             ModeNEW = Not ModeNEW
 
             If ModeNEW Then
-                _l0023l_.PanelTblNewEntry.BackgroundImage = TombolNewEntryON_Rsc
+                FormLayar.PanelTblNewEntry.BackgroundImage = TombolNewEntryON_Rsc
             Else
-                _l0023l_.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                FormLayar.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
         End If
         ' Runs after both flags are set, so the list is filtered with the final state.
@@ -267,15 +267,15 @@ Partial Public Class _l0022l_
 
             If ModeNEW Then
                 ModeNEW = False
-                _l0023l_.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
+                FormLayar.PanelTblNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
             End If
 
             ModeFAV = Not ModeFAV
 
             If ModeFAV Then
-                _l0023l_.PanelTblFav.BackgroundImage = TombolFavON_Rsc
+                FormLayar.PanelTblFav.BackgroundImage = TombolFavON_Rsc
             Else
-                _l0023l_.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
+                FormLayar.PanelTblFav.BackgroundImage = TombolFavOFF_Rsc
             End If
         End If
 
@@ -289,17 +289,17 @@ Partial Public Class _l0022l_
         If VALHALLA_MODE Then
 
             If Not YTMode Then
-                _l0023l_.PanelShadingAtas.Visible = True
+                FormLayar.PanelShadingAtas.Visible = True
             End If
         Else
-            _l0023l_.PanelShadingAtas.Visible = True
+            FormLayar.PanelShadingAtas.Visible = True
         End If
 
     End Sub
 
     Private Sub PanelAtas_MouseLeave(sender As Object, e As System.EventArgs) Handles PanelAtas.MouseLeave
 
-        _l0023l_.PanelShadingAtas.Visible = False
+        FormLayar.PanelShadingAtas.Visible = False
 
     End Sub
 
@@ -309,11 +309,11 @@ Partial Public Class _l0022l_
         WIdle = Now
         JmlhIdleB1 = 0
         If YTMode Then
-            If e.X >= _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
+            If e.X >= FormLayar.PanelTblMenu.Left And e.X < FormLayar.PanelTblMenu.Right Then
                 ' The highlight is the hovered button plus 5 px on each side. Example: Left 100
                 ' and Width 60 give Left 95 and Width 70.
-                _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblMenu.Width + 10
-                _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblMenu.Left - 5
+                FormLayar.PanelShadingAtas.Width = FormLayar.PanelTblMenu.Width + 10
+                FormLayar.PanelShadingAtas.Left = FormLayar.PanelTblMenu.Left - 5
             End If
         Else
             If VALHALLA_MODE Then
@@ -321,60 +321,60 @@ Partial Public Class _l0022l_
                 If Not YTMode Then
                     ' "/" yields a Double, and the Integer assignment rounds half to even.
                     ' Example: bar width 300 and shading width 75 give 112.5, which becomes 112.
-                    _l0023l_.PanelShadingAtas.Left = (_l0023l_.PanelAtas.Width - _l0023l_.PanelShadingAtas.Width) / 2
-                    If e.Y >= _l0023l_.PanelTblFav.Top And e.Y < _l0023l_.PanelTblFav.Bottom Then
-                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblFav.Height + 10
-                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblFav.Top - 5
+                    FormLayar.PanelShadingAtas.Left = (FormLayar.PanelAtas.Width - FormLayar.PanelShadingAtas.Width) / 2
+                    If e.Y >= FormLayar.PanelTblFav.Top And e.Y < FormLayar.PanelTblFav.Bottom Then
+                        FormLayar.PanelShadingAtas.Height = FormLayar.PanelTblFav.Height + 10
+                        FormLayar.PanelShadingAtas.Top = FormLayar.PanelTblFav.Top - 5
 
-                    ElseIf e.Y >= _l0023l_.PanelTblNewEntry.Top And e.Y < _l0023l_.PanelTblNewEntry.Bottom Then
-                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblNewEntry.Height + 10
-                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblNewEntry.Top - 5
+                    ElseIf e.Y >= FormLayar.PanelTblNewEntry.Top And e.Y < FormLayar.PanelTblNewEntry.Bottom Then
+                        FormLayar.PanelShadingAtas.Height = FormLayar.PanelTblNewEntry.Height + 10
+                        FormLayar.PanelShadingAtas.Top = FormLayar.PanelTblNewEntry.Top - 5
 
 
-                    ElseIf e.Y >= _l0023l_.PanelTblFlag.Top And e.Y < _l0023l_.PanelTblFlag.Bottom Then
-                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblFlag.Height + 10
-                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblFlag.Top - 5
+                    ElseIf e.Y >= FormLayar.PanelTblFlag.Top And e.Y < FormLayar.PanelTblFlag.Bottom Then
+                        FormLayar.PanelShadingAtas.Height = FormLayar.PanelTblFlag.Height + 10
+                        FormLayar.PanelShadingAtas.Top = FormLayar.PanelTblFlag.Top - 5
 
-                    ElseIf e.Y >= _l0023l_.PanelTblTag.Top And e.Y < _l0023l_.PanelTblTag.Bottom Then
-                        _l0023l_.PanelShadingAtas.Height = _l0023l_.PanelTblTag.Height + 10
-                        _l0023l_.PanelShadingAtas.Top = _l0023l_.PanelTblTag.Top - 5
+                    ElseIf e.Y >= FormLayar.PanelTblTag.Top And e.Y < FormLayar.PanelTblTag.Bottom Then
+                        FormLayar.PanelShadingAtas.Height = FormLayar.PanelTblTag.Height + 10
+                        FormLayar.PanelShadingAtas.Top = FormLayar.PanelTblTag.Top - 5
 
 
                     End If
                 End If
             Else
 
-                If e.X >= _l0023l_.PanelTblMenu.Left And e.X < _l0023l_.PanelTblMenu.Right Then
+                If e.X >= FormLayar.PanelTblMenu.Left And e.X < FormLayar.PanelTblMenu.Right Then
 
-                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblMenu.Width + 10
-                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblMenu.Left - 5
-
-
-                ElseIf e.X >= _l0023l_.PanelTblFav.Left And e.X < _l0023l_.PanelTblFav.Right Then
-
-                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblFav.Width + 10
-                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblFav.Left - 5
+                    FormLayar.PanelShadingAtas.Width = FormLayar.PanelTblMenu.Width + 10
+                    FormLayar.PanelShadingAtas.Left = FormLayar.PanelTblMenu.Left - 5
 
 
-                ElseIf e.X >= _l0023l_.PanelTblNewEntry.Left And e.X < _l0023l_.PanelTblNewEntry.Right Then
+                ElseIf e.X >= FormLayar.PanelTblFav.Left And e.X < FormLayar.PanelTblFav.Right Then
 
-                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblNewEntry.Width + 10
-                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblNewEntry.Left - 5
+                    FormLayar.PanelShadingAtas.Width = FormLayar.PanelTblFav.Width + 10
+                    FormLayar.PanelShadingAtas.Left = FormLayar.PanelTblFav.Left - 5
 
-                ElseIf e.X >= _l0023l_.PanelTblFlag.Left And e.X < _l0023l_.PanelTblFlag.Right Then
 
-                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblFlag.Width + 10
-                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblFlag.Left - 5
+                ElseIf e.X >= FormLayar.PanelTblNewEntry.Left And e.X < FormLayar.PanelTblNewEntry.Right Then
 
-                ElseIf e.X >= _l0023l_.PanelTblTag.Left And e.X < _l0023l_.PanelTblTag.Right Then
+                    FormLayar.PanelShadingAtas.Width = FormLayar.PanelTblNewEntry.Width + 10
+                    FormLayar.PanelShadingAtas.Left = FormLayar.PanelTblNewEntry.Left - 5
 
-                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelTblTag.Width + 10
-                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelTblTag.Left - 5
+                ElseIf e.X >= FormLayar.PanelTblFlag.Left And e.X < FormLayar.PanelTblFlag.Right Then
 
-                ElseIf e.X >= _l0023l_.PanelHelp.Left And e.X < _l0023l_.PanelHelp.Right Then
+                    FormLayar.PanelShadingAtas.Width = FormLayar.PanelTblFlag.Width + 10
+                    FormLayar.PanelShadingAtas.Left = FormLayar.PanelTblFlag.Left - 5
 
-                    _l0023l_.PanelShadingAtas.Width = _l0023l_.PanelHelp.Width + 10
-                    _l0023l_.PanelShadingAtas.Left = _l0023l_.PanelHelp.Left - 5
+                ElseIf e.X >= FormLayar.PanelTblTag.Left And e.X < FormLayar.PanelTblTag.Right Then
+
+                    FormLayar.PanelShadingAtas.Width = FormLayar.PanelTblTag.Width + 10
+                    FormLayar.PanelShadingAtas.Left = FormLayar.PanelTblTag.Left - 5
+
+                ElseIf e.X >= FormLayar.PanelHelp.Left And e.X < FormLayar.PanelHelp.Right Then
+
+                    FormLayar.PanelShadingAtas.Width = FormLayar.PanelHelp.Width + 10
+                    FormLayar.PanelShadingAtas.Left = FormLayar.PanelHelp.Left - 5
 
                 End If
             End If
@@ -384,7 +384,7 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub PanelAtas_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PanelAtas.MouseUp
-        _l0023l_.PanelShadingAtas.BackgroundImage = My.Resources.shading2
+        FormLayar.PanelShadingAtas.BackgroundImage = My.Resources.shading2
     End Sub
 
 #End Region
@@ -394,7 +394,7 @@ Partial Public Class _l0022l_
     Private Sub PanelKeyboard_MouseEnter(sender As Object, e As System.EventArgs) Handles PanelKeyboard.MouseEnter
 
         If JumlahLayar > 1 And Not Force1Screen Then
-            _l0023l_.PanelShadingKibod.Visible = True
+            FormLayar.PanelShadingKibod.Visible = True
         End If
 
     End Sub
@@ -402,7 +402,7 @@ Partial Public Class _l0022l_
     Private Sub PanelKeyboard_MouseLeave(sender As Object, e As System.EventArgs) Handles PanelKeyboard.MouseLeave
 
         If JumlahLayar > 1 And Not Force1Screen Then
-            _l0023l_.PanelShadingKibod.Visible = False
+            FormLayar.PanelShadingKibod.Visible = False
         End If
 
     End Sub
@@ -413,7 +413,7 @@ Partial Public Class _l0022l_
         ' and hiding the data.
         If JumlahLayar > 1 And Not Force1Screen Then
 
-            _l0023l_.PanelShadingKibod.BackgroundImage = My.Resources.shading
+            FormLayar.PanelShadingKibod.BackgroundImage = My.Resources.shading
             Dim i As Integer = GetIndeksTblKibod(e.X, e.Y)
             KlikKibod(i)
         Else
@@ -434,7 +434,7 @@ Partial Public Class _l0022l_
     Private Sub PanelKeyboard_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PanelKeyboard.MouseUp
 
         If JumlahLayar > 1 And Not Force1Screen Then
-            _l0023l_.PanelShadingKibod.BackgroundImage = My.Resources.shading2
+            FormLayar.PanelShadingKibod.BackgroundImage = My.Resources.shading2
 
         End If
 
@@ -447,15 +447,15 @@ Partial Public Class _l0022l_
         If JumlahLayar > 1 And Not Force1Screen Then
             Dim i As Integer = GetIndeksTblKibod(e.X, e.Y)
 
-            If i >= 0 And i < _l0023l_.ListTombolKibod.Count - 1 Then
+            If i >= 0 And i < FormLayar.ListTombolKibod.Count - 1 Then
                 ' The highlight moves only when the hovered key changes, not on every move event.
                 If i <> LastIndesKibod Then
                     LastIndesKibod = i
-                    _l0023l_.PanelShadingKibod.Bounds = _l0023l_.ListTombolKibod.Item(i).Bounds
-                    _l0023l_.PanelShadingKibod.Width += 10
-                    _l0023l_.PanelShadingKibod.Height += 10
-                    _l0023l_.PanelShadingKibod.Left -= 5
-                    _l0023l_.PanelShadingKibod.Top -= 5
+                    FormLayar.PanelShadingKibod.Bounds = FormLayar.ListTombolKibod.Item(i).Bounds
+                    FormLayar.PanelShadingKibod.Width += 10
+                    FormLayar.PanelShadingKibod.Height += 10
+                    FormLayar.PanelShadingKibod.Left -= 5
+                    FormLayar.PanelShadingKibod.Top -= 5
                 End If
 
             End If
@@ -506,7 +506,7 @@ Partial Public Class _l0022l_
     ''' </summary>
     Private Sub KlikKibod(_tidx As Integer)
 
-        If _tidx >= 0 And _tidx < _l0023l_.ListTombolKibod.Count - 1 Then
+        If _tidx >= 0 And _tidx < FormLayar.ListTombolKibod.Count - 1 Then
 
             If FmChatClient.Visible Then
                 If _tidx <= 25 Then
@@ -515,13 +515,13 @@ Partial Public Class _l0022l_
                         If Kibod123 Then
                             Kibod123 = False
                             KibodABCD = True
-                            _l0023l_.SetKibodChar()
+                            FormLayar.SetKibodChar()
                         Else
-                            FmChatClient.TextBoxPesan.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
+                            FmChatClient.TextBoxPesan.Text += FormLayar.ListTombolKibod.Item(_tidx).Text
                         End If
 
                     Else
-                        FmChatClient.TextBoxPesan.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
+                        FmChatClient.TextBoxPesan.Text += FormLayar.ListTombolKibod.Item(_tidx).Text
                     End If
 
                 Else
@@ -545,7 +545,7 @@ Partial Public Class _l0022l_
                     ElseIf _tidx = 28 Then
                         Kibod123 = Not Kibod123
                         KibodABCD = False
-                        _l0023l_.SetKibodChar()
+                        FormLayar.SetKibodChar()
                     End If
                 End If
 
@@ -556,34 +556,34 @@ Partial Public Class _l0022l_
                         If Kibod123 Then
                             Kibod123 = False
                             KibodABCD = True
-                            _l0023l_.SetKibodChar()
+                            FormLayar.SetKibodChar()
                         Else
-                            _l0023l_.TBCari.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
+                            FormLayar.TBCari.Text += FormLayar.ListTombolKibod.Item(_tidx).Text
                         End If
 
                     Else
-                        _l0023l_.TBCari.Text += _l0023l_.ListTombolKibod.Item(_tidx).Text
+                        FormLayar.TBCari.Text += FormLayar.ListTombolKibod.Item(_tidx).Text
                     End If
 
                 Else
                     If _tidx = 26 Then
-                        _l0023l_.TBCari.Text += " "
-                        If _l0023l_.TBCari.Text.Length > 0 Then
-                            _l0023l_.TBCari.SelectionStart = _l0023l_.TBCari.TextLength
-                            _l0023l_.TBCari.Focus()
+                        FormLayar.TBCari.Text += " "
+                        If FormLayar.TBCari.Text.Length > 0 Then
+                            FormLayar.TBCari.SelectionStart = FormLayar.TBCari.TextLength
+                            FormLayar.TBCari.Focus()
                         End If
 
                     ElseIf _tidx = 27 Then
-                        If _l0023l_.TBCari.Text.Length > 0 Then _l0023l_.TBCari.Text = Strings.Left(_l0023l_.TBCari.Text, _l0023l_.TBCari.Text.Length - 1)
-                        If _l0023l_.TBCari.Text.Length > 0 Then
-                            _l0023l_.TBCari.SelectionStart = _l0023l_.TBCari.TextLength
-                            _l0023l_.TBCari.Focus()
+                        If FormLayar.TBCari.Text.Length > 0 Then FormLayar.TBCari.Text = Strings.Left(FormLayar.TBCari.Text, FormLayar.TBCari.Text.Length - 1)
+                        If FormLayar.TBCari.Text.Length > 0 Then
+                            FormLayar.TBCari.SelectionStart = FormLayar.TBCari.TextLength
+                            FormLayar.TBCari.Focus()
                         End If
 
                     ElseIf _tidx = 28 Then
                         Kibod123 = Not Kibod123
                         KibodABCD = False
-                        _l0023l_.SetKibodChar()
+                        FormLayar.SetKibodChar()
 
                     End If
                 End If
@@ -647,13 +647,13 @@ Partial Public Class _l0022l_
 
     Private Sub PanelPencarian_MouseEnter(sender As Object, e As System.EventArgs) Handles PanelPencarian.MouseEnter
 
-        _l0023l_.PanelShadingCari.Visible = True
+        FormLayar.PanelShadingCari.Visible = True
 
     End Sub
 
     Private Sub PanelPencarian_MouseLeave(sender As Object, e As System.EventArgs) Handles PanelPencarian.MouseLeave
 
-        _l0023l_.PanelShadingCari.Visible = False
+        FormLayar.PanelShadingCari.Visible = False
 
     End Sub
 

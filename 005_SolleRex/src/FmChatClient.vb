@@ -29,9 +29,9 @@ Public Class FmChatClient
         DGVChat.Columns.Item(1).Visible = False
         DGVChat.Columns.Item(2).Width = DGVChat.Width - 20
         SetDGVModeLayout()
-        ' Opening the chat clears the new-message count and its marker on _l0023l_.
+        ' Opening the chat clears the new-message count and its marker on FormLayar.
         JumlahChatBaru = 0
-        _l0023l_.PanelBtnDorreza.Text = "..."
+        FormLayar.PanelBtnDorreza.Text = "..."
     End Sub
     Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click
         Me.Close()

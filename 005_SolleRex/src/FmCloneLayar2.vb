@@ -6,7 +6,7 @@ Public Class FmCloneLayar2
     Dim Gambar As Bitmap
 
     Private Sub FmCloneLayar2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Bounds = _l0023l_.PanelInnerPreview.RectangleToScreen(_l0023l_.PanelInnerPreview.ClientRectangle)
+        Bounds = FormLayar.PanelInnerPreview.RectangleToScreen(FormLayar.PanelInnerPreview.ClientRectangle)
         TmrClone.Start()
     End Sub
 

@@ -17,7 +17,7 @@ Public Class FmFlag
 
         PanelMenu.Visible = False
         ' Covers the main form exactly, so menu positions taken from its controls map one-to-one.
-        Bounds = _l0023l_.Bounds
+        Bounds = FormLayar.Bounds
 
         If (FloatMode = "MenuFlag" Or FloatMode = "MenuTag") Then
             PanelMenu.Visible = True
@@ -29,17 +29,17 @@ Public Class FmFlag
 
             If FloatMode = "MenuFlag" Then
                 If (VALHALLA_MODE = True) Then
-                    PanelMenu.Left = _l0023l_.PanelAtas.Right + 5
-                    PanelMenu.Top = _l0023l_.PanelAtas.Top
+                    PanelMenu.Left = FormLayar.PanelAtas.Right + 5
+                    PanelMenu.Top = FormLayar.PanelAtas.Top
 
-                    PanelMenu.Width = _l0023l_.PanelTblFlag.Width + 10
-                    PanelMenu.Height = _l0023l_.Height * 35 / 100
+                    PanelMenu.Width = FormLayar.PanelTblFlag.Width + 10
+                    PanelMenu.Height = FormLayar.Height * 35 / 100
                 Else
-                    PanelMenu.Left = _l0023l_.PanelAtas.Left + _l0023l_.PanelTblFlag.Left - 5
-                    PanelMenu.Top = _l0023l_.PanelAtas.Bottom
+                    PanelMenu.Left = FormLayar.PanelAtas.Left + FormLayar.PanelTblFlag.Left - 5
+                    PanelMenu.Top = FormLayar.PanelAtas.Bottom
 
-                    PanelMenu.Width = _l0023l_.PanelTblFlag.Width + 10
-                    PanelMenu.Height = _l0023l_.Height * 35 / 100
+                    PanelMenu.Width = FormLayar.PanelTblFlag.Width + 10
+                    PanelMenu.Height = FormLayar.Height * 35 / 100
                 End If
 
                 Tbl = TabelFlag.Copy
@@ -51,20 +51,20 @@ Public Class FmFlag
                 Next
             Else
                 If Rsl = "Circle Multimedia" Then
-                    PanelMenu.Left = _l0023l_.PanelPencarian.Left + _l0023l_.BtnTitle.Left - 5
-                    PanelMenu.Width = _l0023l_.BtnTitle.Width + _l0023l_.BtnArtist.Width + 10
-                    PanelMenu.Height = _l0023l_.Height * 35 / 100
-                    PanelMenu.Top = _l0023l_.PanelPencarian.Top - PanelMenu.Height
+                    PanelMenu.Left = FormLayar.PanelPencarian.Left + FormLayar.BtnTitle.Left - 5
+                    PanelMenu.Width = FormLayar.BtnTitle.Width + FormLayar.BtnArtist.Width + 10
+                    PanelMenu.Height = FormLayar.Height * 35 / 100
+                    PanelMenu.Top = FormLayar.PanelPencarian.Top - PanelMenu.Height
                 ElseIf (VALHALLA_MODE = True) Then
-                    PanelMenu.Left = _l0023l_.PanelAtas.Right + 5
-                    PanelMenu.Top = _l0023l_.PanelAtas.Top
-                    PanelMenu.Width = _l0023l_.PanelTblTag.Width + 10
-                    PanelMenu.Height = _l0023l_.Height * 35 / 100
+                    PanelMenu.Left = FormLayar.PanelAtas.Right + 5
+                    PanelMenu.Top = FormLayar.PanelAtas.Top
+                    PanelMenu.Width = FormLayar.PanelTblTag.Width + 10
+                    PanelMenu.Height = FormLayar.Height * 35 / 100
                 Else
-                    PanelMenu.Left = _l0023l_.PanelAtas.Left + _l0023l_.PanelTblTag.Left - 5
-                    PanelMenu.Top = _l0023l_.PanelAtas.Bottom
-                    PanelMenu.Width = _l0023l_.PanelTblTag.Width + 10
-                    PanelMenu.Height = _l0023l_.Height * 35 / 100
+                    PanelMenu.Left = FormLayar.PanelAtas.Left + FormLayar.PanelTblTag.Left - 5
+                    PanelMenu.Top = FormLayar.PanelAtas.Bottom
+                    PanelMenu.Width = FormLayar.PanelTblTag.Width + 10
+                    PanelMenu.Height = FormLayar.Height * 35 / 100
                 End If
 
                 Tbl = TabelTag.Copy
@@ -79,11 +79,11 @@ Public Class FmFlag
             LPnlMenu = New List(Of Panel)
             LLblMenu = New List(Of Label)
 
-            Dim Hpnlmn As Integer = _l0023l_.PanelTblFlag.Height
+            Dim Hpnlmn As Integer = FormLayar.PanelTblFlag.Height
             If Rsl = "Circle Multimedia" Then
                 ' Fits every row into the song table's height with a 10 px gap per row, e.g. (400
                 ' - 10*5) / 5 = 70 px for five rows.
-                Hpnlmn = (_l0023l_.PanelTabelLagu.Height - (10 * Tbl.Rows.Count)) / Tbl.Rows.Count
+                Hpnlmn = (FormLayar.PanelTabelLagu.Height - (10 * Tbl.Rows.Count)) / Tbl.Rows.Count
             End If
 
             For i As Integer = 0 To Tbl.Rows.Count - 1
@@ -111,7 +111,7 @@ Public Class FmFlag
                 LLblMenu(i).AutoSize = False
                 LLblMenu(i).Text = Tbl.Rows(i)(0).ToString
                 LLblMenu(i).Tag = Tbl.Rows(i)(1).ToString
-                LLblMenu(i).Font = _l0023l_.LabelFlag.Font
+                LLblMenu(i).Font = FormLayar.LabelFlag.Font
 
                 LPnlMenu(i).Controls.Add(LLblMenu(i))
 
@@ -127,7 +127,7 @@ Public Class FmFlag
                 If Rsl = "Circle Multimedia" Then
                     ' Re-anchored after the height change so the bottom edge stays on the search
                     ' panel's top.
-                    PanelMenu.Top = _l0023l_.PanelPencarian.Top - PanelMenu.Height
+                    PanelMenu.Top = FormLayar.PanelPencarian.Top - PanelMenu.Height
                 End If
             End If
             PanelMenu.BackgroundImage = My.Resources.bg_menu
@@ -241,13 +241,13 @@ Public Class FmFlag
                     End If
                 Else
                     If (ModeFlag = "ALL") Then
-                        _l0023l_.PanelTblFlag.BackgroundImage = TombolFlagOFF_Rsc
+                        FormLayar.PanelTblFlag.BackgroundImage = TombolFlagOFF_Rsc
                     Else
-                        _l0023l_.PanelTblFlag.BackgroundImage = TombolFlagON_Rsc
+                        FormLayar.PanelTblFlag.BackgroundImage = TombolFlagON_Rsc
                     End If
                 End If
 
-                _l0023l_.LabelFlag.Text = LLblMenu(indx).Text
+                FormLayar.LabelFlag.Text = LLblMenu(indx).Text
             Else
                 If indx = 0 Then
                     ModeTag = "ALL"
@@ -260,7 +260,7 @@ Public Class FmFlag
 
                 RefTag = LPnlMenu(indx).Tag
                 If Rsl = "Circle Multimedia" Then
-                    _l0023l_.BtnTitle.Text = LLblMenu(indx).Text
+                    FormLayar.BtnTitle.Text = LLblMenu(indx).Text
                 Else
                     If (VALHALLA_MODE = True) Then
                         If (ModeTag = "ALL") Then
@@ -270,12 +270,12 @@ Public Class FmFlag
                         End If
                     Else
                         If (ModeTag = "ALL") Then
-                            _l0023l_.PanelTblTag.BackgroundImage = TombolTagOFF_Rsc
+                            FormLayar.PanelTblTag.BackgroundImage = TombolTagOFF_Rsc
                         Else
-                            _l0023l_.PanelTblTag.BackgroundImage = TombolTagON_Rsc
+                            FormLayar.PanelTblTag.BackgroundImage = TombolTagON_Rsc
                         End If
                     End If
-                    _l0023l_.LabelTag.Text = LLblMenu(indx).Text
+                    FormLayar.LabelTag.Text = LLblMenu(indx).Text
                 End If
             End If
             _l0022l_.FilterTabelLagu()

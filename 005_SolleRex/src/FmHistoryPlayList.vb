@@ -57,7 +57,7 @@ Public Class FmHistoryPlayList
             ' Values are copied through ItemArray because a DataRow owned by one table cannot be
             ' added to another; both tables need the same column order.
             Modul.TabelPlayList.Rows.Add(TabelHistoryPlayList.Rows(Indeks).ItemArray)
-            _l0023l_.SetIsiGridViewPlayList()
+            FormLayar.SetIsiGridViewPlayList()
         End If
     End Sub
 
@@ -67,7 +67,7 @@ Public Class FmHistoryPlayList
             Dim Row As DataRow = Modul.TabelPlayList.NewRow
             Row.ItemArray = TabelHistoryPlayList.Rows(Indeks).ItemArray
             Modul.TabelPlayList.Rows.InsertAt(Row, 0)
-            _l0023l_.SetIsiGridViewPlayList()
+            FormLayar.SetIsiGridViewPlayList()
         End If
     End Sub
 

@@ -71,7 +71,7 @@ Public Class FmSavePlayList
             TabelPlayList.Rows.Add(dt.Rows(i).ItemArray)
         Next
         PLBerubah()
-        _l0023l_.SetIsiGridViewPlayList()
+        FormLayar.SetIsiGridViewPlayList()
         Close()
     End Sub
 

@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 Imports System.Net.Mail
 Imports System.Web
 
-Partial Public Class _l0023l_
+Partial Public Class FormLayar
     Inherits System.Windows.Forms.Form
 
     Friend Sub AturTombolPL()

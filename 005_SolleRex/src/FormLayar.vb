@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Xml.XPath
 Imports System.Data.OleDb
 
-Partial Public Class _l0023l_
+Partial Public Class FormLayar
     Inherits Form
 
     Friend Sub SelectBarisPlayList(tIdx As Integer)

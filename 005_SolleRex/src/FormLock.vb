@@ -9,7 +9,7 @@ Public Class FormLock
     Private Sub FormLock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Opacity = 0
         ' Covers the song screen it is shown over.
-        Bounds = _l0023l_.Bounds
+        Bounds = FormLayar.Bounds
         Cursor = KURSOR
         ' If the player or the video is missing, the black screen stays without video.
         If IO.File.Exists(PathPlayer) AndAlso IO.File.Exists(PathVidLock) Then

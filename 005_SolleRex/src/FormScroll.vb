@@ -5,13 +5,13 @@ Public Class FormScroll
         StopScroll()
         If IndeksAwalTabelLagu > 0 Then
             IndeksAwalTabelLagu -= 1
-            _l0023l_.SetIsiGridViewLagu()
+            FormLayar.SetIsiGridViewLagu()
             _l0022l_.SetPersenScroll()
             ' The first repeat waits 300 ms, so a single press moves one row.
             TmrKudatas.Interval = 300
             TmrKudatas.Start()
         Else
-            _l0023l_.SetMentok()
+            FormLayar.SetMentok()
         End If
     End Sub
     Friend Sub Kuteruh()
@@ -19,12 +19,12 @@ Public Class FormScroll
         ' The top index may go up to Rows.Count - 1, the last row.
         If IndeksAwalTabelLagu + 1 < TabelLagu.Rows.Count Then
             IndeksAwalTabelLagu += 1
-            _l0023l_.SetIsiGridViewLagu()
+            FormLayar.SetIsiGridViewLagu()
             _l0022l_.SetPersenScroll()
             TmrKuteruh.Interval = 300
             TmrKuteruh.Start()
         Else
-            _l0023l_.SetMentok()
+            FormLayar.SetMentok()
         End If
 
     End Sub
@@ -35,7 +35,7 @@ Public Class FormScroll
     Private Sub TmrKudatas_Tick(sender As Object, e As EventArgs) Handles TmrKudatas.Tick
         If IndeksAwalTabelLagu > 0 Then
             IndeksAwalTabelLagu -= 1
-            _l0023l_.SetIsiGridViewLagu()
+            FormLayar.SetIsiGridViewLagu()
             _l0022l_.SetPersenScroll()
             ' The delay shrinks by 40 ms per step while above 50, so 300, 260, 220 … 60 ends at 20
             ' ms, the fastest repeat.
@@ -45,13 +45,13 @@ Public Class FormScroll
             End If
         Else
             TmrKudatas.Stop()
-            _l0023l_.SetMentok()
+            FormLayar.SetMentok()
         End If
     End Sub
     Private Sub TmrKuteruh_Tick(sender As Object, e As EventArgs) Handles TmrKuteruh.Tick
         If IndeksAwalTabelLagu + 1 < TabelLagu.Rows.Count Then
             IndeksAwalTabelLagu += 1
-            _l0023l_.SetIsiGridViewLagu()
+            FormLayar.SetIsiGridViewLagu()
             _l0022l_.SetPersenScroll()
             If TmrKuteruh.Interval > 50 Then
                 Dim TT As Timer = TmrKuteruh
@@ -59,7 +59,7 @@ Public Class FormScroll
             End If
         Else
             TmrKuteruh.Stop()
-            _l0023l_.SetMentok()
+            FormLayar.SetMentok()
         End If
     End Sub
 
@@ -67,10 +67,10 @@ Public Class FormScroll
     End Sub
     Friend Sub AturTampilan()
         ' The strip is one twelfth of the list panel's width, e.g. 600 px gives 50 px.
-        PnlScrollAll.Width = _l0023l_.PanelTabelLagu.Width / 12
-        PnlScrollAll.Left = _l0023l_.PanelTabelLagu.Width - _l0023l_.ListGridLagu(0).Left - PnlScrollAll.Width + 4
-        PnlScrollAll.Top = _l0023l_.PanelTabelLagu.Top + _l0023l_.ListGridLagu(0).Top
-        PnlScrollAll.Height = _l0023l_.ListGridLagu(JumlahBarisData - 1).Bottom - _l0023l_.ListGridLagu(0).Top
+        PnlScrollAll.Width = FormLayar.PanelTabelLagu.Width / 12
+        PnlScrollAll.Left = FormLayar.PanelTabelLagu.Width - FormLayar.ListGridLagu(0).Left - PnlScrollAll.Width + 4
+        PnlScrollAll.Top = FormLayar.PanelTabelLagu.Top + FormLayar.ListGridLagu(0).Top
+        PnlScrollAll.Height = FormLayar.ListGridLagu(JumlahBarisData - 1).Bottom - FormLayar.ListGridLagu(0).Top
         BtnUp.Left = 0
         BtnUp.Top = 0
         BtnUp.Width = PnlScrollAll.Width

@@ -58,7 +58,7 @@ Public Class FormShading
         PanelKeyboard.Visible = True
         ListTombolKibod = New List(Of Button)
 
-        ' Copies visibility and bounds from _l0023l_'s 31 keys (0 to 30), so that list must
+        ' Copies visibility and bounds from FormLayar's 31 keys (0 to 30), so that list must
         ' hold at least 31 buttons and both panels must share one coordinate layout.
         For i As Int32 = 0 To 30
             ListTombolKibod.Add(New Button)
@@ -67,14 +67,14 @@ Public Class FormShading
             ListTombolKibod(i).BackColor = Color.Transparent
             ListTombolKibod(i).ForeColor = Color.White
             ListTombolKibod(i).TextAlign = ContentAlignment.MiddleCenter
-            ListTombolKibod(i).Visible = My.Forms._l0023l_.ListTombolKibod(i).Visible
+            ListTombolKibod(i).Visible = My.Forms.FormLayar.ListTombolKibod(i).Visible
             ListTombolKibod(i).TabStop = False
             ListTombolKibod(i).FlatAppearance.BorderSize = 0
             ListTombolKibod(i).BackgroundImage = TombolKibod_Rsc
-            ListTombolKibod(i).Bounds = My.Forms._l0023l_.ListTombolKibod(i).Bounds
+            ListTombolKibod(i).Bounds = My.Forms.FormLayar.ListTombolKibod(i).Bounds
             PanelKeyboard.Controls.Add(ListTombolKibod(i))
         Next
-        ' Key 26 gets the space-bar image; keep it matching the space key's index in _l0023l_.
+        ' Key 26 gets the space-bar image; keep it matching the space key's index in FormLayar.
         ListTombolKibod(26).BackgroundImage = TombolSpasi_Rsc
     End Sub
 End Class

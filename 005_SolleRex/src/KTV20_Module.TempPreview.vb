@@ -4,7 +4,7 @@ Imports System.Net
 Imports System.Web
 
 
-Partial Public Class _l0023l_
+Partial Public Class FormLayar
     Inherits Form
 
 
@@ -369,7 +369,7 @@ Partial Public Class _l0023l_
 
 
     '-----------------------------------------------interaksi player--ini 1 process
-    Private Sub _l0023l__Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormLayar_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -518,14 +518,14 @@ Partial Public Class FormSolleRex
                 ' The reply is the time text followed by a bracketed tag. arr(0) is everything
                 ' before the first "[".
                 Dim arr() As String = Regex.Split(_res_waktu, "\[")
-                _l0023l_.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Extra time : " + arr(0)
-                _l0023l_.BlinkBlink()
+                FormLayar.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Extra time : " + arr(0)
+                FormLayar.BlinkBlink()
                 If Not FmVipRTeks.Visible Then FmVipRTeks.Show(Me)
                 FmVipRTeks.SetPesan("Extra time : " + arr(0))
             ElseIf _res_waktu.EndsWith("[TIME LEFT]") Then
                 Dim arr() As String = Regex.Split(_res_waktu, "\[")
-                _l0023l_.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Time left : " + arr(0)
-                _l0023l_.BlinkBlink()
+                FormLayar.LblUserVhl.Text = _tNama_tamu + Environment.NewLine + "Time left : " + arr(0)
+                FormLayar.BlinkBlink()
                 If Not FmVipRTeks.Visible Then FmVipRTeks.Show(Me)
                 FmVipRTeks.SetPesan("Time left : " + arr(0))
 
@@ -538,7 +538,7 @@ Partial Public Class FormSolleRex
                     Dim _N As String = arr(1)
                     _N = Regex.Replace(_N, "\]", "")
                     _tNama_tamu = _N
-                    _l0023l_.LblUserVhl.Text = _N + Environment.NewLine + "Time left : " + arr(0)
+                    FormLayar.LblUserVhl.Text = _N + Environment.NewLine + "Time left : " + arr(0)
                 End If
 
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Pop-up strip at the bottom of the song screen's preview panel. The preview video itself plays
-''' in _l0023l_.PanelInnerPreview; this form carries its controls: add to playlist, play/pause and
+''' in FormLayar.PanelInnerPreview; this form carries its controls: add to playlist, play/pause and
 ''' the seek bar, the status text and the loading picture.
 ''' </summary>
 Public Class _l0008l_
@@ -17,10 +17,10 @@ Public Class _l0008l_
     End Sub
 
     ''' <summary>
-    ''' Lays the strip over the bottom of _l0023l_.PanelPreview, in screen coordinates.
+    ''' Lays the strip over the bottom of FormLayar.PanelPreview, in screen coordinates.
     ''' </summary>
     Friend Sub AturTampilan()
-        Dim kotak As Rectangle = _l0023l_.PanelPreview.RectangleToScreen(_l0023l_.PanelPreview.ClientRectangle)
+        Dim kotak As Rectangle = FormLayar.PanelPreview.RectangleToScreen(FormLayar.PanelPreview.ClientRectangle)
         Left = kotak.Left
         Width = kotak.Width
         BawahPreview = kotak.Bottom
@@ -99,11 +99,11 @@ Public Class _l0008l_
     End Sub
 
     Private Sub BtnAddToPlaylist_Click(sender As Object, e As EventArgs) Handles BtnAddToPlaylist.Click
-        _l0023l_.NambahKuPlayList()
+        FormLayar.NambahKuPlayList()
     End Sub
 
     Private Sub BtnPlayPause_Click(sender As Object, e As EventArgs) Handles BtnPlayPause.Click
-        _l0023l_.PausePreview()
+        FormLayar.PausePreview()
     End Sub
 
     ''' <summary>
@@ -111,25 +111,25 @@ Public Class _l0008l_
     ''' </summary>
     Private Sub PanelSeekBar_MouseDown(sender As Object, e As MouseEventArgs) Handles PanelSeekBar.MouseDown
         If PanelSeekBar.Width > 0 Then
-            _l0023l_.PreviewSetTimePos(CSng(e.X / PanelSeekBar.Width))
+            FormLayar.PreviewSetTimePos(CSng(e.X / PanelSeekBar.Width))
             PanelSeekBar.Invalidate()
         End If
     End Sub
 
     ''' <summary>
     ''' Asks the preview player for its position once a second; the answer arrives in
-    ''' _l0023l_.preview_pos and the bar is repainted from it.
+    ''' FormLayar.preview_pos and the bar is repainted from it.
     ''' </summary>
     Private Sub TmrSeek_Tick(sender As Object, e As EventArgs) Handles TmrSeek.Tick
         If PanelSeekBar.Visible Then
-            _l0023l_.Req_time_pos()
+            FormLayar.Req_time_pos()
             PanelSeekBar.Invalidate()
         End If
     End Sub
 
     Private Sub PanelSeekBar_Paint(sender As Object, e As PaintEventArgs) Handles PanelSeekBar.Paint
-        If _l0023l_.preview_length > 0 Then
-            Dim lebar As Integer = CInt(PanelSeekBar.Width * Math.Min(1, Math.Max(0, _l0023l_.preview_pos / _l0023l_.preview_length)))
+        If FormLayar.preview_length > 0 Then
+            Dim lebar As Integer = CInt(PanelSeekBar.Width * Math.Min(1, Math.Max(0, FormLayar.preview_pos / FormLayar.preview_length)))
             e.Graphics.FillRectangle(Brushes.SteelBlue, 0, 0, lebar, PanelSeekBar.Height)
         End If
     End Sub

@@ -154,7 +154,7 @@ Partial Public Class FormSolleRex
                 kirim(6) = cariduls(0)(10)
                 TabelPlayList.Rows.Add(kirim)
                 PLBerubah()
-                Me.Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                Me.Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
             End If
             SendResponse(clientSocket, "ok", "200 OK", extensions("htm"))
             Exit Sub

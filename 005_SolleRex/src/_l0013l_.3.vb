@@ -23,7 +23,7 @@ Partial Public Class FormSolleRex
                 PLBerubah()
                 ' Invoke runs the grid refresh on the form's thread and waits for it. The table
                 ' itself was already changed on the calling thread.
-                Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
                 Exit Sub
             End If
 
@@ -42,7 +42,7 @@ Partial Public Class FormSolleRex
                     If indek >= 0 And indek < TabelPlayList.Rows.Count Then
                         TabelPlayList.Rows.RemoveAt(indek)
                         PLBerubah()
-                        Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                        Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
                         Exit Sub
                     End If
                 End If
@@ -68,7 +68,7 @@ Partial Public Class FormSolleRex
                         TabelPlayList.Rows.InsertAt(nrow, 0)
                         PLBerubah()
                         Invoke(Sub()
-                                   _l0023l_.SetIsiGridViewPlayList()
+                                   FormLayar.SetIsiGridViewPlayList()
                                    ' This differs from top only in calling NextVideo when the
                                    ' player is running.
                                    If PlayerRunning Then _l0015l_.NextVideo()
@@ -94,7 +94,7 @@ Partial Public Class FormSolleRex
                         TabelPlayList.Rows.RemoveAt(indek)
                         TabelPlayList.Rows.InsertAt(nrow, 0)
                         PLBerubah()
-                        Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                        Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
                         Exit Sub
                     End If
                 End If
@@ -119,7 +119,7 @@ Partial Public Class FormSolleRex
                         TabelPlayList.Rows.RemoveAt(indek - 1)
                         TabelPlayList.Rows.InsertAt(nrow, indek)
                         PLBerubah()
-                        Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                        Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
                         Exit Sub
                     End If
                 End If
@@ -143,7 +143,7 @@ Partial Public Class FormSolleRex
                         TabelPlayList.Rows.RemoveAt(indek + 1)
                         TabelPlayList.Rows.InsertAt(nrow, indek)
                         PLBerubah()
-                        Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                        Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
                     End If
                 End If
             End If
@@ -171,12 +171,12 @@ Partial Public Class FormSolleRex
             If sarg(4) = "0" Then
                 TabelPlayList.Rows.Add(nrow)
                 PLBerubah()
-                Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
             Else
                 TabelPlayList.Rows.InsertAt(nrow, 0)
                 PLBerubah()
                 Invoke(Sub()
-                           _l0023l_.SetIsiGridViewPlayList()
+                           FormLayar.SetIsiGridViewPlayList()
                            If PlayerRunning Then _l0015l_.NextVideo()
                        End Sub)
             End If
@@ -206,7 +206,7 @@ Partial Public Class FormSolleRex
                 Invoke(Sub() _l0015l_.NextVideo())
             Else
                 TabelPlayList.Rows.Add(nrow)
-                Invoke(Sub() _l0023l_.SetIsiGridViewPlayList())
+                Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
             End If
             PLBerubah()
         End If
@@ -387,12 +387,12 @@ Partial Public Class FormSolleRex
     End Sub
     Private Sub BGWLive_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWLive.RunWorkerCompleted
         If tsemulihna.StartsWith("Tidak tersambung") Then
-            If Not FormLock.Visible Then FormLock.Show(_l0023l_)
+            If Not FormLock.Visible Then FormLock.Show(FormLayar)
             FmTeksLock.LabelStatus.Text = tsemulihna
             Exit Sub
         End If
         If tsemulihna.ToUpper.Equals("NG") Then
-            If Not FormLock.Visible Then FormLock.Show(_l0023l_)
+            If Not FormLock.Visible Then FormLock.Show(FormLayar)
             FmTeksLock.LabelStatus.Text = "Pastikan settingan IP dan Indeks Room sudah diset dengan benar..."
             Exit Sub
         End If
@@ -404,7 +404,7 @@ Partial Public Class FormSolleRex
             ' Room row counts map to states. 0 or 2 to 5 rows lock the room. Exactly 1 row unlocks
             ' it and shows the sound check. More than 5 rows unlock it and close the sound check.
             If dtRoom.Rows.Count <= 0 Then
-                If Not FormLock.Visible Then FormLock.Show(_l0023l_)
+                If Not FormLock.Visible Then FormLock.Show(FormLayar)
                 FmTeksLock.LabelStatus.Text = "ROOM : LOCK - PLEASE CHECK-IN (" & NamaClient & ")"
                 If FmCheckSound.Visible Then FmCheckSound.Close()
             ElseIf dtRoom.Rows.Count = 1 Then
@@ -414,7 +414,7 @@ Partial Public Class FormSolleRex
                 If FormLock.Visible Then FormLock.Close()
                 If FmCheckSound.Visible Then FmCheckSound.Close()
             Else
-                If Not FormLock.Visible Then FormLock.Show(_l0023l_)
+                If Not FormLock.Visible Then FormLock.Show(FormLayar)
                 FmTeksLock.LabelStatus.Text = "ROOM : LOCK - PLEASE CHECK-IN (" & NamaClient & ")"
                 If FmCheckSound.Visible Then FmCheckSound.Close()
             End If
@@ -437,9 +437,9 @@ Partial Public Class FormSolleRex
                 Next
                 FmChatClient.JumlahChatBaru += chats.Length
                 If FmChatClient.JumlahChatBaru > 0 Then
-                    _l0023l_.PanelBtnDorreza.Text = FmChatClient.JumlahChatBaru.ToString
+                    FormLayar.PanelBtnDorreza.Text = FmChatClient.JumlahChatBaru.ToString
                 Else
-                    _l0023l_.PanelBtnDorreza.Text = "..."
+                    FormLayar.PanelBtnDorreza.Text = "..."
                 End If
             End If
         End If

@@ -3,7 +3,7 @@
     ''' <summary>
     ''' FormLoading calls this when the intro has run. It goes on from Lanjutkan, which has chosen
     ''' this form's screen and the player's: loads the tables, lays out the song screen's layers on
-    ''' this form's bounds (FormShading shading, _l0023l_ songs, FormScroll scroll strip, _l0022l_ input on
+    ''' this form's bounds (FormShading shading, FormLayar songs, FormScroll scroll strip, _l0022l_ input on
     ''' top) and the player, shows them and starts what the edition and the mode need.
     ''' </summary>
     Friend Sub LanjutInit()
@@ -21,25 +21,25 @@
         End Try
 
         FormShading.Bounds = Bounds
-        _l0023l_.Bounds = Bounds
+        FormLayar.Bounds = Bounds
         FormScroll.Bounds = Bounds
         _l0022l_.Bounds = Bounds
 
-        ' FormShading makes its row grids first: _l0023l_'s layout gives them their bounds. The scroll
+        ' FormShading makes its row grids first: FormLayar's layout gives them their bounds. The scroll
         ' strip and the small keyboard follow the song list, and _l0022l_ copies them all.
         FormShading.AturTampilan()
-        _l0023l_.AturTampilan()
-        _l0023l_.SetKibodKitik()
+        FormLayar.AturTampilan()
+        FormLayar.SetKibodKitik()
         FormScroll.AturTampilan()
         _l0022l_.AturTampilan()
-        _l0023l_.InitPreveiewVid()
+        FormLayar.InitPreveiewVid()
         _l0015l_.AturTampilan()
 
         ' Each layer is owned by the one below it, so they stay in this order.
         _l0015l_.Show(Me)
         FormShading.Show(_l0015l_)
-        _l0023l_.Show(FormShading)
-        FormScroll.Show(_l0023l_)
+        FormLayar.Show(FormShading)
+        FormScroll.Show(FormLayar)
         _l0022l_.Show(FormScroll)
         ' With a screen of its own for the player, _l0011l_ is the song screen's backdrop; the
         ' player fades it in with itself.

@@ -181,13 +181,13 @@ Public Class _l0015l_
                             End If
                             UpdateFavCount()
                             TabelPlayList.Rows.RemoveAt(0)
-                            _l0023l_.SetIsiGridViewPlayList()
+                            FormLayar.SetIsiGridViewPlayList()
 
                             KioskSudahDiCredit = False
                             VIDEO_ID_INFO = ""
                             PLAYBACK_SUDAH_START = False
                             If Rsl = "Circle Multimedia" Then
-                                _l0023l_.LblNowPlay.Text = "Now Playing : " & JdlNowPlay & " - " & PenyanyiNowPlay
+                                FormLayar.LblNowPlay.Text = "Now Playing : " & JdlNowPlay & " - " & PenyanyiNowPlay
                             End If
                             If PakeBumper Then
                                 If File.Exists(PathVidBumper) Then
@@ -208,14 +208,14 @@ Public Class _l0015l_
                     End If
                 Else
                     SudahDipencetTombolPlay = False
-                    _l0023l_.BtnPlay.Text = "PLAYLIST EMPTY"
-                    If _l0023l_.BtnPlay.Tag.ToString = "1" Then
+                    FormLayar.BtnPlay.Text = "PLAYLIST EMPTY"
+                    If FormLayar.BtnPlay.Tag.ToString = "1" Then
                         If VALHALLA_MODE Then
                             FormShading.PnlPlay.BackgroundImage = TombolPlay_Rsc
                         Else
-                            _l0023l_.BtnPlay.BackgroundImage = TombolPlay_Rsc
+                            FormLayar.BtnPlay.BackgroundImage = TombolPlay_Rsc
                         End If
-                        _l0023l_.BtnPlay.Tag = "0"
+                        FormLayar.BtnPlay.Tag = "0"
                         Try
                             _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPlayCircle.png")
                         Catch
@@ -225,9 +225,9 @@ Public Class _l0015l_
                         If VALHALLA_MODE Then
                             FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
                         Else
-                            _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
+                            FormLayar.BtnPlay.BackgroundImage = TombolPause_Rsc
                         End If
-                        _l0023l_.BtnPlay.Tag = "1"
+                        FormLayar.BtnPlay.Tag = "1"
                         Try
                             _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
                         Catch
@@ -897,7 +897,7 @@ Public Class _l0015l_
                 End Try
                 Me.Invoke(Sub()
                               Try
-                                  _l0023l_.LabelVidLength.Text = TimeSpan.FromSeconds(VIDEO_LENGTH).ToString
+                                  FormLayar.LabelVidLength.Text = TimeSpan.FromSeconds(VIDEO_LENGTH).ToString
                                   _l0022l_.LabelVidLength.Text = TimeSpan.FromSeconds(VIDEO_LENGTH).ToString
                               Catch
                               End Try
@@ -949,14 +949,14 @@ Public Class _l0015l_
 
         End If
         Me.Invoke(Sub()
-                      _l0023l_.LblPitchVal.Text = PITCH.ToString
+                      FormLayar.LblPitchVal.Text = PITCH.ToString
                       _l0022l_.LblPitch.Text = PITCH.ToString
-                      _l0023l_.BtnPlay.Text = "PAUSE"
+                      FormLayar.BtnPlay.Text = "PAUSE"
 
                       If VALHALLA_MODE Then
                           FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
                       Else
-                          _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
+                          FormLayar.BtnPlay.BackgroundImage = TombolPause_Rsc
                       End If
 
                       Try
@@ -1066,7 +1066,7 @@ Public Class _l0015l_
                 PanelVid.Top = 0
             Else
                 PanelVid.Height = Me.Height * TG_PNL_NO_FS / 100
-                PanelVid.Top = Me.Height - PanelVid.Height - _l0023l_.PanelControl.Height
+                PanelVid.Top = Me.Height - PanelVid.Height - FormLayar.PanelControl.Height
             End If
             Dim ASR_Str As String = (PanelVid.Width / PanelVid.Height).ToString
             If Not AR_MONITOR Then
@@ -1088,12 +1088,12 @@ Public Class _l0015l_
     End Sub
     Private Sub SetButtonGakPose()
         PlayerPose = False
-        _l0023l_.BtnPlay.Text = "PAUSE"
+        FormLayar.BtnPlay.Text = "PAUSE"
 
         If VALHALLA_MODE Then
             FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
         Else
-            _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
+            FormLayar.BtnPlay.BackgroundImage = TombolPause_Rsc
         End If
         Try
             _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
@@ -1105,11 +1105,11 @@ Public Class _l0015l_
         Dim ASR_Str As String = (PanelVid.Width / PanelVid.Height).ToString
         AR_MONITOR = Not AR_MONITOR
         If AR_MONITOR Then
-            _l0023l_.BtnASR.BackColor = Color.Transparent
-            _l0023l_.BtnASR.Text = "A_RASIO MONITOR"
+            FormLayar.BtnASR.BackColor = Color.Transparent
+            FormLayar.BtnASR.Text = "A_RASIO MONITOR"
         Else
-            _l0023l_.BtnASR.BackColor = Color.Blue
-            _l0023l_.BtnASR.Text = "A_RASIO VIDEO"
+            FormLayar.BtnASR.BackColor = Color.Blue
+            FormLayar.BtnASR.Text = "A_RASIO VIDEO"
             ASR_Str = VIDEO_WIDTH / VIDEO_HEIGHT
         End If
         If AUDIO_MODE Then
@@ -1280,12 +1280,12 @@ Public Class _l0015l_
                 Me.Invoke(Sub()
 
 
-                              _l0023l_.BtnPlay.Text = "PLAY"
+                              FormLayar.BtnPlay.Text = "PLAY"
 
                               If VALHALLA_MODE Then
                                   FormShading.PnlPlay.BackgroundImage = TombolPlay_Rsc
                               Else
-                                  _l0023l_.BtnPlay.BackgroundImage = TombolPlay_Rsc
+                                  FormLayar.BtnPlay.BackgroundImage = TombolPlay_Rsc
                               End If
 
                               Try

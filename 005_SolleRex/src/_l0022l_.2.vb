@@ -20,7 +20,7 @@ Partial Public Class _l0022l_
 
         ' Filling a panel with its form's TransparencyKey makes it see-through, so whatever is
         ' behind that form shows in the preview area.
-        _l0023l_.PanelPreview.BackColor = _l0023l_.TransparencyKey
+        FormLayar.PanelPreview.BackColor = FormLayar.TransparencyKey
         FormShading.PanelPreview.BackColor = FormShading.TransparencyKey
         Me.PanelPreview.BackColor = Me.TransparencyKey
 
@@ -39,7 +39,7 @@ Partial Public Class _l0022l_
         ' This copies size and Top from the menu button, then moves only Left.
         Me.PanelHelp.Bounds = Me.PanelTblMenu.Bounds
         Me.PanelHelp.Left = Me.Width * 45 / 100
-        Me.PanelHelp.BackgroundImage = _l0023l_.PanelHelp.BackgroundImage
+        Me.PanelHelp.BackgroundImage = FormLayar.PanelHelp.BackgroundImage
 
         Me.PanelPreview.Left = Me.PanelTblMenu.Left
         Me.PanelPreview.Top = Me.PanelTblMenu.Bottom + 5
@@ -68,43 +68,43 @@ Partial Public Class _l0022l_
         Me.PanelPencarian.Width = Me.PanelTabelLagu.Width + 10
         ' PanelPencarian.Left is never set here, so the existing Left is kept. The other form's
         ' search bar must get these bounds before PanelCariTB is sized from it below.
-        _l0023l_.PanelPencarian.Bounds = Me.PanelPencarian.Bounds
+        FormLayar.PanelPencarian.Bounds = Me.PanelPencarian.Bounds
 
-        _l0023l_.BtnCLR.Text = "CLEAR"
+        FormLayar.BtnCLR.Text = "CLEAR"
 
-        _l0023l_.BtnSmart.Visible = False
-        _l0023l_.BtnTitle.Visible = False
-        _l0023l_.BtnArtist.Visible = False
-        _l0023l_.BtnCLR.Width = 140
-        _l0023l_.PanelCariTB.Left = _l0023l_.BtnCLR.Right + 4
+        FormLayar.BtnSmart.Visible = False
+        FormLayar.BtnTitle.Visible = False
+        FormLayar.BtnArtist.Visible = False
+        FormLayar.BtnCLR.Width = 140
+        FormLayar.PanelCariTB.Left = FormLayar.BtnCLR.Right + 4
         ' The search box fills the bar after the CLEAR button, with a 4 px gap and a 2 px right
         ' margin.
-        _l0023l_.PanelCariTB.Width = _l0023l_.PanelPencarian.Width - _l0023l_.PanelCariTB.Left - 2
-        _l0023l_.TBCari.Left = 2
-        _l0023l_.TBCari.Width = _l0023l_.PanelCariTB.Width - 4
+        FormLayar.PanelCariTB.Width = FormLayar.PanelPencarian.Width - FormLayar.PanelCariTB.Left - 2
+        FormLayar.TBCari.Left = 2
+        FormLayar.TBCari.Width = FormLayar.PanelCariTB.Width - 4
 
 
         FormShading.PanelPencarian.Bounds = Me.PanelPencarian.Bounds
         FormShading.PanelPencarian.Visible = True
         ' These copies must come after the sizes above are set, or they take stale bounds.
-        FormShading.BtnCLR.Bounds = _l0023l_.BtnCLR.Bounds
-        FormShading.PanelCariTB.Bounds = _l0023l_.PanelCariTB.Bounds
-        _l0023l_.PanelCariTB.BorderStyle = Windows.Forms.BorderStyle.None
+        FormShading.BtnCLR.Bounds = FormLayar.BtnCLR.Bounds
+        FormShading.PanelCariTB.Bounds = FormLayar.PanelCariTB.Bounds
+        FormLayar.PanelCariTB.BorderStyle = Windows.Forms.BorderStyle.None
 
-        _l0023l_.BtnCLR.BackgroundImage = Nothing
+        FormLayar.BtnCLR.BackgroundImage = Nothing
         FormShading.BtnCLR.BackgroundImage = My.Resources.BtnClearVhl
         FormShading.PanelCariTB.BackgroundImage = My.Resources.PnlCariVhl
 
 
-        _l0023l_.PanelPreview.Bounds = Me.PanelPreview.Bounds
+        FormLayar.PanelPreview.Bounds = Me.PanelPreview.Bounds
         ' This leaves a 1 px border around the inner preview on every side.
-        _l0023l_.PanelInnerPreview.Left = 1
-        _l0023l_.PanelInnerPreview.Top = 1
-        _l0023l_.PanelInnerPreview.Height = _l0023l_.PanelPreview.Height - 2
-        _l0023l_.PanelInnerPreview.Width = _l0023l_.PanelPreview.Width - 2
+        FormLayar.PanelInnerPreview.Left = 1
+        FormLayar.PanelInnerPreview.Top = 1
+        FormLayar.PanelInnerPreview.Height = FormLayar.PanelPreview.Height - 2
+        FormLayar.PanelInnerPreview.Width = FormLayar.PanelPreview.Width - 2
 
 
-        _l0023l_.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
+        FormLayar.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
         FormShading.PanelTabelLagu.Bounds = Me.PanelTabelLagu.Bounds
         FormShading.PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
 
@@ -123,10 +123,10 @@ Partial Public Class _l0022l_
         Me.PanelTombolPlayList.Height = Me.Height * 6 / 100
 
         FormShading.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
-        _l0023l_.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
+        FormLayar.PanelTombolPlayList.Bounds = Me.PanelTombolPlayList.Bounds
 
-        FormShading.PanelPreview.Bounds = _l0023l_.PanelPreview.Bounds
-        FormShading.PanelInnerPreview.Bounds = _l0023l_.PanelInnerPreview.Bounds
+        FormShading.PanelPreview.Bounds = FormLayar.PanelPreview.Bounds
+        FormShading.PanelInnerPreview.Bounds = FormLayar.PanelInnerPreview.Bounds
 
 
         FormShading.PanelPreview.BackgroundImage = TabelFrame_Rsc
@@ -139,16 +139,16 @@ Partial Public Class _l0022l_
         ResetKibodValhalla()
         LayoutPanelControlValhalla()
 
-        _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
+        FormLayar.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         FormScroll.AturTampilan()
         _l0008l_.AturTampilan()
         FormShading.PanelShadingLagu.BackgroundImage = TabelGridSelect_Rsc
         ' The highlight is placed from the first song row as it stands after the calls above. It
         ' extends 5 px beyond the row on every side.
-        FormShading.PanelShadingLagu.Left = _l0023l_.ListGridLagu(0).Left - 5
-        FormShading.PanelShadingLagu.Width = _l0023l_.ListGridLagu(0).Width + 10
-        FormShading.PanelShadingLagu.Top = _l0023l_.ListGridLagu(0).Top - 5
-        FormShading.PanelShadingLagu.Height = _l0023l_.ListGridLagu(0).Height + 10
+        FormShading.PanelShadingLagu.Left = FormLayar.ListGridLagu(0).Left - 5
+        FormShading.PanelShadingLagu.Width = FormLayar.ListGridLagu(0).Width + 10
+        FormShading.PanelShadingLagu.Top = FormLayar.ListGridLagu(0).Top - 5
+        FormShading.PanelShadingLagu.Height = FormLayar.ListGridLagu(0).Height + 10
         FormShading.PanelShadingLagu.BringToFront()
 
         ' This must follow FormScroll.AturTampilan so the bounds copied here are the ones it set.
@@ -174,21 +174,21 @@ Partial Public Class _l0022l_
         ' VALHALLA - PLAYLIST LAYOUT
 
 
-        _l0023l_.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
+        FormLayar.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
         FormShading.PanelTabelPlayList.Bounds = PanelTabelPlayList.Bounds
 
 
         FormShading.AturTampilan()
-        _l0023l_.AturGridTabel()
+        FormLayar.AturGridTabel()
         FormShading.PanelTabelPlayList.BackgroundImage = My.Resources.PLFrame_Rsc
         FormShading.PanelTombolPlayList.BackgroundImage = My.Resources.PLTombolFrameRsc
         FormShading.PanelShadingPL.BackgroundImage = TabelGridSelect_Rsc
-        FormShading.PanelShadingPL.Left = _l0023l_.ListGridPlayList(0).Left - 5
-        FormShading.PanelShadingPL.Width = _l0023l_.ListGridPlayList(0).Width + 10
-        FormShading.PanelShadingPL.Top = _l0023l_.ListGridPlayList(0).Top - 5
-        FormShading.PanelShadingPL.Height = _l0023l_.ListGridPlayList(0).Height + 10
+        FormShading.PanelShadingPL.Left = FormLayar.ListGridPlayList(0).Left - 5
+        FormShading.PanelShadingPL.Width = FormLayar.ListGridPlayList(0).Width + 10
+        FormShading.PanelShadingPL.Top = FormLayar.ListGridPlayList(0).Top - 5
+        FormShading.PanelShadingPL.Height = FormLayar.ListGridPlayList(0).Height + 10
         FormShading.PanelShadingPL.SendToBack()
-        _l0023l_.AturTombolPL()
+        FormLayar.AturTombolPL()
 
 
         FormShading.PnlClrPL.BackgroundImage = Nothing
@@ -205,30 +205,30 @@ Partial Public Class _l0022l_
         ' is replaced below by the fitted height.
         PanelAtas.Width = Me.PanelTombolPlayList.Left - PanelAtas.Left - 10
         PanelAtas.Height = Me.PanelControl.Top - PanelAtas.Top - 10
-        _l0023l_.PanelAtas.Bounds = PanelAtas.Bounds
+        FormLayar.PanelAtas.Bounds = PanelAtas.Bounds
 
 
-        _l0023l_.PanelTblMenu.Visible = False
+        FormLayar.PanelTblMenu.Visible = False
 
 
-        _l0023l_.PanelTblFav.Top = 5
-        _l0023l_.PanelTblFav.Left = 0
-        _l0023l_.PanelTblFav.Width = PanelAtas.Width
-        _l0023l_.PanelTblFav.Height = PanelTombolPlayList.Height
+        FormLayar.PanelTblFav.Top = 5
+        FormLayar.PanelTblFav.Left = 0
+        FormLayar.PanelTblFav.Width = PanelAtas.Width
+        FormLayar.PanelTblFav.Height = PanelTombolPlayList.Height
 
-        _l0023l_.PanelTblNewEntry.Bounds = _l0023l_.PanelTblFav.Bounds
-        _l0023l_.PanelTblNewEntry.Top = _l0023l_.PanelTblFav.Bottom + 10
+        FormLayar.PanelTblNewEntry.Bounds = FormLayar.PanelTblFav.Bounds
+        FormLayar.PanelTblNewEntry.Top = FormLayar.PanelTblFav.Bottom + 10
 
-        _l0023l_.PanelTblTag.Bounds = _l0023l_.PanelTblNewEntry.Bounds
-        _l0023l_.PanelTblTag.Top = _l0023l_.PanelTblNewEntry.Bottom + 10
+        FormLayar.PanelTblTag.Bounds = FormLayar.PanelTblNewEntry.Bounds
+        FormLayar.PanelTblTag.Top = FormLayar.PanelTblNewEntry.Bottom + 10
 
-        _l0023l_.PanelTblFlag.Bounds = _l0023l_.PanelTblTag.Bounds
-        _l0023l_.PanelTblFlag.Top = _l0023l_.PanelTblTag.Bottom + 5
+        FormLayar.PanelTblFlag.Bounds = FormLayar.PanelTblTag.Bounds
+        FormLayar.PanelTblFlag.Top = FormLayar.PanelTblTag.Bottom + 5
         ' PanelAtas shrinks to end 5 px below the last of the four stacked buttons.
-        _l0023l_.PanelAtas.Height = _l0023l_.PanelTblFlag.Bottom + 5
+        FormLayar.PanelAtas.Height = FormLayar.PanelTblFlag.Bottom + 5
 
         ' PanelTombol is placed from this height, so this must come before it.
-        PanelAtas.Height = _l0023l_.PanelAtas.Height
+        PanelAtas.Height = FormLayar.PanelAtas.Height
         FormShading.PanelAtas.Bounds = PanelAtas.Bounds
 
 
@@ -237,17 +237,17 @@ Partial Public Class _l0022l_
         PanelTombol.Left = PanelAtas.Left
         PanelTombol.Width = PanelAtas.Width
         PanelTombol.Top = PanelAtas.Bottom
-        _l0023l_.PanelTombol.Bounds = PanelTombol.Bounds
+        FormLayar.PanelTombol.Bounds = PanelTombol.Bounds
 
-        _l0023l_.PanelBtnPC.Bounds = _l0023l_.PanelTblFav.Bounds
-        _l0023l_.PanelBtnYT.Bounds = _l0023l_.PanelBtnPC.Bounds
-        _l0023l_.PanelBtnYT.Top = _l0023l_.PanelBtnPC.Bottom + 10
-        _l0023l_.BtnCW.Visible = False
+        FormLayar.PanelBtnPC.Bounds = FormLayar.PanelTblFav.Bounds
+        FormLayar.PanelBtnYT.Bounds = FormLayar.PanelBtnPC.Bounds
+        FormLayar.PanelBtnYT.Top = FormLayar.PanelBtnPC.Bottom + 10
+        FormLayar.BtnCW.Visible = False
         ' Fitted to its two buttons plus 5 px.
-        _l0023l_.PanelTombol.Height = _l0023l_.PanelBtnYT.Bottom + 5
+        FormLayar.PanelTombol.Height = FormLayar.PanelBtnYT.Bottom + 5
 
         ' Copied back so all three forms share the fitted bounds.
-        PanelTombol.Bounds = _l0023l_.PanelTombol.Bounds
+        PanelTombol.Bounds = FormLayar.PanelTombol.Bounds
         FormShading.PanelTombol.Bounds = PanelTombol.Bounds
 
         FormShading.PnlAtasVhl.Top = 0
@@ -257,65 +257,65 @@ Partial Public Class _l0022l_
         FormShading.PnlAtasVhl.Visible = True
 
 
-        FormShading.PnlFav.Bounds = _l0023l_.PanelTblFav.Bounds
+        FormShading.PnlFav.Bounds = FormLayar.PanelTblFav.Bounds
         FormShading.PnlFav.BackgroundImage = TombolFavOFF_Rsc
 
-        FormShading.PnlNewEntry.Bounds = _l0023l_.PanelTblNewEntry.Bounds
+        FormShading.PnlNewEntry.Bounds = FormLayar.PanelTblNewEntry.Bounds
         FormShading.PnlNewEntry.BackgroundImage = TombolNewEntryOFF_Rsc
 
-        FormShading.PnlTag.Bounds = _l0023l_.PanelTblTag.Bounds
+        FormShading.PnlTag.Bounds = FormLayar.PanelTblTag.Bounds
         FormShading.PnlTag.BackgroundImage = TombolTagOFF_Rsc
-        FormShading.PnlFlag.Bounds = _l0023l_.PanelTblFlag.Bounds
+        FormShading.PnlFlag.Bounds = FormLayar.PanelTblFlag.Bounds
         FormShading.PnlFlag.BackgroundImage = TombolFlagOFF_Rsc
 
         ' Only FormShading carries the button images. These panels keep matching bounds with no
         ' image.
-        _l0023l_.PanelTblFav.BackgroundImage = Nothing
-        _l0023l_.PanelTblNewEntry.BackgroundImage = Nothing
-        _l0023l_.PanelTblTag.BackgroundImage = Nothing
-        _l0023l_.PanelTblFlag.BackgroundImage = Nothing
+        FormLayar.PanelTblFav.BackgroundImage = Nothing
+        FormLayar.PanelTblNewEntry.BackgroundImage = Nothing
+        FormLayar.PanelTblTag.BackgroundImage = Nothing
+        FormLayar.PanelTblFlag.BackgroundImage = Nothing
 
-        FormShading.PanelBtnPC.Bounds = _l0023l_.PanelBtnPC.Bounds
+        FormShading.PanelBtnPC.Bounds = FormLayar.PanelBtnPC.Bounds
         FormShading.PanelBtnPC.BackgroundImage = My.Resources.TombolMyComputerON
         FormShading.PanelBtnPC.BackColor = Color.Transparent
-        FormShading.PanelBtnYT.Bounds = _l0023l_.PanelBtnYT.Bounds
+        FormShading.PanelBtnYT.Bounds = FormLayar.PanelBtnYT.Bounds
         FormShading.PanelBtnYT.BackgroundImage = My.Resources.TombolCloud
 
-        _l0023l_.PanelBtnPC.BackgroundImage = Nothing
-        _l0023l_.PanelBtnYT.BackgroundImage = Nothing
+        FormLayar.PanelBtnPC.BackgroundImage = Nothing
+        FormLayar.PanelBtnYT.BackgroundImage = Nothing
 
-        _l0023l_.PnlUserVhl.Top = _l0023l_.PanelTombol.Bottom + 5
-        _l0023l_.PnlUserVhl.Left = _l0023l_.PanelTombol.Left
-        _l0023l_.PnlUserVhl.Width = _l0023l_.PanelTombol.Width
-        _l0023l_.PnlUserVhl.Height = _l0023l_.PanelControl.Top - _l0023l_.PnlUserVhl.Top - 10
-        _l0023l_.PnlUserVhl.Visible = True
+        FormLayar.PnlUserVhl.Top = FormLayar.PanelTombol.Bottom + 5
+        FormLayar.PnlUserVhl.Left = FormLayar.PanelTombol.Left
+        FormLayar.PnlUserVhl.Width = FormLayar.PanelTombol.Width
+        FormLayar.PnlUserVhl.Height = FormLayar.PanelControl.Top - FormLayar.PnlUserVhl.Top - 10
+        FormLayar.PnlUserVhl.Visible = True
 
-        _l0023l_.LblSearchVhl.Font = _l0023l_.PanelBtnPC.Font
-        _l0023l_.LblSearchVhl.Left = 0
+        FormLayar.LblSearchVhl.Font = FormLayar.PanelBtnPC.Font
+        FormLayar.LblSearchVhl.Left = 0
         ' Two labels split the width with a 10 px gap. For example, a width of 410 gives 200 px
         ' each, and the Karaoke label's Left is 210.
-        _l0023l_.LblSearchVhl.Width = (_l0023l_.PnlUserVhl.Width - 10) / 2
-        _l0023l_.LblSearchVhl.Height = _l0023l_.PanelBtnPC.Height
+        FormLayar.LblSearchVhl.Width = (FormLayar.PnlUserVhl.Width - 10) / 2
+        FormLayar.LblSearchVhl.Height = FormLayar.PanelBtnPC.Height
         ' Both labels sit on the bottom edge of PnlUserVhl.
-        _l0023l_.LblSearchVhl.Top = _l0023l_.PnlUserVhl.Height - _l0023l_.LblSearchVhl.Height
-        _l0023l_.LblKaraokeVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
-        _l0023l_.LblKaraokeVhl.Left = _l0023l_.PnlUserVhl.Width - _l0023l_.LblKaraokeVhl.Width
-        _l0023l_.LblUserVhl.Left = 0
-        _l0023l_.LblUserVhl.Width = _l0023l_.PnlUserVhl.Width
+        FormLayar.LblSearchVhl.Top = FormLayar.PnlUserVhl.Height - FormLayar.LblSearchVhl.Height
+        FormLayar.LblKaraokeVhl.Bounds = FormLayar.LblSearchVhl.Bounds
+        FormLayar.LblKaraokeVhl.Left = FormLayar.PnlUserVhl.Width - FormLayar.LblKaraokeVhl.Width
+        FormLayar.LblUserVhl.Left = 0
+        FormLayar.LblUserVhl.Width = FormLayar.PnlUserVhl.Width
 
-        _l0023l_.LblUserVhl.Top = 0
+        FormLayar.LblUserVhl.Top = 0
         ' The user label fills the space above them, leaving 5 px.
-        _l0023l_.LblUserVhl.Height = _l0023l_.LblKaraokeVhl.Top - _l0023l_.LblUserVhl.Top - 5
+        FormLayar.LblUserVhl.Height = FormLayar.LblKaraokeVhl.Top - FormLayar.LblUserVhl.Top - 5
 
-        _l0023l_.LblKaraokeVhl.Font = _l0023l_.LblSearchVhl.Font
-        _l0023l_.LblUserVhl.Font = _l0023l_.LblSearchVhl.Font
+        FormLayar.LblKaraokeVhl.Font = FormLayar.LblSearchVhl.Font
+        FormLayar.LblUserVhl.Font = FormLayar.LblSearchVhl.Font
 
 
         FormShading.PnlUserVhl.Visible = True
-        FormShading.PnlUserVhl.Bounds = _l0023l_.PnlUserVhl.Bounds
-        FormShading.PnlLblUserVhl.Bounds = _l0023l_.LblUserVhl.Bounds
-        FormShading.PnlLblSearchVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
-        FormShading.PnlLblKaraokeVhl.Bounds = _l0023l_.LblKaraokeVhl.Bounds
+        FormShading.PnlUserVhl.Bounds = FormLayar.PnlUserVhl.Bounds
+        FormShading.PnlLblUserVhl.Bounds = FormLayar.LblUserVhl.Bounds
+        FormShading.PnlLblSearchVhl.Bounds = FormLayar.LblSearchVhl.Bounds
+        FormShading.PnlLblKaraokeVhl.Bounds = FormLayar.LblKaraokeVhl.Bounds
 
         ' The shader sits exactly over the search label and is brought in front of it.
         FormShading.PnlUserShading.Bounds = FormShading.PnlLblSearchVhl.Bounds
@@ -323,9 +323,9 @@ Partial Public Class _l0022l_
         FormShading.PnlUserShading.BringToFront()
 
         PnlUserVhl.Visible = True
-        PnlUserVhl.Bounds = _l0023l_.PnlUserVhl.Bounds
-        PnlLblSearchVhl.Bounds = _l0023l_.LblSearchVhl.Bounds
-        PnlLblKaraokeVhl.Bounds = _l0023l_.LblKaraokeVhl.Bounds
+        PnlUserVhl.Bounds = FormLayar.PnlUserVhl.Bounds
+        PnlLblSearchVhl.Bounds = FormLayar.LblSearchVhl.Bounds
+        PnlLblKaraokeVhl.Bounds = FormLayar.LblKaraokeVhl.Bounds
 
         FormShading.PnlLblUserVhl.BackgroundImage = My.Resources.TombolUser
         FormShading.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl

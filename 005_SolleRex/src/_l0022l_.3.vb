@@ -21,98 +21,98 @@ Partial Public Class _l0022l_
     Public Sub LayoutPanelControlValhalla()
 
         'Button kiri bawah-atas
-        _l0023l_.BtnMoreLeft.Height = CInt(_l0023l_.PanelControl.Height * 62 / 100)
-        _l0023l_.BtnMoreLeft.Top = CInt((_l0023l_.PanelControl.Height - _l0023l_.BtnMoreLeft.Height) / 2)
-        _l0023l_.BtnMoreLeft.Width = _l0023l_.BtnMoreLeft.Height
-        _l0023l_.BtnMoreLeft.FlatStyle = FlatStyle.Flat
-        _l0023l_.BtnMoreLeft.BackgroundImage = Nothing
-        _l0023l_.BtnMoreLeft.Left = 5
-        _l0023l_.BtnMoreLeft.Text = "*"
-        _l0023l_.BtnMoreLeft.Font = _l0023l_.LabelFav.Font
+        FormLayar.BtnMoreLeft.Height = CInt(FormLayar.PanelControl.Height * 62 / 100)
+        FormLayar.BtnMoreLeft.Top = CInt((FormLayar.PanelControl.Height - FormLayar.BtnMoreLeft.Height) / 2)
+        FormLayar.BtnMoreLeft.Width = FormLayar.BtnMoreLeft.Height
+        FormLayar.BtnMoreLeft.FlatStyle = FlatStyle.Flat
+        FormLayar.BtnMoreLeft.BackgroundImage = Nothing
+        FormLayar.BtnMoreLeft.Left = 5
+        FormLayar.BtnMoreLeft.Text = "*"
+        FormLayar.BtnMoreLeft.Font = FormLayar.LabelFav.Font
 
 
-        _l0023l_.PnlPitch.BackgroundImage = Nothing
+        FormLayar.PnlPitch.BackgroundImage = Nothing
         ' PnlPitch must get its height here before the labels copy it. Its final width is only set
         ' once LblPitchPlus is placed.
-        _l0023l_.PnlPitch.Bounds = _l0023l_.BtnMoreLeft.Bounds
-        _l0023l_.PnlPitch.Left = _l0023l_.BtnMoreLeft.Right + 5
+        FormLayar.PnlPitch.Bounds = FormLayar.BtnMoreLeft.Bounds
+        FormLayar.PnlPitch.Left = FormLayar.BtnMoreLeft.Right + 5
 
-        _l0023l_.LblPitchMin.Left = 5
-        _l0023l_.LblPitchMin.Height = _l0023l_.PnlPitch.Height
-        _l0023l_.LblPitchMin.Top = 0
-        _l0023l_.LblPitchMin.Width = _l0023l_.LblPitchMin.Height
+        FormLayar.LblPitchMin.Left = 5
+        FormLayar.LblPitchMin.Height = FormLayar.PnlPitch.Height
+        FormLayar.LblPitchMin.Top = 0
+        FormLayar.LblPitchMin.Width = FormLayar.LblPitchMin.Height
 
-        _l0023l_.LblPitchLbl.Bounds = _l0023l_.LblPitchMin.Bounds
-        _l0023l_.LblPitchLbl.Left = _l0023l_.LblPitchMin.Right + 5
-        _l0023l_.LblPitchLbl.Width = _l0023l_.LblPitchMin.Width * 2
+        FormLayar.LblPitchLbl.Bounds = FormLayar.LblPitchMin.Bounds
+        FormLayar.LblPitchLbl.Left = FormLayar.LblPitchMin.Right + 5
+        FormLayar.LblPitchLbl.Width = FormLayar.LblPitchMin.Width * 2
 
-        _l0023l_.LblPitchVal.Bounds = _l0023l_.LblPitchMin.Bounds
-        _l0023l_.LblPitchVal.Left = _l0023l_.LblPitchLbl.Right
+        FormLayar.LblPitchVal.Bounds = FormLayar.LblPitchMin.Bounds
+        FormLayar.LblPitchVal.Left = FormLayar.LblPitchLbl.Right
 
-        _l0023l_.LblPitchPlus.Bounds = _l0023l_.LblPitchMin.Bounds
-        _l0023l_.LblPitchPlus.Left = _l0023l_.LblPitchVal.Right + 5
+        FormLayar.LblPitchPlus.Bounds = FormLayar.LblPitchMin.Bounds
+        FormLayar.LblPitchPlus.Left = FormLayar.LblPitchVal.Right + 5
 
-        _l0023l_.PnlPitch.Width = _l0023l_.LblPitchPlus.Right + 5
+        FormLayar.PnlPitch.Width = FormLayar.LblPitchPlus.Right + 5
 
         'tombol vokal, rewind play next mute
-        _l0023l_.BtnVokal.Bounds = _l0023l_.BtnMoreLeft.Bounds
-        _l0023l_.BtnVokal.Left = _l0023l_.PnlPitch.Right + 5
+        FormLayar.BtnVokal.Bounds = FormLayar.BtnMoreLeft.Bounds
+        FormLayar.BtnVokal.Left = FormLayar.PnlPitch.Right + 5
         ' The Double result is rounded into the Integer width. With a 50 px square this gives 155.
-        _l0023l_.BtnVokal.Width = _l0023l_.BtnMoreLeft.Width * 3.1
-        _l0023l_.BtnVokal.BackgroundImage = Nothing
+        FormLayar.BtnVokal.Width = FormLayar.BtnMoreLeft.Width * 3.1
+        FormLayar.BtnVokal.BackgroundImage = Nothing
 
-        _l0023l_.BtnRewind.Bounds = _l0023l_.BtnVokal.Bounds
-        _l0023l_.BtnRewind.Left = _l0023l_.BtnVokal.Right + 5
-        _l0023l_.BtnRewind.BackgroundImage = Nothing
-        _l0023l_.BtnRewind.Width = _l0023l_.BtnMoreLeft.Width * 2.1
+        FormLayar.BtnRewind.Bounds = FormLayar.BtnVokal.Bounds
+        FormLayar.BtnRewind.Left = FormLayar.BtnVokal.Right + 5
+        FormLayar.BtnRewind.BackgroundImage = Nothing
+        FormLayar.BtnRewind.Width = FormLayar.BtnMoreLeft.Width * 2.1
 
-        _l0023l_.BtnPlay.Bounds = _l0023l_.BtnVokal.Bounds
-        _l0023l_.BtnPlay.Left = _l0023l_.BtnRewind.Right + 5
-        _l0023l_.BtnPlay.Width = _l0023l_.BtnMoreLeft.Width * 3.8
-        _l0023l_.BtnPlay.BackgroundImage = Nothing
+        FormLayar.BtnPlay.Bounds = FormLayar.BtnVokal.Bounds
+        FormLayar.BtnPlay.Left = FormLayar.BtnRewind.Right + 5
+        FormLayar.BtnPlay.Width = FormLayar.BtnMoreLeft.Width * 3.8
+        FormLayar.BtnPlay.BackgroundImage = Nothing
 
-        _l0023l_.BtnNext.Bounds = _l0023l_.BtnRewind.Bounds
-        _l0023l_.BtnNext.Left = _l0023l_.BtnPlay.Right + 5
-        _l0023l_.BtnNext.BackgroundImage = Nothing
+        FormLayar.BtnNext.Bounds = FormLayar.BtnRewind.Bounds
+        FormLayar.BtnNext.Left = FormLayar.BtnPlay.Right + 5
+        FormLayar.BtnNext.BackgroundImage = Nothing
 
 
         ''Button kanan bawah-atas
-        _l0023l_.BtnMoreRight.Bounds = _l0023l_.BtnMoreLeft.Bounds
-        _l0023l_.BtnMoreRight.Left = _l0023l_.PanelControl.Width - _l0023l_.BtnMoreRight.Width - 5
-        _l0023l_.BtnMoreRight.FlatStyle = FlatStyle.Flat
-        _l0023l_.BtnMoreRight.BackgroundImage = Nothing
-        _l0023l_.BtnMoreRight.Text = "*"
-        _l0023l_.BtnMoreRight.Font = _l0023l_.LabelFav.Font
+        FormLayar.BtnMoreRight.Bounds = FormLayar.BtnMoreLeft.Bounds
+        FormLayar.BtnMoreRight.Left = FormLayar.PanelControl.Width - FormLayar.BtnMoreRight.Width - 5
+        FormLayar.BtnMoreRight.FlatStyle = FlatStyle.Flat
+        FormLayar.BtnMoreRight.BackgroundImage = Nothing
+        FormLayar.BtnMoreRight.Text = "*"
+        FormLayar.BtnMoreRight.Font = FormLayar.LabelFav.Font
 
-        _l0023l_.PnlVolume.Bounds = _l0023l_.PnlPitch.Bounds
-        _l0023l_.PnlVolume.BackgroundImage = Nothing
+        FormLayar.PnlVolume.Bounds = FormLayar.PnlPitch.Bounds
+        FormLayar.PnlVolume.BackgroundImage = Nothing
 
-        _l0023l_.LblVolMin.Bounds = _l0023l_.LblPitchMin.Bounds
-        _l0023l_.LblVolPlus.Bounds = _l0023l_.LblPitchPlus.Bounds
-        _l0023l_.LblVolLbl.Bounds = _l0023l_.LblPitchLbl.Bounds
-        _l0023l_.LblVolVal.Bounds = _l0023l_.LblPitchVal.Bounds
+        FormLayar.LblVolMin.Bounds = FormLayar.LblPitchMin.Bounds
+        FormLayar.LblVolPlus.Bounds = FormLayar.LblPitchPlus.Bounds
+        FormLayar.LblVolLbl.Bounds = FormLayar.LblPitchLbl.Bounds
+        FormLayar.LblVolVal.Bounds = FormLayar.LblPitchVal.Bounds
         ' The volume value is 1.5 squares wide, wider than the pitch value, so LblVolPlus is moved
         ' after it.
-        _l0023l_.LblVolVal.Width = _l0023l_.BtnMoreLeft.Width * 1.5
-        _l0023l_.LblVolPlus.Left = _l0023l_.LblVolVal.Right
-        _l0023l_.PnlVolume.Width = _l0023l_.LblVolPlus.Right + 5
+        FormLayar.LblVolVal.Width = FormLayar.BtnMoreLeft.Width * 1.5
+        FormLayar.LblVolPlus.Left = FormLayar.LblVolVal.Right
+        FormLayar.PnlVolume.Width = FormLayar.LblVolPlus.Right + 5
 
         ' This right-aligns the volume panel with a 5 px gap before BtnMoreRight.
-        _l0023l_.PnlVolume.Left = _l0023l_.BtnMoreRight.Left - _l0023l_.PnlVolume.Width - 5
+        FormLayar.PnlVolume.Left = FormLayar.BtnMoreRight.Left - FormLayar.PnlVolume.Width - 5
 
-        _l0023l_.BtnMute.Bounds = _l0023l_.BtnNext.Bounds
-        _l0023l_.BtnMute.Left = _l0023l_.PnlVolume.Left - _l0023l_.BtnMute.Width - 5
-        _l0023l_.BtnMute.BackgroundImage = Nothing
+        FormLayar.BtnMute.Bounds = FormLayar.BtnNext.Bounds
+        FormLayar.BtnMute.Left = FormLayar.PnlVolume.Left - FormLayar.BtnMute.Width - 5
+        FormLayar.BtnMute.BackgroundImage = Nothing
 
         ' BtnNext was first placed after BtnPlay; here it is moved to sit left of BtnMute, so this
         ' must run after BtnMute is placed. The right-hand group is built leftwards from the
         ' panel's right edge.
-        _l0023l_.BtnNext.Left = _l0023l_.BtnMute.Left - _l0023l_.BtnNext.Width - 5
+        FormLayar.BtnNext.Left = FormLayar.BtnMute.Left - FormLayar.BtnNext.Width - 5
 
         ' BtnPlay only grows to fill the gap up to BtnNext, with 5 px spacing. It is never shrunk,
         ' so a narrow PanelControl can leave it overlapping BtnNext.
-        Dim NilaiLebarBtnPlay As Integer = _l0023l_.BtnNext.Left - 5 - _l0023l_.BtnPlay.Left
-        If NilaiLebarBtnPlay > _l0023l_.BtnPlay.Width Then _l0023l_.BtnPlay.Width = NilaiLebarBtnPlay
+        Dim NilaiLebarBtnPlay As Integer = FormLayar.BtnNext.Left - 5 - FormLayar.BtnPlay.Left
+        If NilaiLebarBtnPlay > FormLayar.BtnPlay.Width Then FormLayar.BtnPlay.Width = NilaiLebarBtnPlay
 
         ' PanelControl takes the form's TransparencyKey colour, so it shows through to the
         ' PanelCtrlValhalla overlay sized to match below.
@@ -124,70 +124,70 @@ Partial Public Class _l0022l_
         FormShading.PanelCtrlValhalla.Visible = True
 
         ''Button kiri bawah-atas
-        FormShading.PnlMoreLeft.Bounds = _l0023l_.BtnMoreLeft.Bounds
+        FormShading.PnlMoreLeft.Bounds = FormLayar.BtnMoreLeft.Bounds
         FormShading.PnlMoreLeft.BackgroundImage = TombolKibod_Rsc
 
-        FormShading.PnlPitchMin.Bounds = _l0023l_.LblPitchMin.Bounds
+        FormShading.PnlPitchMin.Bounds = FormLayar.LblPitchMin.Bounds
         ' The labels' bounds are relative to PnlPitch. Adding PnlPitch's offset puts the overlay
         ' in PanelControl coordinates, so it lines up with the label on the other screen.
-        FormShading.PnlPitchMin.Left += _l0023l_.PnlPitch.Left
-        FormShading.PnlPitchMin.Top += _l0023l_.PnlPitch.Top
+        FormShading.PnlPitchMin.Left += FormLayar.PnlPitch.Left
+        FormShading.PnlPitchMin.Top += FormLayar.PnlPitch.Top
         FormShading.PnlPitchMin.BackgroundImage = TombolKibod_Rsc
 
-        FormShading.PnlPitch.Bounds = _l0023l_.LblPitchLbl.Bounds
-        FormShading.PnlPitch.Left += _l0023l_.PnlPitch.Left
-        FormShading.PnlPitch.Top += _l0023l_.PnlPitch.Top
+        FormShading.PnlPitch.Bounds = FormLayar.LblPitchLbl.Bounds
+        FormShading.PnlPitch.Left += FormLayar.PnlPitch.Left
+        FormShading.PnlPitch.Top += FormLayar.PnlPitch.Top
         ' One background covers both the label and the value, because LblPitchVal starts right at
         ' LblPitchLbl.Right with no gap.
-        FormShading.PnlPitch.Width = _l0023l_.LblPitchVal.Right - _l0023l_.LblPitchLbl.Left
+        FormShading.PnlPitch.Width = FormLayar.LblPitchVal.Right - FormLayar.LblPitchLbl.Left
         FormShading.PnlPitch.BackgroundImage = TombolSpasi_Rsc
 
-        FormShading.PnlPitchPlus.Bounds = _l0023l_.LblPitchPlus.Bounds
-        FormShading.PnlPitchPlus.Left += _l0023l_.PnlPitch.Left
-        FormShading.PnlPitchPlus.Top += _l0023l_.PnlPitch.Top
+        FormShading.PnlPitchPlus.Bounds = FormLayar.LblPitchPlus.Bounds
+        FormShading.PnlPitchPlus.Left += FormLayar.PnlPitch.Left
+        FormShading.PnlPitchPlus.Top += FormLayar.PnlPitch.Top
         FormShading.PnlPitchPlus.BackgroundImage = TombolKibod_Rsc
 
         'tombol vokal, rewind play next mute
-        FormShading.PnlVokal.Bounds = _l0023l_.BtnVokal.Bounds
+        FormShading.PnlVokal.Bounds = FormLayar.BtnVokal.Bounds
         FormShading.PnlVokal.BackgroundImage = TombolSpasi_Rsc
 
-        FormShading.PnlRewind.Bounds = _l0023l_.BtnRewind.Bounds
+        FormShading.PnlRewind.Bounds = FormLayar.BtnRewind.Bounds
         FormShading.PnlRewind.BackgroundImage = TombolSpasi_Rsc
 
-        FormShading.PnlPlay.Bounds = _l0023l_.BtnPlay.Bounds
+        FormShading.PnlPlay.Bounds = FormLayar.BtnPlay.Bounds
         FormShading.PnlPlay.BackgroundImage = TombolSpasi_Rsc
 
-        FormShading.PnlNext.Bounds = _l0023l_.BtnNext.Bounds
+        FormShading.PnlNext.Bounds = FormLayar.BtnNext.Bounds
         FormShading.PnlNext.BackgroundImage = TombolSpasi_Rsc
 
         'PnlMute
-        FormShading.PnlMute.Bounds = _l0023l_.BtnMute.Bounds
+        FormShading.PnlMute.Bounds = FormLayar.BtnMute.Bounds
         FormShading.PnlMute.BackgroundImage = TombolSpasi_Rsc
 
 
         ''Button kanan bawah-atas
 
-        FormShading.PnlVolMin.Bounds = _l0023l_.LblVolMin.Bounds
-        FormShading.PnlVolMin.Left += _l0023l_.PnlVolume.Left
-        FormShading.PnlVolMin.Top += _l0023l_.PnlVolume.Top
+        FormShading.PnlVolMin.Bounds = FormLayar.LblVolMin.Bounds
+        FormShading.PnlVolMin.Left += FormLayar.PnlVolume.Left
+        FormShading.PnlVolMin.Top += FormLayar.PnlVolume.Top
         FormShading.PnlVolMin.BackgroundImage = TombolKibod_Rsc
 
-        FormShading.PnlVolume.Bounds = _l0023l_.LblVolLbl.Bounds
-        FormShading.PnlVolume.Left += _l0023l_.PnlVolume.Left
-        FormShading.PnlVolume.Top += _l0023l_.PnlVolume.Top
-        FormShading.PnlVolume.Width = _l0023l_.LblVolVal.Right - _l0023l_.LblVolLbl.Left
+        FormShading.PnlVolume.Bounds = FormLayar.LblVolLbl.Bounds
+        FormShading.PnlVolume.Left += FormLayar.PnlVolume.Left
+        FormShading.PnlVolume.Top += FormLayar.PnlVolume.Top
+        FormShading.PnlVolume.Width = FormLayar.LblVolVal.Right - FormLayar.LblVolLbl.Left
         FormShading.PnlVolume.BackgroundImage = TombolSpasi_Rsc
 
-        FormShading.PnlVolPlus.Bounds = _l0023l_.LblVolPlus.Bounds
-        FormShading.PnlVolPlus.Left += _l0023l_.PnlVolume.Left
-        FormShading.PnlVolPlus.Top += _l0023l_.PnlVolume.Top
+        FormShading.PnlVolPlus.Bounds = FormLayar.LblVolPlus.Bounds
+        FormShading.PnlVolPlus.Left += FormLayar.PnlVolume.Left
+        FormShading.PnlVolPlus.Top += FormLayar.PnlVolume.Top
         FormShading.PnlVolPlus.BackgroundImage = TombolKibod_Rsc
 
-        FormShading.PnlMoreRight.Bounds = _l0023l_.BtnMoreRight.Bounds
+        FormShading.PnlMoreRight.Bounds = FormLayar.BtnMoreRight.Bounds
         FormShading.PnlMoreRight.BackgroundImage = TombolKibod_Rsc
 
-        _l0023l_.PanelShadingAtas.Left = (_l0023l_.PanelAtas.Width - _l0023l_.PanelShadingAtas.Width) / 2
-        FormShading.PanelShadingTombol.Bounds = _l0023l_.PanelShadingAtas.Bounds
+        FormLayar.PanelShadingAtas.Left = (FormLayar.PanelAtas.Width - FormLayar.PanelShadingAtas.Width) / 2
+        FormShading.PanelShadingTombol.Bounds = FormLayar.PanelShadingAtas.Bounds
         ' The shading is recentred within PanelTombol's own width, not PanelAtas's.
         FormShading.PanelShadingTombol.Left = (FormShading.PanelTombol.Width - FormShading.PanelShadingTombol.Width) / 2
     End Sub
@@ -203,11 +203,11 @@ Partial Public Class _l0022l_
         PanelKeyboard.Height = PanelControl.Top - PanelKeyboard.Top - 5
 
         ' Both companion screens get the same bounds, so the keys and their backgrounds line up.
-        _l0023l_.PanelKeyboard.Bounds = PanelKeyboard.Bounds
+        FormLayar.PanelKeyboard.Bounds = PanelKeyboard.Bounds
         FormShading.PanelKeyboard.Bounds = PanelKeyboard.Bounds
 
-        _l0023l_.PanelKeyboard.BackgroundImage = Nothing
-        _l0023l_.PanelKeyboard.BackColor = _l0023l_.TransparencyKey
+        FormLayar.PanelKeyboard.BackgroundImage = Nothing
+        FormLayar.PanelKeyboard.BackColor = FormLayar.TransparencyKey
         FormShading.PanelKeyboard.BackgroundImage = Nothing
         FormShading.PanelKeyboard.BackColor = FormShading.TransparencyKey
 
@@ -220,7 +220,7 @@ Partial Public Class _l0022l_
         Dim TinggiTombol As Integer = (PanelKeyboard.Height - (KlrncatasKrn + 1) * KlrncatasBwh) / KlrncatasKrn
         Dim LebarTombol As Integer = (PanelKeyboard.Width - (KolomKiri + 1) * KlrncatasBwh) / KolomKiri
 
-        With _l0023l_
+        With FormLayar
             Dim jmlh As Integer = .ListTombolKibod.Count - 1
             For hitung = 0 To jmlh
                 .ListTombolKibod(hitung).BackgroundImage = Nothing
@@ -273,10 +273,10 @@ Partial Public Class _l0022l_
 
         ' The font is 27% of the key height, in points. A 91 px key gives 24.57 pt.
         Static FontKibodSebelumnya As Font = Nothing
-        Dim Font_TombolKibod As Font = New Font(Fontku, CSng(_l0023l_.ListTombolKibod(0).Height * 27 / 100), FontStyle.Regular, GraphicsUnit.Point)
-        Dim jmlh_kibod = _l0023l_.ListTombolKibod.Count - 1
+        Dim Font_TombolKibod As Font = New Font(Fontku, CSng(FormLayar.ListTombolKibod(0).Height * 27 / 100), FontStyle.Regular, GraphicsUnit.Point)
+        Dim jmlh_kibod = FormLayar.ListTombolKibod.Count - 1
         For hitung = 0 To jmlh_kibod
-            _l0023l_.ListTombolKibod(hitung).Font = Font_TombolKibod
+            FormLayar.ListTombolKibod(hitung).Font = Font_TombolKibod
         Next
         If FontKibodSebelumnya IsNot Nothing Then FontKibodSebelumnya.Dispose()
         FontKibodSebelumnya = Font_TombolKibod

@@ -22,50 +22,50 @@ Partial Public Class _l0022l_
         ' The first tap while data is hidden only reveals it and is otherwise ignored.
         If DATA_KELIHATAN = False Then SetDataKelihatan() : Exit Sub
 
-        _l0023l_.PanelShadingCari.BackgroundImage = My.Resources.shading
+        FormLayar.PanelShadingCari.BackgroundImage = My.Resources.shading
         If YTMode = True Then
             ' Buttons are hit-tested on X alone with half-open ranges [Left, Right), and the first
             ' match wins. If button ranges overlap, the branch order decides.
-            If e.X >= _l0023l_.BtnSmart.Left And e.X < _l0023l_.BtnSmart.Right Then
+            If e.X >= FormLayar.BtnSmart.Left And e.X < FormLayar.BtnSmart.Right Then
                 CariYT()
                 BunikenKbdKtk()
-            ElseIf e.X >= _l0023l_.BtnKaraokeSearch.Left And e.X < _l0023l_.BtnKaraokeSearch.Right Then
+            ElseIf e.X >= FormLayar.BtnKaraokeSearch.Left And e.X < FormLayar.BtnKaraokeSearch.Right Then
                 ' The flag is toggled and the view updated before CariYT, so the new search uses
                 ' the new flag.
                 KaraokeKeyword = Not KaraokeKeyword
 
                 SetYTView()
                 CariYT()
-            ElseIf e.X >= _l0023l_.PanelCariTB.Left And e.X < _l0023l_.PanelCariTB.Right Then
-                _l0023l_.TBCari.SelectionStart = _l0023l_.TBCari.Text.Length
-                _l0023l_.TBCari.Focus() : TampilkenKbdKtk()
-            ElseIf e.X >= _l0023l_.BtnCLR.Left And e.X < _l0023l_.BtnCLR.Right Then
+            ElseIf e.X >= FormLayar.PanelCariTB.Left And e.X < FormLayar.PanelCariTB.Right Then
+                FormLayar.TBCari.SelectionStart = FormLayar.TBCari.Text.Length
+                FormLayar.TBCari.Focus() : TampilkenKbdKtk()
+            ElseIf e.X >= FormLayar.BtnCLR.Left And e.X < FormLayar.BtnCLR.Right Then
                 ' While the chat client is visible, Clear empties the chat message instead of the
                 ' search text.
-                If FmChatClient.Visible = True Then FmChatClient.TextBoxPesan.Text = "" Else _l0023l_.TBCari.Text = ""
+                If FmChatClient.Visible = True Then FmChatClient.TextBoxPesan.Text = "" Else FormLayar.TBCari.Text = ""
             End If
         ElseIf DorrezaMode = True Then
-            If e.X >= _l0023l_.BtnSmart.Left And e.X < _l0023l_.BtnSmart.Right Then
+            If e.X >= FormLayar.BtnSmart.Left And e.X < FormLayar.BtnSmart.Right Then
                 CariDorreza()
                 BunikenKbdKtk()
-            ElseIf e.X >= _l0023l_.PanelCariTB.Left And e.X < _l0023l_.PanelCariTB.Right Then
-                _l0023l_.TBCari.SelectionStart = _l0023l_.TBCari.Text.Length
-                _l0023l_.TBCari.Focus() : TampilkenKbdKtk()
-            ElseIf e.X >= _l0023l_.BtnCLR.Left And e.X < _l0023l_.BtnCLR.Right Then
-                If FmChatClient.Visible = True Then FmChatClient.TextBoxPesan.Text = "" Else _l0023l_.TBCari.Text = ""
+            ElseIf e.X >= FormLayar.PanelCariTB.Left And e.X < FormLayar.PanelCariTB.Right Then
+                FormLayar.TBCari.SelectionStart = FormLayar.TBCari.Text.Length
+                FormLayar.TBCari.Focus() : TampilkenKbdKtk()
+            ElseIf e.X >= FormLayar.BtnCLR.Left And e.X < FormLayar.BtnCLR.Right Then
+                If FmChatClient.Visible = True Then FmChatClient.TextBoxPesan.Text = "" Else FormLayar.TBCari.Text = ""
             End If
         Else
-            If e.X >= _l0023l_.BtnSmart.Left And e.X < _l0023l_.BtnSmart.Right Then
+            If e.X >= FormLayar.BtnSmart.Left And e.X < FormLayar.BtnSmart.Right Then
                 MenuSmartKlik()
-            ElseIf e.X >= _l0023l_.BtnTitle.Left And e.X < _l0023l_.BtnTitle.Right Then
+            ElseIf e.X >= FormLayar.BtnTitle.Left And e.X < FormLayar.BtnTitle.Right Then
                 MenuTitleKlik()
-            ElseIf e.X >= _l0023l_.BtnArtist.Left And e.X < _l0023l_.BtnArtist.Right Then
+            ElseIf e.X >= FormLayar.BtnArtist.Left And e.X < FormLayar.BtnArtist.Right Then
                 MenuArtistKlik()
-            ElseIf e.X >= _l0023l_.PanelCariTB.Left And e.X < _l0023l_.PanelCariTB.Right Then
-                _l0023l_.TBCari.SelectionStart = _l0023l_.TBCari.Text.Length
-                _l0023l_.TBCari.Focus() : TampilkenKbdKtk()
-            ElseIf e.X >= _l0023l_.BtnCLR.Left And e.X < _l0023l_.BtnCLR.Right Then
-                If FmChatClient.Visible = True Then FmChatClient.TextBoxPesan.Text = "" Else _l0023l_.TBCari.Text = ""
+            ElseIf e.X >= FormLayar.PanelCariTB.Left And e.X < FormLayar.PanelCariTB.Right Then
+                FormLayar.TBCari.SelectionStart = FormLayar.TBCari.Text.Length
+                FormLayar.TBCari.Focus() : TampilkenKbdKtk()
+            ElseIf e.X >= FormLayar.BtnCLR.Left And e.X < FormLayar.BtnCLR.Right Then
+                If FmChatClient.Visible = True Then FmChatClient.TextBoxPesan.Text = "" Else FormLayar.TBCari.Text = ""
             End If
         End If
     End Sub
@@ -74,7 +74,7 @@ Partial Public Class _l0022l_
         ' The on-screen keyboard appears only on a single screen or when a single screen is
         ' forced. Otherwise this does nothing.
         If JumlahLayar <= 1 Or Force1Screen = True Then
-            _l0023l_.PnlKibodKitik.Visible = True
+            FormLayar.PnlKibodKitik.Visible = True
             FormScroll.Nutup()
 
             ' The keyboard panels on both forms are shown, and this one is brought to the front.
@@ -89,9 +89,9 @@ Partial Public Class _l0022l_
         Else
             ' Smart mode means neither title nor artist mode, and the button images are kept in
             ' step with the flags.
-            If ModeJudul = True Then ModeJudul = False : _l0023l_.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
-            If ModePenyanyi = True Then ModePenyanyi = False : _l0023l_.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
-            _l0023l_.BtnSmart.BackgroundImage = TombolSmartON_Rsc
+            If ModeJudul = True Then ModeJudul = False : FormLayar.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
+            If ModePenyanyi = True Then ModePenyanyi = False : FormLayar.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
+            FormLayar.BtnSmart.BackgroundImage = TombolSmartON_Rsc
             FilterTabelLagu()
         End If
     End Sub
@@ -104,9 +104,9 @@ Partial Public Class _l0022l_
         ' Title and artist modes exclude each other. Tapping the active mode again only filters
         ' again.
         If ModeJudul = False Then
-            If ModePenyanyi = True Then ModePenyanyi = False : _l0023l_.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
-            ModeJudul = True : _l0023l_.BtnTitle.BackgroundImage = TombolTitleON_Rsc
-            _l0023l_.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
+            If ModePenyanyi = True Then ModePenyanyi = False : FormLayar.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
+            ModeJudul = True : FormLayar.BtnTitle.BackgroundImage = TombolTitleON_Rsc
+            FormLayar.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
         End If
 
         FilterTabelLagu()
@@ -118,9 +118,9 @@ Partial Public Class _l0022l_
         End If
 
         If ModePenyanyi = False Then
-            If ModeJudul = True Then ModeJudul = False : _l0023l_.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
-            ModePenyanyi = True : _l0023l_.BtnArtist.BackgroundImage = TombolArtistON_Rsc
-            _l0023l_.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
+            If ModeJudul = True Then ModeJudul = False : FormLayar.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
+            ModePenyanyi = True : FormLayar.BtnArtist.BackgroundImage = TombolArtistON_Rsc
+            FormLayar.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
         End If
 
         FilterTabelLagu()
@@ -129,14 +129,14 @@ Partial Public Class _l0022l_
     Friend Sub BunikenKbdKtk()
         ' Both panels are hidden only when this form's panel is visible.
         If PnlKibodKitik.Visible = True Then
-            _l0023l_.PnlKibodKitik.Visible = False
+            FormLayar.PnlKibodKitik.Visible = False
 
             PnlKibodKitik.Visible = False
         End If
     End Sub
 
     Private Sub PanelPencarian_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelPencarian.MouseUp
-        _l0023l_.PanelShadingCari.BackgroundImage = My.Resources.shading2
+        FormLayar.PanelShadingCari.BackgroundImage = My.Resources.shading2
     End Sub
 
     Private Sub PanelPencarian_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelPencarian.MouseMove
@@ -144,37 +144,37 @@ Partial Public Class _l0022l_
         WIdle = Now : JmlhIdleB1 = 0
 
         If YTMode = True Then
-            If e.X >= _l0023l_.BtnSmart.Left And e.X < _l0023l_.BtnSmart.Right Then
+            If e.X >= FormLayar.BtnSmart.Left And e.X < FormLayar.BtnSmart.Right Then
                 ' The highlight overhangs the hovered control by 5 px on each side. Example: Left
                 ' 100 and Width 60 give shading Left 95 and Width 70.
-                _l0023l_.PanelShadingCari.Width = _l0023l_.BtnSmart.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.BtnSmart.Left - 5
-            ElseIf e.X >= _l0023l_.BtnKaraokeSearch.Left And e.X < _l0023l_.BtnKaraokeSearch.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.BtnKaraokeSearch.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.BtnKaraokeSearch.Left - 5
-            ElseIf e.X >= _l0023l_.PanelCariTB.Left And e.X < _l0023l_.PanelCariTB.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.PanelCariTB.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.PanelCariTB.Left - 5
-            ElseIf e.X >= _l0023l_.BtnCLR.Left And e.X < _l0023l_.BtnCLR.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.BtnCLR.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.BtnCLR.Left - 5
+                FormLayar.PanelShadingCari.Width = FormLayar.BtnSmart.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.BtnSmart.Left - 5
+            ElseIf e.X >= FormLayar.BtnKaraokeSearch.Left And e.X < FormLayar.BtnKaraokeSearch.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.BtnKaraokeSearch.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.BtnKaraokeSearch.Left - 5
+            ElseIf e.X >= FormLayar.PanelCariTB.Left And e.X < FormLayar.PanelCariTB.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.PanelCariTB.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.PanelCariTB.Left - 5
+            ElseIf e.X >= FormLayar.BtnCLR.Left And e.X < FormLayar.BtnCLR.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.BtnCLR.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.BtnCLR.Left - 5
             End If
         Else
-            If e.X >= _l0023l_.BtnSmart.Left And e.X < _l0023l_.BtnSmart.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.BtnSmart.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.BtnSmart.Left - 5
-            ElseIf e.X >= _l0023l_.BtnTitle.Left And e.X < _l0023l_.BtnTitle.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.BtnTitle.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.BtnTitle.Left - 5
-            ElseIf e.X >= _l0023l_.BtnArtist.Left And e.X < _l0023l_.BtnArtist.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.BtnArtist.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.BtnArtist.Left - 5
-            ElseIf e.X >= _l0023l_.PanelCariTB.Left And e.X < _l0023l_.PanelCariTB.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.PanelCariTB.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.PanelCariTB.Left - 5
-            ElseIf e.X >= _l0023l_.BtnCLR.Left And e.X < _l0023l_.BtnCLR.Right Then
-                _l0023l_.PanelShadingCari.Width = _l0023l_.BtnCLR.Width + 10
-                _l0023l_.PanelShadingCari.Left = _l0023l_.BtnCLR.Left - 5
+            If e.X >= FormLayar.BtnSmart.Left And e.X < FormLayar.BtnSmart.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.BtnSmart.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.BtnSmart.Left - 5
+            ElseIf e.X >= FormLayar.BtnTitle.Left And e.X < FormLayar.BtnTitle.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.BtnTitle.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.BtnTitle.Left - 5
+            ElseIf e.X >= FormLayar.BtnArtist.Left And e.X < FormLayar.BtnArtist.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.BtnArtist.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.BtnArtist.Left - 5
+            ElseIf e.X >= FormLayar.PanelCariTB.Left And e.X < FormLayar.PanelCariTB.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.PanelCariTB.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.PanelCariTB.Left - 5
+            ElseIf e.X >= FormLayar.BtnCLR.Left And e.X < FormLayar.BtnCLR.Right Then
+                FormLayar.PanelShadingCari.Width = FormLayar.BtnCLR.Width + 10
+                FormLayar.PanelShadingCari.Left = FormLayar.BtnCLR.Left - 5
             End If
         End If
     End Sub
@@ -207,17 +207,17 @@ Partial Public Class _l0022l_
                 TabelPlayList(IdxPl)(k) = TmpIsi
             Next
 
-            _l0023l_.SetIsiGridViewPlayList()
+            FormLayar.SetIsiGridViewPlayList()
 
             ' Move the highlight down with the song. If it is already on the last visible row,
             ' scroll the window one row instead. Call SetMentokPL only when neither is possible.
             If IndeksTabelPlayList < JumlahBarisPlaylist - 1 Then
-                _l0023l_.SelectBarisPlayList(IndeksTabelPlayList + 1)
+                FormLayar.SelectBarisPlayList(IndeksTabelPlayList + 1)
             ElseIf IndeksAwalTabelPlayList < TabelPlayList.Rows.Count - 1 Then
                 IndeksAwalTabelPlayList += 1
-                _l0023l_.SetIsiGridViewPlayList()
+                FormLayar.SetIsiGridViewPlayList()
             Else
-                _l0023l_.SetMentokPL()
+                FormLayar.SetMentokPL()
             End If
         End If
     End Sub
@@ -233,15 +233,15 @@ Partial Public Class _l0022l_
                 TabelPlayList(IdxPl)(k) = TmpIsi
             Next
 
-            _l0023l_.SetIsiGridViewPlayList()
+            FormLayar.SetIsiGridViewPlayList()
 
             If IndeksTabelPlayList > 0 Then
-                _l0023l_.SelectBarisPlayList(IndeksTabelPlayList - 1)
+                FormLayar.SelectBarisPlayList(IndeksTabelPlayList - 1)
             ElseIf IndeksAwalTabelPlayList > 0 Then
                 IndeksAwalTabelPlayList -= 1
-                _l0023l_.SetIsiGridViewPlayList()
+                FormLayar.SetIsiGridViewPlayList()
             Else
-                _l0023l_.SetMentokPL()
+                FormLayar.SetMentokPL()
             End If
         End If
     End Sub
@@ -265,9 +265,9 @@ Partial Public Class _l0022l_
 
             ' The offset is reset so that row 0 is on screen before it is selected.
             IndeksAwalTabelPlayList = 0
-            _l0023l_.SetIsiGridViewPlayList()
+            FormLayar.SetIsiGridViewPlayList()
 
-            _l0023l_.SelectBarisPlayList(0)
+            FormLayar.SelectBarisPlayList(0)
         End If
     End Sub
 
@@ -303,26 +303,26 @@ Partial Public Class _l0022l_
                 End If
             End If
 
-            _l0023l_.SetIsiGridViewPlayList()
+            FormLayar.SetIsiGridViewPlayList()
 
-            _l0023l_.SelectBarisPlayList(NewIdxBar)
+            FormLayar.SelectBarisPlayList(NewIdxBar)
         End If
     End Sub
 
     Friend Sub SetClrPL()
         TabelPlayList.Rows.Clear()
 
-        _l0023l_.SetIsiGridViewPlayList()
+        FormLayar.SetIsiGridViewPlayList()
     End Sub
 
     Private Sub PanelTombolPlayList_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTombolPlayList.MouseUp
         FormShading.PnlShadingTombolPL.BackColor = Color.Blue
 
         ' Playlist buttons act on release, and the label's area starts at X 0.
-        If e.X >= 0 And e.X < _l0023l_.LabelPlaylist.Right Then
+        If e.X >= 0 And e.X < FormLayar.LabelPlaylist.Right Then
             ' In VALHALLA_MODE the playlist menu is never shown. Otherwise it opens just below the
             ' label.
-            If VALHALLA_MODE = False Then CMSPlayList.Show(_l0023l_.LabelPlaylist, 0, _l0023l_.LabelPlaylist.Height)
+            If VALHALLA_MODE = False Then CMSPlayList.Show(FormLayar.LabelPlaylist, 0, FormLayar.LabelPlaylist.Height)
         ElseIf e.X >= FormShading.PnlDownPL.Left And e.X < FormShading.PnlDownPL.Right Then
             SetPLDown()
         ElseIf e.X >= FormShading.PnlUPPL.Left And e.X < FormShading.PnlUPPL.Right Then
@@ -339,9 +339,9 @@ Partial Public Class _l0022l_
     Private Sub PanelTombolPlayList_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTombolPlayList.MouseMove
         WIdle = Now : JmlhIdleB1 = 0
 
-        If e.X >= 0 And e.X < _l0023l_.LabelPlaylist.Right Then
+        If e.X >= 0 And e.X < FormLayar.LabelPlaylist.Right Then
             ' The shading takes the full bounds of the hovered button.
-            FormShading.PnlShadingTombolPL.Bounds = _l0023l_.LabelPlaylist.Bounds
+            FormShading.PnlShadingTombolPL.Bounds = FormLayar.LabelPlaylist.Bounds
         ElseIf e.X >= FormShading.PnlDownPL.Left And e.X < FormShading.PnlDownPL.Right Then
             FormShading.PnlShadingTombolPL.Bounds = FormShading.PnlDownPL.Bounds
         ElseIf e.X >= FormShading.PnlUPPL.Left And e.X < FormShading.PnlUPPL.Right Then
@@ -369,7 +369,7 @@ Partial Public Class _l0022l_
         ' The row comes from the tap's share of the panel height. Example: Height 400,
         ' JumlahBarisData 10, Y 125 gives 125/400*10 = 3.125, so row 3.
         IndeksDown = Math.Floor(e.Y / PanelTabelLagu.Height * JumlahBarisData)
-        _l0023l_.SelectBarisLagu(IndeksDown)
+        FormLayar.SelectBarisLagu(IndeksDown)
         DragMode = False : ScrollMode = False
     End Sub
 

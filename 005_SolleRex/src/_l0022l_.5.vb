@@ -28,17 +28,17 @@ Partial Public Class _l0022l_
                     If e.X - DownX > 30 Then 'gerak ke kanan
                         ' Drag starts only over a row that has a grid. Otherwise the right-move
                         ' test runs again on the next move.
-                        If Baris >= 0 And Baris < My.Forms._l0023l_.ListGridLagu.Count Then
+                        If Baris >= 0 And Baris < My.Forms.FormLayar.ListGridLagu.Count Then
                             'cursor harus pas di baris di saat mouse masih down
                             DragMode = True 'ganti mode
                             LastDragIdx = Baris
                             ' The source row is hidden while its copy follows the pointer. The
                             ' copy takes the size of playlist row 0, so that list must not be
                             ' empty.
-                            My.Forms._l0023l_.ListGridLagu.Item(LastDragIdx).Visible = False
-                            GridSeret.LabelAtas.Text = My.Forms._l0023l_.ListGridLagu.Item(LastDragIdx).LabelAtas.Text
-                            GridSeret.LabelBawah.Text = My.Forms._l0023l_.ListGridLagu.Item(LastDragIdx).LabelBawah.Text
-                            GridSeret.Bounds = My.Forms._l0023l_.ListGridPlayList.Item(0).Bounds
+                            My.Forms.FormLayar.ListGridLagu.Item(LastDragIdx).Visible = False
+                            GridSeret.LabelAtas.Text = My.Forms.FormLayar.ListGridLagu.Item(LastDragIdx).LabelAtas.Text
+                            GridSeret.LabelBawah.Text = My.Forms.FormLayar.ListGridLagu.Item(LastDragIdx).LabelBawah.Text
+                            GridSeret.Bounds = My.Forms.FormLayar.ListGridPlayList.Item(0).Bounds
                             GridSeret.Left = Cursor.Position.X - CursorX
                             GridSeret.Top = Cursor.Position.Y - CursorY
                             GridSeret.Visible = True
@@ -58,9 +58,9 @@ Partial Public Class _l0022l_
                             'scroll 1 baris ke atas
                             IndeksAwalTabelLagu = IndeksAwalTabelLagu + 1
                             'isi ulang gridviewnya
-                            My.Forms._l0023l_.SetIsiGridViewLagu()
+                            My.Forms.FormLayar.SetIsiGridViewLagu()
                             'set row selection tepat di baris yang masih di-mouse-down
-                            My.Forms._l0023l_.SelectBarisLagu(IndeksDown)
+                            My.Forms.FormLayar.SelectBarisLagu(IndeksDown)
                             Exit Sub
                         End If
                     ElseIf IndeksDown < Baris Then
@@ -71,9 +71,9 @@ Partial Public Class _l0022l_
                             'scroll 1 baris ke bawah
                             IndeksAwalTabelLagu = IndeksAwalTabelLagu - 1
                             'isi ulang gridviewnya
-                            My.Forms._l0023l_.SetIsiGridViewLagu()
+                            My.Forms.FormLayar.SetIsiGridViewLagu()
                             'set row selection tepat di baris yang masih di-mouse-down
-                            My.Forms._l0023l_.SelectBarisLagu(IndeksDown)
+                            My.Forms.FormLayar.SelectBarisLagu(IndeksDown)
                             Exit Sub
                         End If
                     End If
@@ -89,9 +89,9 @@ Partial Public Class _l0022l_
                             'scroll 1 baris ke atas
                             IndeksAwalTabelLagu = IndeksAwalTabelLagu + 1
                             'isi ulang gridviewnya
-                            My.Forms._l0023l_.SetIsiGridViewLagu()
+                            My.Forms.FormLayar.SetIsiGridViewLagu()
                             'set row selection tepat di baris yang masih di-mouse-down
-                            My.Forms._l0023l_.SelectBarisLagu(IndeksDown)
+                            My.Forms.FormLayar.SelectBarisLagu(IndeksDown)
                             Exit Sub
                         End If
                     ElseIf IndeksDown < Baris Then
@@ -101,14 +101,14 @@ Partial Public Class _l0022l_
                             'scroll 1 baris ke bawah
                             IndeksAwalTabelLagu = IndeksAwalTabelLagu - 1
                             'isi ulang gridviewnya
-                            My.Forms._l0023l_.SetIsiGridViewLagu()
+                            My.Forms.FormLayar.SetIsiGridViewLagu()
                             'set row selection tepat di baris yang masih di-mouse-down
-                            My.Forms._l0023l_.SelectBarisLagu(IndeksDown)
+                            My.Forms.FormLayar.SelectBarisLagu(IndeksDown)
                             Exit Sub
                         Else
                             'sudah terbawah
 
-                            My.Forms._l0023l_.SetMentok()
+                            My.Forms.FormLayar.SetMentok()
                             Exit Sub
                         End If
                     End If
@@ -127,9 +127,9 @@ Partial Public Class _l0022l_
             ' Hover shading uses a 10 px top margin, e.g. e.Y 135 with 50 px rows gives Int(2.5) =
             ' 2. The range check keeps shading off rows past the end of the data.
             Dim i As Integer = Int((e.Y - 10) / TinggiBarisLagu)
-            If i >= 0 And i < TabelLagu.Rows.Count - IndeksAwalTabelLagu And i < My.Forms._l0023l_.ListGridLagu.Count Then 'memastikan nanti ada isinya
-                If i < My.Forms._l0023l_.ListGridLagu.Count Then
-                    My.Forms.FormShading.PanelShadingLagu.Top = My.Forms._l0023l_.ListGridLagu.Item(i).Top - 5
+            If i >= 0 And i < TabelLagu.Rows.Count - IndeksAwalTabelLagu And i < My.Forms.FormLayar.ListGridLagu.Count Then 'memastikan nanti ada isinya
+                If i < My.Forms.FormLayar.ListGridLagu.Count Then
+                    My.Forms.FormShading.PanelShadingLagu.Top = My.Forms.FormLayar.ListGridLagu.Item(i).Top - 5
                 End If
             End If
         End If
@@ -146,7 +146,7 @@ Partial Public Class _l0022l_
                     ' edge. A drop anywhere else just ends the drag.
                     If GridSeret.Right > PanelTabelPlayList.Left Then 'jika sampai di panel playlist
                         'tambah ke playlist
-                        My.Forms._l0023l_.NambahKuPlayList()
+                        My.Forms.FormLayar.NambahKuPlayList()
 
                     End If
 
@@ -189,7 +189,7 @@ Partial Public Class _l0022l_
         GridSeret.Visible = False
         ' This runs on every mouse-up, even when nothing was dragged, so LastDragIdx must always
         ' be a valid index into ListGridLagu.
-        My.Forms._l0023l_.ListGridLagu(LastDragIdx).Visible = True
+        My.Forms.FormLayar.ListGridLagu(LastDragIdx).Visible = True
         DragMode = False
         ScrollMode = False
 
@@ -214,7 +214,7 @@ Partial Public Class _l0022l_
                 'scroll 1 baris ke atas
                 IndeksAwalTabelLagu = IndeksAwalTabelLagu + 1
                 'isi ulang gridviewnya
-                My.Forms._l0023l_.SetIsiGridViewLagu()
+                My.Forms.FormLayar.SetIsiGridViewLagu()
                 ' The scroll percentage is updated only while the scroll panel on FormScroll is
                 ' shown.
                 If My.Forms.FormScroll.PnlScrollAll.Visible Then
@@ -222,7 +222,7 @@ Partial Public Class _l0022l_
                 End If
             Else
                 TimerScroll.Stop()
-                My.Forms._l0023l_.SetMentok()
+                My.Forms.FormLayar.SetMentok()
                 Exit Sub
             End If
         Else
@@ -230,13 +230,13 @@ Partial Public Class _l0022l_
                 'scroll 1 baris ke bawah
                 IndeksAwalTabelLagu = IndeksAwalTabelLagu - 1
                 'isi ulang gridviewnya
-                My.Forms._l0023l_.SetIsiGridViewLagu()
+                My.Forms.FormLayar.SetIsiGridViewLagu()
                 If My.Forms.FormScroll.PnlScrollAll.Visible Then
                     SetPersenScroll()
                 End If
             Else
                 TimerScroll.Stop()
-                My.Forms._l0023l_.SetMentok()
+                My.Forms.FormLayar.SetMentok()
                 Exit Sub
             End If
         End If
@@ -278,7 +278,7 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub PanelTabelLagu_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelTabelLagu.MouseDoubleClick
-        My.Forms._l0023l_.NambahKuPlayList()
+        My.Forms.FormLayar.NambahKuPlayList()
 
     End Sub
 
@@ -296,10 +296,10 @@ Partial Public Class _l0022l_
                 'scroll 1 baris ke atas
                 IndeksAwalTabelPlayList = IndeksAwalTabelPlayList + 1
                 'isi ulang gridviewnya
-                My.Forms._l0023l_.SetIsiGridViewPlayList()
+                My.Forms.FormLayar.SetIsiGridViewPlayList()
             Else
                 TimerScrollPL.Stop()
-                My.Forms._l0023l_.SetMentokPL()
+                My.Forms.FormLayar.SetMentokPL()
                 Exit Sub
             End If
         Else
@@ -307,10 +307,10 @@ Partial Public Class _l0022l_
                 'scroll 1 baris ke bawah
                 IndeksAwalTabelPlayList = IndeksAwalTabelPlayList - 1
                 'isi ulang gridviewnya
-                My.Forms._l0023l_.SetIsiGridViewPlayList()
+                My.Forms.FormLayar.SetIsiGridViewPlayList()
             Else
                 TimerScrollPL.Stop()
-                My.Forms._l0023l_.SetMentokPL()
+                My.Forms.FormLayar.SetMentokPL()
                 Exit Sub
             End If
         End If
@@ -352,7 +352,7 @@ Partial Public Class _l0022l_
 
         ' Same row mapping as the song table, using the playlist row count.
         IndeksDownPL = Int(e.Y / PanelTabelPlayList.Height * JumlahBarisPlaylist)
-        My.Forms._l0023l_.SelectBarisPlayList(IndeksDownPL)
+        My.Forms.FormLayar.SelectBarisPlayList(IndeksDownPL)
 
         DragModePL = False
         ScrollModePL = False
@@ -438,9 +438,9 @@ Partial Public Class _l0022l_
                     'scroll 1 baris ke atas
                     IndeksAwalTabelPlayList = IndeksAwalTabelPlayList + 1
                     'isi ulang gridviewnya
-                    My.Forms._l0023l_.SetIsiGridViewPlayList()
+                    My.Forms.FormLayar.SetIsiGridViewPlayList()
                     'set row selection tepat di baris yang masih di-mouse-down
-                    My.Forms._l0023l_.SelectBarisPlayList(IndeksDownPL)
+                    My.Forms.FormLayar.SelectBarisPlayList(IndeksDownPL)
                     Exit Sub
                 End If
 
@@ -451,14 +451,14 @@ Partial Public Class _l0022l_
                     'scroll 1 baris ke bawah
                     IndeksAwalTabelPlayList = IndeksAwalTabelPlayList - 1
                     'isi ulang gridviewnya
-                    My.Forms._l0023l_.SetIsiGridViewPlayList()
+                    My.Forms.FormLayar.SetIsiGridViewPlayList()
                     'set row selection tepat di baris yang masih di-mouse-down
-                    My.Forms._l0023l_.SelectBarisPlayList(IndeksDownPL)
+                    My.Forms.FormLayar.SelectBarisPlayList(IndeksDownPL)
                     Exit Sub
                 Else
                     'sudah terbawah
 
-                    My.Forms._l0023l_.SetMentokPL()
+                    My.Forms.FormLayar.SetMentokPL()
                     Exit Sub
                 End If
 
@@ -468,9 +468,9 @@ Partial Public Class _l0022l_
         Else
 
             Dim i As Integer = Int((e.Y - 10) / TinggiBarisPlayList)
-            If i >= 0 And i < TabelPlayList.Rows.Count - IndeksAwalTabelPlayList And i < My.Forms._l0023l_.ListGridPlayList.Count Then 'memastikan nanti ada isinya
-                If i < My.Forms._l0023l_.ListGridPlayList.Count Then
-                    My.Forms.FormShading.PanelShadingPL.Top = My.Forms._l0023l_.ListGridPlayList.Item(i).Top - 5
+            If i >= 0 And i < TabelPlayList.Rows.Count - IndeksAwalTabelPlayList And i < My.Forms.FormLayar.ListGridPlayList.Count Then 'memastikan nanti ada isinya
+                If i < My.Forms.FormLayar.ListGridPlayList.Count Then
+                    My.Forms.FormShading.PanelShadingPL.Top = My.Forms.FormLayar.ListGridPlayList.Item(i).Top - 5
                 End If
             End If
         End If
@@ -494,13 +494,13 @@ Partial Public Class _l0022l_
         ' one-screen layout has the preview and playlist buttons.
         If JumlahLayar > 1 And Force1Screen = False Then
             'jika ada 2 layar
-            If e.Y >= My.Forms._l0023l_.PanelBtnPC.Top And e.Y <= My.Forms._l0023l_.PanelBtnPC.Bottom Then
+            If e.Y >= My.Forms.FormLayar.PanelBtnPC.Top And e.Y <= My.Forms.FormLayar.PanelBtnPC.Bottom Then
                 YTMode = False
                 PCSwitch = True
                 DorrezaMode = False
                 SetSwitchPC(PCSwitch)
 
-            ElseIf e.Y >= My.Forms._l0023l_.PanelBtnYT.Top And e.Y <= My.Forms._l0023l_.PanelBtnYT.Bottom Then
+            ElseIf e.Y >= My.Forms.FormLayar.PanelBtnYT.Top And e.Y <= My.Forms.FormLayar.PanelBtnYT.Bottom Then
                 'jika youtubenya enable
                 If YoutubeEnable Then
                     YTMode = True
@@ -508,7 +508,7 @@ Partial Public Class _l0022l_
                     DorrezaMode = False
                     SetSwitchPC(PCSwitch)
                 End If
-            ElseIf e.Y >= My.Forms._l0023l_.PanelBtnDorreza.Top And e.Y <= My.Forms._l0023l_.PanelBtnDorreza.Bottom Then
+            ElseIf e.Y >= My.Forms.FormLayar.PanelBtnDorreza.Top And e.Y <= My.Forms.FormLayar.PanelBtnDorreza.Bottom Then
                 ' In client mode this button only opens or closes the chat window and never
                 ' changes the mode.
                 If ClientMode Then
@@ -519,7 +519,7 @@ Partial Public Class _l0022l_
                     End If
                 Else
                     ' When BtnCW is shown it takes precedence over the drive mode.
-                    If My.Forms._l0023l_.BtnCW.Visible Then
+                    If My.Forms.FormLayar.BtnCW.Visible Then
                         CWVIP()
                     ElseIf DriveEnable Then
                         YTMode = False
@@ -534,12 +534,12 @@ Partial Public Class _l0022l_
         Else
             'jika cuma 1 layar
 
-            If e.X < My.Forms._l0023l_.PanelBtnPC.Right And e.X > My.Forms._l0023l_.PanelBtnPC.Left Then
+            If e.X < My.Forms.FormLayar.PanelBtnPC.Right And e.X > My.Forms.FormLayar.PanelBtnPC.Left Then
                 YTMode = False
                 DorrezaMode = False
                 PCSwitch = True
                 SetSwitchPC(PCSwitch)
-            ElseIf e.X < My.Forms._l0023l_.PanelBtnYT.Right And e.X > My.Forms._l0023l_.PanelBtnYT.Left Then
+            ElseIf e.X < My.Forms.FormLayar.PanelBtnYT.Right And e.X > My.Forms.FormLayar.PanelBtnYT.Left Then
                 'jika youtubenya enable
                 If YoutubeEnable Then
                     YTMode = True
@@ -547,7 +547,7 @@ Partial Public Class _l0022l_
                     PCSwitch = True
                     SetSwitchPC(PCSwitch)
                 End If
-            ElseIf e.X < My.Forms._l0023l_.PanelBtnDorreza.Right And e.X > My.Forms._l0023l_.PanelBtnDorreza.Left Then
+            ElseIf e.X < My.Forms.FormLayar.PanelBtnDorreza.Right And e.X > My.Forms.FormLayar.PanelBtnDorreza.Left Then
                 If ClientMode Then
                     If Not FmChatClient.Visible Then
                         FmChatClient.Show(Me)
@@ -555,7 +555,7 @@ Partial Public Class _l0022l_
                         FmChatClient.Close()
                     End If
                 Else
-                    If My.Forms._l0023l_.BtnCW.Visible Then
+                    If My.Forms.FormLayar.BtnCW.Visible Then
                         CWVIP()
                     ElseIf DriveEnable Then
                         YTMode = False
@@ -564,14 +564,14 @@ Partial Public Class _l0022l_
                         SetSwitchPC(PCSwitch)
                     End If
                 End If
-            ElseIf e.X < My.Forms._l0023l_.BtnPreview.Right And e.X > My.Forms._l0023l_.BtnPreview.Left Then
+            ElseIf e.X < My.Forms.FormLayar.BtnPreview.Right And e.X > My.Forms.FormLayar.BtnPreview.Left Then
                 ' PCSwitch False sends SetSwitchPC to the preview/playlist toggle instead of a
                 ' mode view.
                 PCSwitch = False
                 ModePreview1Layar = True
                 SetSwitchPC(PCSwitch)
 
-            ElseIf e.X < My.Forms._l0023l_.BtnPLayList.Right And e.X > My.Forms._l0023l_.BtnPLayList.Left Then
+            ElseIf e.X < My.Forms.FormLayar.BtnPLayList.Right And e.X > My.Forms.FormLayar.BtnPLayList.Left Then
                 PCSwitch = False
                 ModePreview1Layar = False
                 SetSwitchPC(PCSwitch)
@@ -609,19 +609,19 @@ Partial Public Class _l0022l_
     End Sub
 
     ''' <summary>
-    ''' Switches one shared area between the preview and the playlist on _l0023l_, on FormShading and
+    ''' Switches one shared area between the preview and the playlist on FormLayar, on FormShading and
     ''' on this form. The Play image marks the active button.
     ''' </summary>
     Friend Sub SetPreview1Layar()
 
         If ModePreview1Layar Then
 
-            My.Forms._l0023l_.BtnPreview.BackgroundImage = TombolPlay_Rsc
-            My.Forms._l0023l_.BtnPLayList.BackgroundImage = TombolPause_Rsc
+            My.Forms.FormLayar.BtnPreview.BackgroundImage = TombolPlay_Rsc
+            My.Forms.FormLayar.BtnPLayList.BackgroundImage = TombolPause_Rsc
 
-            My.Forms._l0023l_.PanelPreview.Visible = True
-            My.Forms._l0023l_.PanelTabelPlayList.Visible = False
-            My.Forms._l0023l_.PanelTombolPlayList.Visible = False
+            My.Forms.FormLayar.PanelPreview.Visible = True
+            My.Forms.FormLayar.PanelTabelPlayList.Visible = False
+            My.Forms.FormLayar.PanelTombolPlayList.Visible = False
             My.Forms.FormShading.PanelTabelPlayList.Visible = False
             My.Forms.FormShading.PanelTombolPlayList.Visible = False
 
@@ -631,13 +631,13 @@ Partial Public Class _l0022l_
 
         Else
 
-            My.Forms._l0023l_.BtnPreview.BackgroundImage = TombolPause_Rsc
-            My.Forms._l0023l_.BtnPLayList.BackgroundImage = TombolPlay_Rsc
+            My.Forms.FormLayar.BtnPreview.BackgroundImage = TombolPause_Rsc
+            My.Forms.FormLayar.BtnPLayList.BackgroundImage = TombolPlay_Rsc
 
 
-            My.Forms._l0023l_.PanelPreview.Visible = False
-            My.Forms._l0023l_.PanelTabelPlayList.Visible = True
-            My.Forms._l0023l_.PanelTombolPlayList.Visible = True
+            My.Forms.FormLayar.PanelPreview.Visible = False
+            My.Forms.FormLayar.PanelTabelPlayList.Visible = True
+            My.Forms.FormLayar.PanelTombolPlayList.Visible = True
             My.Forms.FormShading.PanelTabelPlayList.Visible = True
             My.Forms.FormShading.PanelTombolPlayList.Visible = True
 
@@ -652,35 +652,35 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub SetDorrezaView()
-        My.Forms._l0023l_.BtnKaraokeSearch.Visible = False
+        My.Forms.FormLayar.BtnKaraokeSearch.Visible = False
 
-        My.Forms._l0023l_.PanelBtnPC.BackgroundImage = TombolPause_Rsc
-        My.Forms._l0023l_.PanelBtnYT.BackgroundImage = TombolPause_Rsc
-        My.Forms._l0023l_.PanelBtnDorreza.BackgroundImage = TombolPlay_Rsc
+        My.Forms.FormLayar.PanelBtnPC.BackgroundImage = TombolPause_Rsc
+        My.Forms.FormLayar.PanelBtnYT.BackgroundImage = TombolPause_Rsc
+        My.Forms.FormLayar.PanelBtnDorreza.BackgroundImage = TombolPlay_Rsc
 
         My.Forms.FormShading.PanelBtnPC.BackColor = Color.Transparent
         My.Forms.FormShading.PanelBtnYT.BackColor = Color.Transparent
 
-        My.Forms._l0023l_.BtnTitle.Visible = False
-        My.Forms._l0023l_.BtnArtist.Visible = False
+        My.Forms.FormLayar.BtnTitle.Visible = False
+        My.Forms.FormLayar.BtnArtist.Visible = False
 
-        My.Forms._l0023l_.BtnSmart.Text = "SEARCH"
+        My.Forms.FormLayar.BtnSmart.Text = "SEARCH"
 
         ' Width must be set before Left, and Left before the search box width. For example, a 100
         ' px BtnTitle gives a 140 px button. On an 800 px search panel it sits at 650, and with
         ' BtnCLR.Right at 120 the search box gets 530 px.
-        My.Forms._l0023l_.BtnSmart.Width = My.Forms._l0023l_.BtnTitle.Width * 140 / 100
-        My.Forms._l0023l_.BtnSmart.Left = My.Forms._l0023l_.PanelPencarian.Width - My.Forms._l0023l_.BtnSmart.Width - 10
-        My.Forms._l0023l_.PanelCariTB.Left = My.Forms._l0023l_.BtnCLR.Right
-        My.Forms._l0023l_.PanelCariTB.Width = My.Forms._l0023l_.BtnSmart.Left - My.Forms._l0023l_.PanelCariTB.Left
-        My.Forms._l0023l_.TBCari.Width = My.Forms._l0023l_.PanelCariTB.Width
+        My.Forms.FormLayar.BtnSmart.Width = My.Forms.FormLayar.BtnTitle.Width * 140 / 100
+        My.Forms.FormLayar.BtnSmart.Left = My.Forms.FormLayar.PanelPencarian.Width - My.Forms.FormLayar.BtnSmart.Width - 10
+        My.Forms.FormLayar.PanelCariTB.Left = My.Forms.FormLayar.BtnCLR.Right
+        My.Forms.FormLayar.PanelCariTB.Width = My.Forms.FormLayar.BtnSmart.Left - My.Forms.FormLayar.PanelCariTB.Left
+        My.Forms.FormLayar.TBCari.Width = My.Forms.FormLayar.PanelCariTB.Width
 
-        My.Forms._l0023l_.BtnSmart.BackgroundImage = TombolSmartON_Rsc
+        My.Forms.FormLayar.BtnSmart.BackgroundImage = TombolSmartON_Rsc
 
-        My.Forms._l0023l_.PanelTblFav.Enabled = True
-        My.Forms._l0023l_.PanelTblNewEntry.Enabled = True
-        My.Forms._l0023l_.PanelTblTag.Enabled = True
-        My.Forms._l0023l_.PanelTblFlag.Enabled = True
+        My.Forms.FormLayar.PanelTblFav.Enabled = True
+        My.Forms.FormLayar.PanelTblNewEntry.Enabled = True
+        My.Forms.FormLayar.PanelTblTag.Enabled = True
+        My.Forms.FormLayar.PanelTblFlag.Enabled = True
 
         ' Only the first visit runs a search. Later visits just show the existing list.
         If AwalNyariDorreza Then

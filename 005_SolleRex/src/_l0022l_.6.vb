@@ -20,27 +20,27 @@ Partial Public Class _l0022l_
             Else
                 SetListYT()
                 IndeksAwalTabelLagu = 0
-                _l0023l_.SetIsiGridViewLagu()
-                _l0023l_.SelectBarisLagu(0)
+                FormLayar.SetIsiGridViewLagu()
+                FormLayar.SelectBarisLagu(0)
             End If
         ElseIf VIPZensavik Then
             ' In this mode the button toggles the QR panel instead of opening an online view, and
             ' both online modes are forced off.
-            _l0023l_.PnlQROke86.Visible = Not _l0023l_.PnlQROke86.Visible
+            FormLayar.PnlQROke86.Visible = Not FormLayar.PnlQROke86.Visible
             YTMode = False
             DorrezaMode = False
         Else
-            _l0023l_.PanelBtnPC.BackgroundImage = TombolPause_Rsc
-            _l0023l_.PanelBtnYT.BackgroundImage = TombolPlay_Rsc
-            _l0023l_.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
+            FormLayar.PanelBtnPC.BackgroundImage = TombolPause_Rsc
+            FormLayar.PanelBtnYT.BackgroundImage = TombolPlay_Rsc
+            FormLayar.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
 
             FormShading.PanelBtnPC.BackColor = Color.Transparent
             FormShading.PanelBtnYT.BackColor = Color.Blue
             FormShading.PanelBtnWeb.BackColor = Color.Transparent
 
-            _l0023l_.BtnTitle.Visible = False
-            _l0023l_.BtnArtist.Visible = False
-            _l0023l_.BtnSmart.Text = "SEARCH"
+            FormLayar.BtnTitle.Visible = False
+            FormLayar.BtnArtist.Visible = False
+            FormLayar.BtnSmart.Text = "SEARCH"
             If Rsl = "Circle Multimedia" Then
                 Try
                     BtnLokal.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnLokalUnSelect.png")
@@ -50,39 +50,39 @@ Partial Public Class _l0022l_
                 End Try
                 ' BtnCLR is right-aligned with a 10 px margin. The search box then fills the space
                 ' up to 10 px before it.
-                _l0023l_.BtnCLR.Left = _l0023l_.PanelPencarian.Width - _l0023l_.BtnCLR.Width - 10
-                _l0023l_.PanelCariTB.Width = _l0023l_.BtnCLR.Left - _l0023l_.PanelCariTB.Left - 10
+                FormLayar.BtnCLR.Left = FormLayar.PanelPencarian.Width - FormLayar.BtnCLR.Width - 10
+                FormLayar.PanelCariTB.Width = FormLayar.BtnCLR.Left - FormLayar.PanelCariTB.Left - 10
 
                 FormShading.PanelBtnPC.BackColor = Color.Transparent
                 FormShading.PanelBtnYT.BackColor = Color.Transparent
             Else
-                _l0023l_.BtnKaraokeSearch.Visible = True
+                FormLayar.BtnKaraokeSearch.Visible = True
                 ' BtnSmart is 140% of BtnTitle's width, so a 100 px title button gives 140.
-                _l0023l_.BtnSmart.Width = _l0023l_.BtnTitle.Width * 140 / 100
-                _l0023l_.BtnSmart.Left = _l0023l_.PanelPencarian.Width - _l0023l_.BtnSmart.Width - 10
-                _l0023l_.BtnKaraokeSearch.Left = _l0023l_.BtnSmart.Left - _l0023l_.BtnKaraokeSearch.Width - 2
-                _l0023l_.PanelCariTB.Left = _l0023l_.BtnCLR.Right
+                FormLayar.BtnSmart.Width = FormLayar.BtnTitle.Width * 140 / 100
+                FormLayar.BtnSmart.Left = FormLayar.PanelPencarian.Width - FormLayar.BtnSmart.Width - 10
+                FormLayar.BtnKaraokeSearch.Left = FormLayar.BtnSmart.Left - FormLayar.BtnKaraokeSearch.Width - 2
+                FormLayar.PanelCariTB.Left = FormLayar.BtnCLR.Right
                 ' This must follow the placement of BtnSmart and BtnKaraokeSearch, because the box
                 ' width is measured up to BtnKaraokeSearch's left edge minus a 2 px gap.
-                _l0023l_.PanelCariTB.Width = _l0023l_.BtnKaraokeSearch.Left - _l0023l_.PanelCariTB.Left - 2
+                FormLayar.PanelCariTB.Width = FormLayar.BtnKaraokeSearch.Left - FormLayar.PanelCariTB.Left - 2
 
                 If KaraokeKeyword Then
-                    _l0023l_.BtnKaraokeSearch.BackgroundImage = TombolTitleON_Rsc
-                    _l0023l_.BtnKaraokeSearch.ForeColor = Color.White
+                    FormLayar.BtnKaraokeSearch.BackgroundImage = TombolTitleON_Rsc
+                    FormLayar.BtnKaraokeSearch.ForeColor = Color.White
                 Else
-                    _l0023l_.BtnKaraokeSearch.BackgroundImage = TombolTitleOFF_Rsc
-                    _l0023l_.BtnKaraokeSearch.ForeColor = Color.DimGray
+                    FormLayar.BtnKaraokeSearch.BackgroundImage = TombolTitleOFF_Rsc
+                    FormLayar.BtnKaraokeSearch.ForeColor = Color.DimGray
                 End If
 
-                _l0023l_.BtnSmart.BackgroundImage = TombolSmartON_Rsc
+                FormLayar.BtnSmart.BackgroundImage = TombolSmartON_Rsc
             End If
             ' TBCari is sized only after PanelCariTB has its final width in either branch.
-            _l0023l_.TBCari.Width = _l0023l_.PanelCariTB.Width
+            FormLayar.TBCari.Width = FormLayar.PanelCariTB.Width
             ' The favourite, new-entry, tag and flag panels are disabled in the online view.
-            _l0023l_.PanelTblFav.Enabled = False
-            _l0023l_.PanelTblNewEntry.Enabled = False
-            _l0023l_.PanelTblTag.Enabled = False
-            _l0023l_.PanelTblFlag.Enabled = False
+            FormLayar.PanelTblFav.Enabled = False
+            FormLayar.PanelTblNewEntry.Enabled = False
+            FormLayar.PanelTblTag.Enabled = False
+            FormLayar.PanelTblFlag.Enabled = False
 
             If AwalNyariYT Then
                 AwalNyariYT = False
@@ -90,8 +90,8 @@ Partial Public Class _l0022l_
             Else
                 SetListYT()
                 IndeksAwalTabelLagu = 0
-                _l0023l_.SetIsiGridViewLagu()
-                _l0023l_.SelectBarisLagu(0)
+                FormLayar.SetIsiGridViewLagu()
+                FormLayar.SelectBarisLagu(0)
             End If
         End If
 
@@ -104,14 +104,14 @@ Partial Public Class _l0022l_
             FormShading.PnlLblSearchVhl.BackgroundImage = My.Resources.TombolSearchVhl
             FormShading.PnlLblKaraokeVhl.BackgroundImage = My.Resources.TombolKaraokeVhl
         Else
-            _l0023l_.BtnKaraokeSearch.Visible = False
-            If _l0023l_.PnlQROke86.Visible Then
-                _l0023l_.PnlQROke86.Visible = False
+            FormLayar.BtnKaraokeSearch.Visible = False
+            If FormLayar.PnlQROke86.Visible Then
+                FormLayar.PnlQROke86.Visible = False
             End If
 
-            _l0023l_.BtnTitle.Visible = True
-            _l0023l_.BtnArtist.Visible = True
-            _l0023l_.BtnSmart.Text = "SMART"
+            FormLayar.BtnTitle.Visible = True
+            FormLayar.BtnArtist.Visible = True
+            FormLayar.BtnSmart.Text = "SMART"
             If Rsl = "Circle Multimedia" Then
                 Try
                     BtnLokal.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnLokalSelect.png")
@@ -121,48 +121,48 @@ Partial Public Class _l0022l_
                 End Try
                 ' This puts BtnCLR 10 px to the left of BtnTitle, which is visible again in the
                 ' local view.
-                _l0023l_.BtnCLR.Left = _l0023l_.BtnTitle.Left - _l0023l_.BtnCLR.Width - 10
-                _l0023l_.PanelCariTB.Width = _l0023l_.BtnCLR.Left - _l0023l_.PanelCariTB.Left - 10
+                FormLayar.BtnCLR.Left = FormLayar.BtnTitle.Left - FormLayar.BtnCLR.Width - 10
+                FormLayar.PanelCariTB.Width = FormLayar.BtnCLR.Left - FormLayar.PanelCariTB.Left - 10
                 If ModeJudul Then
-                    _l0023l_.BtnSmart.Text = "Title"
+                    FormLayar.BtnSmart.Text = "Title"
                 ElseIf ModePenyanyi Then
-                    _l0023l_.BtnSmart.Text = "Artist"
+                    FormLayar.BtnSmart.Text = "Artist"
                 Else
-                    _l0023l_.BtnSmart.Text = "Smart"
+                    FormLayar.BtnSmart.Text = "Smart"
                 End If
             Else
-                _l0023l_.BtnSmart.Width = _l0023l_.BtnTitle.Width
-                _l0023l_.BtnSmart.Left = _l0023l_.PanelPencarian.Width - _l0023l_.BtnSmart.Width - 10
-                _l0023l_.PanelBtnPC.BackgroundImage = TombolPlay_Rsc
-                _l0023l_.PanelBtnYT.BackgroundImage = TombolPause_Rsc
-                _l0023l_.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
+                FormLayar.BtnSmart.Width = FormLayar.BtnTitle.Width
+                FormLayar.BtnSmart.Left = FormLayar.PanelPencarian.Width - FormLayar.BtnSmart.Width - 10
+                FormLayar.PanelBtnPC.BackgroundImage = TombolPlay_Rsc
+                FormLayar.PanelBtnYT.BackgroundImage = TombolPause_Rsc
+                FormLayar.PanelBtnDorreza.BackgroundImage = TombolPause_Rsc
 
                 FormShading.PanelBtnPC.BackColor = Color.Blue
                 FormShading.PanelBtnYT.BackColor = Color.Transparent
                 FormShading.PanelBtnWeb.BackColor = Color.Transparent
 
-                _l0023l_.PanelCariTB.Left = _l0023l_.BtnCLR.Right
-                _l0023l_.PanelCariTB.Width = _l0023l_.BtnArtist.Left - _l0023l_.PanelCariTB.Left
-                _l0023l_.PanelTblFav.Enabled = True
-                _l0023l_.PanelTblNewEntry.Enabled = True
-                _l0023l_.PanelTblTag.Enabled = True
-                _l0023l_.PanelTblFlag.Enabled = True
+                FormLayar.PanelCariTB.Left = FormLayar.BtnCLR.Right
+                FormLayar.PanelCariTB.Width = FormLayar.BtnArtist.Left - FormLayar.PanelCariTB.Left
+                FormLayar.PanelTblFav.Enabled = True
+                FormLayar.PanelTblNewEntry.Enabled = True
+                FormLayar.PanelTblTag.Enabled = True
+                FormLayar.PanelTblFlag.Enabled = True
                 If ModeJudul Then
-                    _l0023l_.BtnTitle.BackgroundImage = TombolTitleON_Rsc
-                    _l0023l_.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
-                    _l0023l_.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
+                    FormLayar.BtnTitle.BackgroundImage = TombolTitleON_Rsc
+                    FormLayar.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
+                    FormLayar.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
                 ElseIf ModePenyanyi Then
-                    _l0023l_.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
-                    _l0023l_.BtnArtist.BackgroundImage = TombolArtistON_Rsc
-                    _l0023l_.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
+                    FormLayar.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
+                    FormLayar.BtnArtist.BackgroundImage = TombolArtistON_Rsc
+                    FormLayar.BtnSmart.BackgroundImage = TombolSmartOFF_Rsc
                 Else
-                    _l0023l_.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
-                    _l0023l_.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
-                    _l0023l_.BtnSmart.BackgroundImage = TombolSmartON_Rsc
+                    FormLayar.BtnTitle.BackgroundImage = TombolTitleOFF_Rsc
+                    FormLayar.BtnArtist.BackgroundImage = TombolArtistOFF_Rsc
+                    FormLayar.BtnSmart.BackgroundImage = TombolSmartON_Rsc
                 End If
             End If
 
-            _l0023l_.TBCari.Width = _l0023l_.PanelCariTB.Width
+            FormLayar.TBCari.Width = FormLayar.PanelCariTB.Width
         End If
         ' The grid is reloaded from the local song table after every switch back, in all branches.
         FilterTabelLagu()
@@ -193,60 +193,60 @@ Partial Public Class _l0022l_
         If JumlahLayar > 1 And Force1Screen = False Then
             ' The bounds are strict, so the top and bottom edge pixels of a button do not count as
             ' a hit.
-            If e.Y < _l0023l_.PanelBtnPC.Bottom And e.Y > _l0023l_.PanelBtnPC.Top Then
-                FormShading.PanelShadingTombol.Top = _l0023l_.PanelBtnPC.Top - 5
+            If e.Y < FormLayar.PanelBtnPC.Bottom And e.Y > FormLayar.PanelBtnPC.Top Then
+                FormShading.PanelShadingTombol.Top = FormLayar.PanelBtnPC.Top - 5
                 Exit Sub
             End If
 
             ' A hit on the YouTube button while YoutubeEnable is False still ends the ElseIf
             ' chain, so the Dorreza button is not tested for that position.
-            If e.Y < _l0023l_.PanelBtnYT.Bottom And e.Y > _l0023l_.PanelBtnYT.Top Then
+            If e.Y < FormLayar.PanelBtnYT.Bottom And e.Y > FormLayar.PanelBtnYT.Top Then
                 If YoutubeEnable Then
-                    FormShading.PanelShadingTombol.Top = _l0023l_.PanelBtnYT.Top - 5
+                    FormShading.PanelShadingTombol.Top = FormLayar.PanelBtnYT.Top - 5
                     Exit Sub
                 End If
-            ElseIf e.Y < _l0023l_.PanelBtnDorreza.Bottom And e.Y > _l0023l_.PanelBtnDorreza.Top Then
+            ElseIf e.Y < FormLayar.PanelBtnDorreza.Bottom And e.Y > FormLayar.PanelBtnDorreza.Top Then
                 If DriveEnable Then
-                    FormShading.PanelShadingTombol.Top = _l0023l_.PanelBtnDorreza.Top - 5
+                    FormShading.PanelShadingTombol.Top = FormLayar.PanelBtnDorreza.Top - 5
                     Exit Sub
-                ElseIf _l0023l_.BtnCW.Visible Then
-                    FormShading.PanelShadingTombol.Top = _l0023l_.BtnCW.Top - 5
+                ElseIf FormLayar.BtnCW.Visible Then
+                    FormShading.PanelShadingTombol.Top = FormLayar.BtnCW.Top - 5
                     Exit Sub
                 End If
             End If
 
         Else
-            If e.X < _l0023l_.PanelBtnPC.Right And e.X > _l0023l_.PanelBtnPC.Left Then
+            If e.X < FormLayar.PanelBtnPC.Right And e.X > FormLayar.PanelBtnPC.Left Then
                 ' The shading is 10 px wider than the button and starts 5 px to its left, giving a
                 ' 5 px margin on each side. For a 60 px button it becomes 70 px wide.
-                FormShading.PanelShadingTombol.Width = _l0023l_.PanelBtnPC.Width + 10
-                FormShading.PanelShadingTombol.Left = _l0023l_.PanelBtnPC.Left - 5
+                FormShading.PanelShadingTombol.Width = FormLayar.PanelBtnPC.Width + 10
+                FormShading.PanelShadingTombol.Left = FormLayar.PanelBtnPC.Left - 5
                 Exit Sub
             End If
 
-            If e.X < _l0023l_.PanelBtnYT.Right And e.X > _l0023l_.PanelBtnYT.Left Then
+            If e.X < FormLayar.PanelBtnYT.Right And e.X > FormLayar.PanelBtnYT.Left Then
                 If YoutubeEnable Then
-                    FormShading.PanelShadingTombol.Width = _l0023l_.PanelBtnYT.Width + 10
-                    FormShading.PanelShadingTombol.Left = _l0023l_.PanelBtnYT.Left - 5
+                    FormShading.PanelShadingTombol.Width = FormLayar.PanelBtnYT.Width + 10
+                    FormShading.PanelShadingTombol.Left = FormLayar.PanelBtnYT.Left - 5
                     Exit Sub
                 End If
-            ElseIf e.X < _l0023l_.PanelBtnDorreza.Right And e.X > _l0023l_.PanelBtnDorreza.Left Then
+            ElseIf e.X < FormLayar.PanelBtnDorreza.Right And e.X > FormLayar.PanelBtnDorreza.Left Then
                 If DriveEnable Or ClientMode Then
-                    FormShading.PanelShadingTombol.Width = _l0023l_.PanelBtnDorreza.Width + 10
-                    FormShading.PanelShadingTombol.Left = _l0023l_.PanelBtnDorreza.Left - 5
+                    FormShading.PanelShadingTombol.Width = FormLayar.PanelBtnDorreza.Width + 10
+                    FormShading.PanelShadingTombol.Left = FormLayar.PanelBtnDorreza.Left - 5
                     Exit Sub
-                ElseIf _l0023l_.BtnCW.Visible Then
-                    FormShading.PanelShadingTombol.Width = _l0023l_.BtnCW.Width + 10
-                    FormShading.PanelShadingTombol.Left = _l0023l_.BtnCW.Left - 5
+                ElseIf FormLayar.BtnCW.Visible Then
+                    FormShading.PanelShadingTombol.Width = FormLayar.BtnCW.Width + 10
+                    FormShading.PanelShadingTombol.Left = FormLayar.BtnCW.Left - 5
                     Exit Sub
                 End If
-            ElseIf e.X < _l0023l_.BtnPreview.Right And e.X > _l0023l_.BtnPreview.Left Then
-                FormShading.PanelShadingTombol.Width = _l0023l_.BtnPreview.Width + 10
-                FormShading.PanelShadingTombol.Left = _l0023l_.BtnPreview.Left - 5
+            ElseIf e.X < FormLayar.BtnPreview.Right And e.X > FormLayar.BtnPreview.Left Then
+                FormShading.PanelShadingTombol.Width = FormLayar.BtnPreview.Width + 10
+                FormShading.PanelShadingTombol.Left = FormLayar.BtnPreview.Left - 5
                 Exit Sub
-            ElseIf e.X < _l0023l_.BtnPLayList.Right And e.X > _l0023l_.BtnPLayList.Left Then
-                FormShading.PanelShadingTombol.Width = _l0023l_.BtnPLayList.Width + 10
-                FormShading.PanelShadingTombol.Left = _l0023l_.BtnPLayList.Left - 5
+            ElseIf e.X < FormLayar.BtnPLayList.Right And e.X > FormLayar.BtnPLayList.Left Then
+                FormShading.PanelShadingTombol.Width = FormLayar.BtnPLayList.Width + 10
+                FormShading.PanelShadingTombol.Left = FormLayar.BtnPLayList.Left - 5
                 Exit Sub
             End If
         End If
@@ -267,7 +267,7 @@ Partial Public Class _l0022l_
                 PencarianAdaPerubahan = False
                 ' The search text is read here on the UI thread before the worker starts, so the
                 ' worker never has to touch TBCari.
-                ArgumenFilter = SafeFilter(_l0023l_.TBCari.Text)
+                ArgumenFilter = SafeFilter(FormLayar.TBCari.Text)
                 BGWFilter.RunWorkerAsync()
                 If Not FmTutupFilter.Visible Then
                     FmTutupFilter.Show(Me)

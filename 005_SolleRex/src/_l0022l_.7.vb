@@ -203,9 +203,9 @@ Partial Public Class _l0022l_
                 ' The grid gets a copy because TabelFilter keeps growing while BGWNextFilter
                 ' appends rows.
                 TabelLagu = TabelFilter.Copy
-                _l0023l_.SetIsiGridViewLagu()
+                FormLayar.SetIsiGridViewLagu()
                 IndeksAwalTabelLagu = 0
-                _l0023l_.SelectBarisLagu(0)
+                FormLayar.SelectBarisLagu(0)
                 If Bersambung Then
                     ' RunWorkerAsync throws if the worker is already running, hence the IsBusy
                     ' check.
@@ -306,7 +306,7 @@ Partial Public Class _l0022l_
     ''' </summary>
     Private Sub BGWNextFilter_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWNextFilter.RunWorkerCompleted
         TabelLagu = TabelFilter.Copy
-        _l0023l_.SetIsiGridViewLagu()
+        FormLayar.SetIsiGridViewLagu()
         If PencarianAdaPerubahan Then
             FilterTabelLagu()
         Else
@@ -349,15 +349,15 @@ Partial Public Class _l0022l_
 
     Private Sub PanelControl_MouseEnter(sender As Object, e As EventArgs) Handles PanelControl.MouseEnter
         If Rsl = "Pinewood Sound" Then Exit Sub
-        _l0023l_.PanelShadingControl.Visible = True
+        FormLayar.PanelShadingControl.Visible = True
     End Sub
 
     Private Sub PanelControl_MouseLeave(sender As Object, e As EventArgs) Handles PanelControl.MouseLeave
-        _l0023l_.PanelShadingControl.Visible = False
+        FormLayar.PanelShadingControl.Visible = False
     End Sub
     ''' <summary>
-    ''' The click position is tested against _l0023l_'s controls. PanelControl must therefore keep the
-    ''' same bounds as _l0023l_.PanelControl, which is why they are copied again after each SetMore.
+    ''' The click position is tested against FormLayar's controls. PanelControl must therefore keep the
+    ''' same bounds as FormLayar.PanelControl, which is why they are copied again after each SetMore.
     ''' </summary>
     Private Sub PanelControl_MouseDown(sender As Object, e As MouseEventArgs) Handles PanelControl.MouseDown
         ' diNextVideo is cleared on every press. The next-track action runs only on MouseUp.
@@ -367,109 +367,109 @@ Partial Public Class _l0022l_
         If Rsl = "Pinewood Sound" Then Exit Sub
         BunikenKbdKtk()
         If VALHALLA_MODE Then
-            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
+            FormLayar.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         Else
-            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.shading
+            FormLayar.PanelShadingControl.BackgroundImage = My.Resources.shading
         End If
-        If e.Y >= _l0023l_.BtnPlay.Top And e.Y <= _l0023l_.BtnPlay.Bottom Then
-            If e.X < _l0023l_.BtnMoreLeft.Right Then
+        If e.Y >= FormLayar.BtnPlay.Top And e.Y <= FormLayar.BtnPlay.Bottom Then
+            If e.X < FormLayar.BtnMoreLeft.Right Then
                 If VALHALLA_MODE = False Then
-                    _l0023l_.SetMore(True)
-                    PanelControl.Bounds = _l0023l_.PanelControl.Bounds
+                    FormLayar.SetMore(True)
+                    PanelControl.Bounds = FormLayar.PanelControl.Bounds
                     If JumlahLayar <= 1 Or Force1Screen Then
                         PanelKeyboard.Bounds = If(DATA_KELIHATAN, FormShading.PanelKeyboard.Bounds, Me.Bounds)
                     End If
                 End If
-            ElseIf e.X >= _l0023l_.PnlPitch.Left And e.X <= _l0023l_.PnlPitch.Right Then
+            ElseIf e.X >= FormLayar.PnlPitch.Left And e.X <= FormLayar.PnlPitch.Right Then
                 If VALHALLA_MODE Then
                     ' The left half of the pitch panel means minus and the right half means plus.
                     ' The same split is used again below to choose the action.
-                    If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
+                    If e.X - FormLayar.PnlPitch.Left < FormLayar.PnlPitch.Width / 2 Then
                         FormShading.PnlPitchMin.BackgroundImage = TombolMinus_Rsc
                     Else
                         FormShading.PnlPitchPlus.BackgroundImage = TombolPlus_Rsc
                     End If
                 Else
-                    If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
-                        _l0023l_.PnlPitch.BackgroundImage = TombolMinus_Rsc
+                    If e.X - FormLayar.PnlPitch.Left < FormLayar.PnlPitch.Width / 2 Then
+                        FormLayar.PnlPitch.BackgroundImage = TombolMinus_Rsc
                     Else
-                        _l0023l_.PnlPitch.BackgroundImage = TombolPlus_Rsc
+                        FormLayar.PnlPitch.BackgroundImage = TombolPlus_Rsc
                     End If
                 End If
-                If e.X - _l0023l_.PnlPitch.Left < _l0023l_.PnlPitch.Width / 2 Then
+                If e.X - FormLayar.PnlPitch.Left < FormLayar.PnlPitch.Width / 2 Then
                     SetPitchMin()
                 Else
                     SetPitchPlus()
                 End If
-            ElseIf e.X >= _l0023l_.BtnVokal.Left And e.X <= _l0023l_.BtnVokal.Right Then
+            ElseIf e.X >= FormLayar.BtnVokal.Left And e.X <= FormLayar.BtnVokal.Right Then
                 SwitchVokal()
-            ElseIf e.X >= _l0023l_.BtnRewind.Left And e.X <= _l0023l_.BtnRewind.Right Then
+            ElseIf e.X >= FormLayar.BtnRewind.Left And e.X <= FormLayar.BtnRewind.Right Then
                 If VALHALLA_MODE Then
                     FormShading.PnlRewind.BackgroundImage = TombolPlay_Rsc
                 Else
-                    _l0023l_.BtnRewind.BackgroundImage = TombolPlay_Rsc
+                    FormLayar.BtnRewind.BackgroundImage = TombolPlay_Rsc
                 End If
                 If PlayerRunning Then
                     BtnRewDiDown = True
                     SetRewind()
                 End If
-            ElseIf e.X >= _l0023l_.BtnPlay.Left And e.X <= _l0023l_.BtnPlay.Right Then
+            ElseIf e.X >= FormLayar.BtnPlay.Left And e.X <= FormLayar.BtnPlay.Right Then
                 SetPlayPause()
-            ElseIf e.X >= _l0023l_.BtnNext.Left And e.X <= _l0023l_.BtnNext.Right Then
+            ElseIf e.X >= FormLayar.BtnNext.Left And e.X <= FormLayar.BtnNext.Right Then
                 If VALHALLA_MODE Then
                     FormShading.PnlNext.BackgroundImage = TombolPlay_Rsc
                 Else
-                    _l0023l_.BtnNext.BackgroundImage = TombolPlay_Rsc
+                    FormLayar.BtnNext.BackgroundImage = TombolPlay_Rsc
                 End If
                 ' The next track is deferred to MouseUp so the pressed image stays visible until
                 ' release.
                 diNextVideo = True
-            ElseIf e.X >= _l0023l_.BtnMute.Left And e.X <= _l0023l_.BtnMute.Right Then
+            ElseIf e.X >= FormLayar.BtnMute.Left And e.X <= FormLayar.BtnMute.Right Then
                 SetMute()
-            ElseIf e.X >= _l0023l_.PnlVolume.Left And e.X <= _l0023l_.PnlVolume.Right Then
-                If e.X < _l0023l_.PnlVolume.Left + (_l0023l_.PnlVolume.Width / 2) Then
+            ElseIf e.X >= FormLayar.PnlVolume.Left And e.X <= FormLayar.PnlVolume.Right Then
+                If e.X < FormLayar.PnlVolume.Left + (FormLayar.PnlVolume.Width / 2) Then
                     ' Volume moves in steps of 5 and is clamped to 0..100, so 3 goes to 0 and 97
                     ' goes to 100.
                     If Volume > 5 Then Volume -= 5 Else Volume = 0
                     SetVolume()
-                    If Not VALHALLA_MODE Then _l0023l_.PnlVolume.BackgroundImage = TombolMinus_Rsc
+                    If Not VALHALLA_MODE Then FormLayar.PnlVolume.BackgroundImage = TombolMinus_Rsc
                 Else
                     If Volume < 95 Then Volume += 5 Else Volume = 100
                     SetVolume()
-                    If Not VALHALLA_MODE Then _l0023l_.PnlVolume.BackgroundImage = TombolPlus_Rsc
+                    If Not VALHALLA_MODE Then FormLayar.PnlVolume.BackgroundImage = TombolPlus_Rsc
                 End If
-            ElseIf e.X >= _l0023l_.BtnMoreRight.Left And e.X <= _l0023l_.BtnMoreRight.Right Then
+            ElseIf e.X >= FormLayar.BtnMoreRight.Left And e.X <= FormLayar.BtnMoreRight.Right Then
                 If VALHALLA_MODE = False Then
-                    _l0023l_.SetMore(False)
-                    PanelControl.Bounds = _l0023l_.PanelControl.Bounds
+                    FormLayar.SetMore(False)
+                    PanelControl.Bounds = FormLayar.PanelControl.Bounds
                     If JumlahLayar <= 1 Or Force1Screen Then
                         PanelKeyboard.Bounds = If(DATA_KELIHATAN, FormShading.PanelKeyboard.Bounds, Me.Bounds)
                     End If
                 End If
             End If
-        ElseIf _l0023l_.PnlMore.Visible AndAlso (e.Y >= _l0023l_.PnlMore.Top And e.Y <= _l0023l_.PnlMore.Bottom) Then
-            If e.X >= _l0023l_.BtnR90.Left And e.X <= _l0023l_.BtnR90.Right Then
-                If _l0023l_.BtnR90.Visible = True Then
+        ElseIf FormLayar.PnlMore.Visible AndAlso (e.Y >= FormLayar.PnlMore.Top And e.Y <= FormLayar.PnlMore.Bottom) Then
+            If e.X >= FormLayar.BtnR90.Left And e.X <= FormLayar.BtnR90.Right Then
+                If FormLayar.BtnR90.Visible = True Then
                     SetR90()
                 End If
-            ElseIf e.X >= _l0023l_.BtnRM90.Left And e.X <= _l0023l_.BtnRM90.Right Then
-                If _l0023l_.BtnRM90.Visible = True Then
+            ElseIf e.X >= FormLayar.BtnRM90.Left And e.X <= FormLayar.BtnRM90.Right Then
+                If FormLayar.BtnRM90.Visible = True Then
                     SetRM90()
                 End If
-            ElseIf e.X >= _l0023l_.PnlBalance.Left And e.X <= _l0023l_.PnlBalance.Right Then
+            ElseIf e.X >= FormLayar.PnlBalance.Left And e.X <= FormLayar.PnlBalance.Right Then
                 ' The knob is centred on the click, then clamped so it stays inside PnlBalance.
-                _l0023l_.SBBalance.Left = e.X - (_l0023l_.SBBalance.Width / 2)
-                If _l0023l_.SBBalance.Right > _l0023l_.PnlBalance.Right Then _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Right - _l0023l_.SBBalance.Width
-                If _l0023l_.SBBalance.Left < _l0023l_.PnlBalance.Left Then _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Left
+                FormLayar.SBBalance.Left = e.X - (FormLayar.SBBalance.Width / 2)
+                If FormLayar.SBBalance.Right > FormLayar.PnlBalance.Right Then FormLayar.SBBalance.Left = FormLayar.PnlBalance.Right - FormLayar.SBBalance.Width
+                If FormLayar.SBBalance.Left < FormLayar.PnlBalance.Left Then FormLayar.SBBalance.Left = FormLayar.PnlBalance.Left
                 SBBalanceDidown = True
-            ElseIf e.X >= _l0023l_.PnlSBSeek.Left And e.X <= _l0023l_.PnlSBSeek.Right Then
+            ElseIf e.X >= FormLayar.PnlSBSeek.Left And e.X <= FormLayar.PnlSBSeek.Right Then
                 ' The seek knob is placed the same way. The seek itself is applied on MouseUp.
-                _l0023l_.SBSeek.Left = e.X - (_l0023l_.SBSeek.Width / 2)
-                If _l0023l_.SBSeek.Right > _l0023l_.PnlSBSeek.Right Then _l0023l_.SBSeek.Left = _l0023l_.PnlSBSeek.Right - _l0023l_.SBSeek.Width
-                If _l0023l_.SBSeek.Left < _l0023l_.PnlSBSeek.Left Then _l0023l_.SBSeek.Left = _l0023l_.PnlSBSeek.Left
+                FormLayar.SBSeek.Left = e.X - (FormLayar.SBSeek.Width / 2)
+                If FormLayar.SBSeek.Right > FormLayar.PnlSBSeek.Right Then FormLayar.SBSeek.Left = FormLayar.PnlSBSeek.Right - FormLayar.SBSeek.Width
+                If FormLayar.SBSeek.Left < FormLayar.PnlSBSeek.Left Then FormLayar.SBSeek.Left = FormLayar.PnlSBSeek.Left
                 SBSeekDidown = True
                 WSBSDown = Now
-            ElseIf e.X >= _l0023l_.BtnASR.Left And e.X <= _l0023l_.BtnASR.Right Then
+            ElseIf e.X >= FormLayar.BtnASR.Left And e.X <= FormLayar.BtnASR.Right Then
             End If
         End If
     End Sub
@@ -477,23 +477,23 @@ Partial Public Class _l0022l_
         If VALHALLA_MODE Then
             FormShading.PnlNext.BackgroundImage = TombolPause_Rsc
             FormShading.PnlRewind.BackgroundImage = TombolPause_Rsc
-            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
+            FormLayar.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         Else
-            _l0023l_.PanelShadingControl.BackgroundImage = My.Resources.shading2
-            _l0023l_.PnlVolume.BackgroundImage = TombolPlusMinus_Rsc
-            _l0023l_.BtnNext.BackgroundImage = TombolPause_Rsc
-            _l0023l_.BtnRewind.BackgroundImage = TombolPause_Rsc
-            _l0023l_.PnlPitch.BackgroundImage = TombolPlusMinus_Rsc
+            FormLayar.PanelShadingControl.BackgroundImage = My.Resources.shading2
+            FormLayar.PnlVolume.BackgroundImage = TombolPlusMinus_Rsc
+            FormLayar.BtnNext.BackgroundImage = TombolPause_Rsc
+            FormLayar.BtnRewind.BackgroundImage = TombolPause_Rsc
+            FormLayar.PnlPitch.BackgroundImage = TombolPlusMinus_Rsc
         End If
         BtnRewDiDown = False
         BtnVokalDiDown = False
         If SBSeekDidown Then
             ' V is the knob's offset in the track. With a 200-wide track and a 20-wide knob, the
             ' divisor is 190, so V = 95 gives N = 0.5.
-            Dim V As Integer = _l0023l_.SBSeek.Left - _l0023l_.PnlSBSeek.Left
-            If V >= 0 And V <= _l0023l_.PnlSBSeek.Width - _l0023l_.SBSeek.Width / 2 Then
+            Dim V As Integer = FormLayar.SBSeek.Left - FormLayar.PnlSBSeek.Left
+            If V >= 0 And V <= FormLayar.PnlSBSeek.Width - FormLayar.SBSeek.Width / 2 Then
                 Dim N As Single = 0.0F
-                N = V / (_l0023l_.PnlSBSeek.Width - _l0023l_.SBSeek.Width / 2)
+                N = V / (FormLayar.PnlSBSeek.Width - FormLayar.SBSeek.Width / 2)
                 _l0015l_.Set_Time_Pos(N)
             End If
         End If
@@ -501,7 +501,7 @@ Partial Public Class _l0022l_
             Dim V As Integer
             ' The knob position becomes a percentage of its travel. For example, an offset of 45
             ' in a 100-wide track with a 10-wide knob gives 50.
-            V = (_l0023l_.SBBalance.Left - _l0023l_.PnlBalance.Left) / (_l0023l_.PnlBalance.Width - _l0023l_.SBBalance.Width) * 100
+            V = (FormLayar.SBBalance.Left - FormLayar.PnlBalance.Left) / (FormLayar.PnlBalance.Width - FormLayar.SBBalance.Width) * 100
             If V < 0 Then V = 0 Else If V > 100 Then V = 100
             ' This maps 0..100 to -100..100, so 75 gives 50 and 50 gives 0, the centre.
             ChannelVal = (-50 + V) * 2

@@ -18,22 +18,22 @@ Partial Public Class _l0022l_
         If PlayerRunning Then
             _l0015l_.PlayPause()
             If PlayerPose Then
-                _l0023l_.BtnPlay.Text = "PLAY"
+                FormLayar.BtnPlay.Text = "PLAY"
                 If VALHALLA_MODE Then
                     FormShading.PnlPlay.BackgroundImage = TombolPlay_Rsc
                 Else
-                    _l0023l_.BtnPlay.BackgroundImage = TombolPlay_Rsc
+                    FormLayar.BtnPlay.BackgroundImage = TombolPlay_Rsc
                 End If
                 Try
                     BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPlayCircle.png")
                 Catch
                 End Try
             Else
-                _l0023l_.BtnPlay.Text = "PAUSE"
+                FormLayar.BtnPlay.Text = "PAUSE"
                 If VALHALLA_MODE Then
                     FormShading.PnlPlay.BackgroundImage = TombolPause_Rsc
                 Else
-                    _l0023l_.BtnPlay.BackgroundImage = TombolPause_Rsc
+                    FormLayar.BtnPlay.BackgroundImage = TombolPause_Rsc
                 End If
                 Try
                     BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
@@ -66,11 +66,11 @@ Partial Public Class _l0022l_
     Friend Sub SwitchVokal()
         If ChannelVal = -100 Then
             ChannelVal = 100
-            _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Right - _l0023l_.SBBalance.Width
+            FormLayar.SBBalance.Left = FormLayar.PnlBalance.Right - FormLayar.SBBalance.Width
             SBBalance.Left = PnlBalance.Right - SBBalance.Width
         Else
             ChannelVal = -100
-            _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Left
+            FormLayar.SBBalance.Left = FormLayar.PnlBalance.Left
             SBBalance.Left = PnlBalance.Left
         End If
         SetVokal()
@@ -83,9 +83,9 @@ Partial Public Class _l0022l_
     Friend Sub SetVokal()
         _l0015l_.SetBalance()
         If ChannelVal > -100 Then
-            _l0023l_.BtnVokal.Text = "VOCAL : ON"
+            FormLayar.BtnVokal.Text = "VOCAL : ON"
         Else
-            _l0023l_.BtnVokal.Text = "VOCAL : OFF"
+            FormLayar.BtnVokal.Text = "VOCAL : OFF"
         End If
     End Sub
 
@@ -111,7 +111,7 @@ Partial Public Class _l0022l_
     End Sub
 
     Private Sub TampilPitch()
-        _l0023l_.LblPitchVal.Text = PITCH.ToString
+        FormLayar.LblPitchVal.Text = PITCH.ToString
         LblPitch.Text = PITCH.ToString
     End Sub
 
@@ -138,17 +138,17 @@ Partial Public Class _l0022l_
     ''' </summary>
     Friend Sub SetRBtnView()
         If R90 Then
-            _l0023l_.BtnR90.BackColor = Color.Blue
+            FormLayar.BtnR90.BackColor = Color.Blue
             BtnR90.BackColor = Color.Blue
         Else
-            _l0023l_.BtnR90.BackColor = Color.Transparent
+            FormLayar.BtnR90.BackColor = Color.Transparent
             BtnR90.BackColor = Color.Transparent
         End If
         If RM90 Then
-            _l0023l_.BtnRM90.BackColor = Color.Blue
+            FormLayar.BtnRM90.BackColor = Color.Blue
             BtnRM90.BackColor = Color.Blue
         Else
-            _l0023l_.BtnRM90.BackColor = Color.Transparent
+            FormLayar.BtnRM90.BackColor = Color.Transparent
             BtnRM90.BackColor = Color.Transparent
         End If
     End Sub
@@ -189,10 +189,10 @@ Partial Public Class _l0022l_
     Friend Sub SetVolVal()
         If AudioAPI.statusSpeaker Then Volume = CInt(AudioAPI.OUT_MasterScalar * 100)
         If IsMute Then
-            _l0023l_.LblVolVal.Text = "MUTE"
+            FormLayar.LblVolVal.Text = "MUTE"
             LblVolume.Text = "MUTE"
         Else
-            _l0023l_.LblVolVal.Text = Volume.ToString
+            FormLayar.LblVolVal.Text = Volume.ToString
             LblVolume.Text = Volume.ToString
         End If
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class _l0022l_
         tEx = -1
         tEy = -1
         FormShading.Opacity = 0.8
-        _l0023l_.Opacity = 1
+        FormLayar.Opacity = 1
         If JumlahLayar <= 1 Or Force1Screen Then
             PanelKeyboard.Bounds = FormShading.PanelKeyboard.Bounds
         End If
@@ -230,7 +230,7 @@ Partial Public Class _l0022l_
         BunikenKbdKtk()
         FormScroll.Nutup()
         FormShading.Opacity = 0
-        _l0023l_.Opacity = 0
+        FormLayar.Opacity = 0
         jlhShake = 0
         tEx = -1
         tEy = -1
@@ -243,11 +243,11 @@ Partial Public Class _l0022l_
     Friend Sub SetTabelLaguFokus(fokus As Boolean)
         TabelLaguFokus = fokus
         If fokus Then
-            _l0023l_.PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
-            _l0023l_.PanelTabelPlayList.BackgroundImage = Nothing
+            FormLayar.PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
+            FormLayar.PanelTabelPlayList.BackgroundImage = Nothing
         Else
-            _l0023l_.PanelTabelLagu.BackgroundImage = Nothing
-            _l0023l_.PanelTabelPlayList.BackgroundImage = TabelFrame_Rsc
+            FormLayar.PanelTabelLagu.BackgroundImage = Nothing
+            FormLayar.PanelTabelPlayList.BackgroundImage = TabelFrame_Rsc
         End If
     End Sub
 
@@ -275,7 +275,7 @@ Partial Public Class _l0022l_
         Dim Idx As Integer = CInt(Persen * (TabelLagu.Rows.Count - 1))
         If Idx <> IndeksAwalTabelLagu Then
             IndeksAwalTabelLagu = Idx
-            _l0023l_.SetIsiGridViewLagu()
+            FormLayar.SetIsiGridViewLagu()
         End If
         SetPersenScroll()
     End Sub
@@ -290,7 +290,7 @@ Partial Public Class _l0022l_
     ''' </summary>
     Friend Sub CariYT()
         If BGwCariYT.IsBusy Then Exit Sub
-        tSearchYt = _l0023l_.TBCari.Text.Trim
+        tSearchYt = FormLayar.TBCari.Text.Trim
         If KaraokeKeyword Then tSearchYt &= " karaoke"
         LagiNyariYT = True
         FmSpinner.ModeSpin = "NyariYT"
@@ -310,8 +310,8 @@ Partial Public Class _l0022l_
         If YTMode Then
             SetListYT()
             IndeksAwalTabelLagu = 0
-            _l0023l_.SetIsiGridViewLagu()
-            _l0023l_.SelectBarisLagu(0)
+            FormLayar.SetIsiGridViewLagu()
+            FormLayar.SelectBarisLagu(0)
         End If
     End Sub
 
@@ -335,7 +335,7 @@ Partial Public Class _l0022l_
     ''' </summary>
     Friend Sub CariDorreza()
         If BGWLoadDaftarUpdate.IsBusy Then Exit Sub
-        KeywordCariUpdate = _l0023l_.TBCari.Text.Trim
+        KeywordCariUpdate = FormLayar.TBCari.Text.Trim
         LagiLoadDorreza = True
         FmSpinner.ModeSpin = "LoadDorreza"
         If Not FmSpinner.Visible Then FmSpinner.Show(Me)
@@ -377,8 +377,8 @@ Partial Public Class _l0022l_
             End If
         Next
         IndeksAwalTabelLagu = 0
-        _l0023l_.SetIsiGridViewLagu()
-        _l0023l_.SelectBarisLagu(0)
+        FormLayar.SetIsiGridViewLagu()
+        FormLayar.SelectBarisLagu(0)
     End Sub
 
     ''' <summary>
@@ -426,7 +426,7 @@ Partial Public Class _l0022l_
                 TabelPlayList.Rows.Add(nrow)
             Next
             PLBerubah()
-            _l0023l_.SetIsiGridViewPlayList()
+            FormLayar.SetIsiGridViewPlayList()
         End Using
     End Sub
 
@@ -504,18 +504,18 @@ Partial Public Class _l0022l_
         WIdle = Now
         JmlhIdleB1 = 0
         If SBBalanceDidown Then
-            _l0023l_.SBBalance.Left = e.X - (_l0023l_.SBBalance.Width / 2)
-            If _l0023l_.SBBalance.Right > _l0023l_.PnlBalance.Right Then _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Right - _l0023l_.SBBalance.Width
-            If _l0023l_.SBBalance.Left < _l0023l_.PnlBalance.Left Then _l0023l_.SBBalance.Left = _l0023l_.PnlBalance.Left
+            FormLayar.SBBalance.Left = e.X - (FormLayar.SBBalance.Width / 2)
+            If FormLayar.SBBalance.Right > FormLayar.PnlBalance.Right Then FormLayar.SBBalance.Left = FormLayar.PnlBalance.Right - FormLayar.SBBalance.Width
+            If FormLayar.SBBalance.Left < FormLayar.PnlBalance.Left Then FormLayar.SBBalance.Left = FormLayar.PnlBalance.Left
         ElseIf SBSeekDidown Then
-            _l0023l_.SBSeek.Left = e.X - (_l0023l_.SBSeek.Width / 2)
-            If _l0023l_.SBSeek.Right > _l0023l_.PnlSBSeek.Right Then _l0023l_.SBSeek.Left = _l0023l_.PnlSBSeek.Right - _l0023l_.SBSeek.Width
-            If _l0023l_.SBSeek.Left < _l0023l_.PnlSBSeek.Left Then _l0023l_.SBSeek.Left = _l0023l_.PnlSBSeek.Left
-        ElseIf e.Y >= _l0023l_.BtnPlay.Top And e.Y <= _l0023l_.BtnPlay.Bottom Then
-            For Each Tombol As Control In New Control() {_l0023l_.BtnMoreLeft, _l0023l_.PnlPitch, _l0023l_.BtnVokal, _l0023l_.BtnRewind, _l0023l_.BtnPlay, _l0023l_.BtnNext, _l0023l_.BtnMute, _l0023l_.PnlVolume, _l0023l_.BtnMoreRight}
+            FormLayar.SBSeek.Left = e.X - (FormLayar.SBSeek.Width / 2)
+            If FormLayar.SBSeek.Right > FormLayar.PnlSBSeek.Right Then FormLayar.SBSeek.Left = FormLayar.PnlSBSeek.Right - FormLayar.SBSeek.Width
+            If FormLayar.SBSeek.Left < FormLayar.PnlSBSeek.Left Then FormLayar.SBSeek.Left = FormLayar.PnlSBSeek.Left
+        ElseIf e.Y >= FormLayar.BtnPlay.Top And e.Y <= FormLayar.BtnPlay.Bottom Then
+            For Each Tombol As Control In New Control() {FormLayar.BtnMoreLeft, FormLayar.PnlPitch, FormLayar.BtnVokal, FormLayar.BtnRewind, FormLayar.BtnPlay, FormLayar.BtnNext, FormLayar.BtnMute, FormLayar.PnlVolume, FormLayar.BtnMoreRight}
                 If e.X >= Tombol.Left And e.X <= Tombol.Right Then
-                    _l0023l_.PanelShadingControl.Width = Tombol.Width + 10
-                    _l0023l_.PanelShadingControl.Left = Tombol.Left - 5
+                    FormLayar.PanelShadingControl.Width = Tombol.Width + 10
+                    FormLayar.PanelShadingControl.Left = Tombol.Left - 5
                     Exit For
                 End If
             Next
@@ -558,23 +558,23 @@ Partial Public Class _l0022l_
     End Sub
 
     ''' <summary>
-    ''' The small keyboard (single screen): this panel lies over _l0023l_'s with the same bounds,
+    ''' The small keyboard (single screen): this panel lies over FormLayar's with the same bounds,
     ''' and the key under the pointer is found among its buttons.
     ''' </summary>
     Private Function GetIndeksKbdKtk(_x As Integer, _y As Integer) As Integer
-        If _l0023l_.ListTblKbdKitik Is Nothing Then Return -1
-        For i As Integer = 0 To _l0023l_.ListTblKbdKitik.Count - 1
-            If _l0023l_.ListTblKbdKitik(i).Bounds.Contains(_x, _y) Then Return i
+        If FormLayar.ListTblKbdKitik Is Nothing Then Return -1
+        For i As Integer = 0 To FormLayar.ListTblKbdKitik.Count - 1
+            If FormLayar.ListTblKbdKitik(i).Bounds.Contains(_x, _y) Then Return i
         Next
         Return -1
     End Function
 
     Private Sub PnlKibodKitik_MouseEnter(sender As Object, e As EventArgs) Handles PnlKibodKitik.MouseEnter
-        _l0023l_.PnlShdKbdKtk.Visible = True
+        FormLayar.PnlShdKbdKtk.Visible = True
     End Sub
 
     Private Sub PnlKibodKitik_MouseLeave(sender As Object, e As EventArgs) Handles PnlKibodKitik.MouseLeave
-        _l0023l_.PnlShdKbdKtk.Visible = False
+        FormLayar.PnlShdKbdKtk.Visible = False
     End Sub
 
     Private Sub PnlKibodKitik_MouseMove(sender As Object, e As MouseEventArgs) Handles PnlKibodKitik.MouseMove
@@ -583,9 +583,9 @@ Partial Public Class _l0022l_
         Dim i As Integer = GetIndeksKbdKtk(e.X, e.Y)
         If i >= 0 Then
             ' The shading is the key plus 2 px on each side, as SetKibodKitik sizes it.
-            Dim Kotak As Rectangle = _l0023l_.ListTblKbdKitik(i).Bounds
+            Dim Kotak As Rectangle = FormLayar.ListTblKbdKitik(i).Bounds
             Kotak.Inflate(2, 2)
-            _l0023l_.PnlShdKbdKtk.Bounds = Kotak
+            FormLayar.PnlShdKbdKtk.Bounds = Kotak
         End If
     End Sub
 
@@ -596,19 +596,19 @@ Partial Public Class _l0022l_
     Private Sub PnlKibodKitik_MouseDown(sender As Object, e As MouseEventArgs) Handles PnlKibodKitik.MouseDown
         Dim i As Integer = GetIndeksKbdKtk(e.X, e.Y)
         If i < 0 Then Exit Sub
-        _l0023l_.PnlShdKbdKtk.BackgroundImage = My.Resources.shading
+        FormLayar.PnlShdKbdKtk.BackgroundImage = My.Resources.shading
         Dim Kotak As TextBox
-        If FmChatClient.Visible Then Kotak = FmChatClient.TextBoxPesan Else Kotak = _l0023l_.TBCari
+        If FmChatClient.Visible Then Kotak = FmChatClient.TextBoxPesan Else Kotak = FormLayar.TBCari
         If i = 23 Then
             If Kotak.Text.Length > 0 Then Kotak.Text = Strings.Left(Kotak.Text, Kotak.Text.Length - 1)
         Else
-            Kotak.Text += _l0023l_.ListTblKbdKitik(i).Text
+            Kotak.Text += FormLayar.ListTblKbdKitik(i).Text
         End If
         Kotak.SelectionStart = Kotak.TextLength
     End Sub
 
     Private Sub PnlKibodKitik_MouseUp(sender As Object, e As MouseEventArgs) Handles PnlKibodKitik.MouseUp
-        _l0023l_.PnlShdKbdKtk.BackgroundImage = My.Resources.shading2
+        FormLayar.PnlShdKbdKtk.BackgroundImage = My.Resources.shading2
     End Sub
 
     ''' <summary>

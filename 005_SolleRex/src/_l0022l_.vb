@@ -81,7 +81,7 @@ Partial Class _l0022l_
     End Sub
 
     ''' <summary>
-    ''' Lays this form out over the same positions as _l0023l_, then adjusts for a single screen and
+    ''' Lays this form out over the same positions as FormLayar, then adjusts for a single screen and
     ''' for the reseller edition in Rsl. It sets Opacity to 0 and nothing here restores it.
     ''' </summary>
     Friend Sub AturTampilan()
@@ -89,23 +89,23 @@ Partial Class _l0022l_
         PanelTombolCircle.Visible = False
         ' These copies must run before the single-screen block, because that block overwrites
         ' PanelKeyboard's bounds.
-        PanelAtas.Bounds = _l0023l_.PanelAtas.Bounds
-        PanelTabelLagu.Bounds = _l0023l_.PanelTabelLagu.Bounds
-        PanelTombol.Bounds = _l0023l_.PanelTombol.Bounds
-        PanelKeyboard.Bounds = _l0023l_.PanelKeyboard.Bounds
-        PanelTombolPlayList.Bounds = _l0023l_.PanelTombolPlayList.Bounds
-        PanelTabelPlayList.Bounds = _l0023l_.PanelTabelPlayList.Bounds
-        PanelPencarian.Bounds = _l0023l_.PanelPencarian.Bounds
-        PanelControl.Bounds = _l0023l_.PanelControl.Bounds
-        PanelPreview.Bounds = _l0023l_.PanelPreview.Bounds
-        PnlKibodKitik.Bounds = _l0023l_.PnlKibodKitik.Bounds
+        PanelAtas.Bounds = FormLayar.PanelAtas.Bounds
+        PanelTabelLagu.Bounds = FormLayar.PanelTabelLagu.Bounds
+        PanelTombol.Bounds = FormLayar.PanelTombol.Bounds
+        PanelKeyboard.Bounds = FormLayar.PanelKeyboard.Bounds
+        PanelTombolPlayList.Bounds = FormLayar.PanelTombolPlayList.Bounds
+        PanelTabelPlayList.Bounds = FormLayar.PanelTabelPlayList.Bounds
+        PanelPencarian.Bounds = FormLayar.PanelPencarian.Bounds
+        PanelControl.Bounds = FormLayar.PanelControl.Bounds
+        PanelPreview.Bounds = FormLayar.PanelPreview.Bounds
+        PnlKibodKitik.Bounds = FormLayar.PnlKibodKitik.Bounds
 
         PnlKibodKitik.BringToFront()
 
         ' Or evaluates both operands. True when there is at most one screen or one screen is
         ' forced.
         If JumlahLayar <= 1 Or Force1Screen Then
-            _l0023l_.PanelKeyboard.Visible = False
+            FormLayar.PanelKeyboard.Visible = False
             ' The keyboard moves onto FormShading and spans this form's full width.
             FormShading.PanelKeyboard.Left = 0
             FormShading.PanelKeyboard.Width = Me.Width
@@ -116,35 +116,35 @@ Partial Class _l0022l_
             ' adjusted bounds.
             PanelKeyboard.Bounds = FormShading.PanelKeyboard.Bounds
 
-            _l0023l_.PanelTabelPlayList.Visible = True
+            FormLayar.PanelTabelPlayList.Visible = True
             FormShading.PanelTombolPlayList.Visible = True
             FormShading.PanelTabelPlayList.Visible = True
-            _l0023l_.PanelTombolPlayList.Visible = True
+            FormLayar.PanelTombolPlayList.Visible = True
 
-            _l0023l_.BtnPLayList.BackgroundImage = TombolPlay_Rsc
-            _l0023l_.BtnPreview.BackgroundImage = TombolPause_Rsc
+            FormLayar.BtnPLayList.BackgroundImage = TombolPlay_Rsc
+            FormLayar.BtnPreview.BackgroundImage = TombolPause_Rsc
             FormShading.PanelPreview.Visible = False
-            _l0023l_.PanelPreview.Visible = False
+            FormLayar.PanelPreview.Visible = False
             PanelPreview.Visible = False
 
             PanelTabelPlayList.Visible = True
         End If
 
         ' ListGridPlayList must already hold at least one grid, or this index fails.
-        GridSeret.Bounds = _l0023l_.ListGridPlayList(0).Bounds
+        GridSeret.Bounds = FormLayar.ListGridPlayList(0).Bounds
         GridSeret.BackColor = Color.Black
         GridSeret.LabelAtas.TextAlign = ContentAlignment.BottomRight
         GridSeret.LabelBawah.TextAlign = ContentAlignment.TopRight
         PnlScrollAll.Bounds = FormScroll.PnlScrollAll.Bounds
         PnlScrollAll.BringToFront()
 
-        _l0023l_.SetFont()
+        FormLayar.SetFont()
 
         ' Called after the other BringToFront calls, so GridSeret ends up on top of PnlKibodKitik
         ' and PnlScrollAll where they share a parent.
         GridSeret.BringToFront()
 
-        _l0023l_.PanelTabelPlayList.BackgroundImage = Nothing
+        FormLayar.PanelTabelPlayList.BackgroundImage = Nothing
         FormShading.PanelTombolPlayList.BackgroundImage = Nothing
         _l0008l_.AturTampilan()
         SetVolVal()
@@ -154,9 +154,9 @@ Partial Class _l0022l_
         ' Only this exact reseller name gets the Circle button bar, the icon panels and the clone
         ' window.
         If Rsl = "Circle Multimedia" Then
-            _l0023l_.PanelTombol.Visible = False
+            FormLayar.PanelTombol.Visible = False
             PanelTombol.Visible = False
-            ' PanelTombol already holds _l0023l_'s bounds from above, so the Circle bar takes that
+            ' PanelTombol already holds FormLayar's bounds from above, so the Circle bar takes that
             ' same place.
             PanelTombolCircle.Bounds = PanelTombol.Bounds
             PanelTombolCircle.Visible = True
@@ -201,26 +201,26 @@ Partial Class _l0022l_
 
             ' Sized to the playlist button panel at its container's origin, then sent to back so
             ' the icon panels stay above it.
-            _l0023l_.PnlTombolPlaylistCircle.Left = 0
-            _l0023l_.PnlTombolPlaylistCircle.Top = 0
-            _l0023l_.PnlTombolPlaylistCircle.Height = _l0023l_.PanelTombolPlayList.Height
-            _l0023l_.PnlTombolPlaylistCircle.Width = _l0023l_.PanelTombolPlayList.Width
-            _l0023l_.PnlTombolPlaylistCircle.Visible = True
-            _l0023l_.PnlTombolPlaylistCircle.SendToBack()
+            FormLayar.PnlTombolPlaylistCircle.Left = 0
+            FormLayar.PnlTombolPlaylistCircle.Top = 0
+            FormLayar.PnlTombolPlaylistCircle.Height = FormLayar.PanelTombolPlayList.Height
+            FormLayar.PnlTombolPlaylistCircle.Width = FormLayar.PanelTombolPlayList.Width
+            FormLayar.PnlTombolPlaylistCircle.Visible = True
+            FormLayar.PnlTombolPlaylistCircle.SendToBack()
 
             ' The icon panels take the positions of the text labels, which are hidden below so
             ' only the icons show.
-            _l0023l_.PnlDn.Bounds = _l0023l_.LblDnPL.Bounds
-            _l0023l_.PnlUp.Bounds = _l0023l_.LabelUpPlayList.Bounds
-            _l0023l_.PnlTop.Bounds = _l0023l_.LabelTopPlayList.Bounds
-            _l0023l_.PnlDel.Bounds = _l0023l_.LabelDelPlayList.Bounds
-            _l0023l_.PnlClear.Bounds = _l0023l_.LblClrPL.Bounds
+            FormLayar.PnlDn.Bounds = FormLayar.LblDnPL.Bounds
+            FormLayar.PnlUp.Bounds = FormLayar.LabelUpPlayList.Bounds
+            FormLayar.PnlTop.Bounds = FormLayar.LabelTopPlayList.Bounds
+            FormLayar.PnlDel.Bounds = FormLayar.LabelDelPlayList.Bounds
+            FormLayar.PnlClear.Bounds = FormLayar.LblClrPL.Bounds
 
-            _l0023l_.LblDnPL.Visible = False
-            _l0023l_.LabelUpPlayList.Visible = False
-            _l0023l_.LabelTopPlayList.Visible = False
-            _l0023l_.LabelDelPlayList.Visible = False
-            _l0023l_.LblClrPL.Visible = False
+            FormLayar.LblDnPL.Visible = False
+            FormLayar.LabelUpPlayList.Visible = False
+            FormLayar.LabelTopPlayList.Visible = False
+            FormLayar.LabelDelPlayList.Visible = False
+            FormLayar.LblClrPL.Visible = False
             ' Any failed load, such as a missing file, skips every load after it. Images already
             ' set stay, and the layout continues without an error. Image.FromFile keeps each file
             ' locked until the image is disposed.
@@ -233,11 +233,11 @@ Partial Class _l0022l_
                 BtnPreview.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPreviewUnSelect.png")
                 BtnControl.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnControlUnSelect.png")
 
-                _l0023l_.PnlDn.BackgroundImage = Image.FromFile(PathResourcesCircle & "\DownIcon.png")
-                _l0023l_.PnlUp.BackgroundImage = Image.FromFile(PathResourcesCircle & "\UpIcon.png")
-                _l0023l_.PnlTop.BackgroundImage = Image.FromFile(PathResourcesCircle & "\TopIcon.png")
-                _l0023l_.PnlDel.BackgroundImage = Image.FromFile(PathResourcesCircle & "\DeleteItemIcon.png")
-                _l0023l_.PnlClear.BackgroundImage = Image.FromFile(PathResourcesCircle & "\DeleteAllIcon.png")
+                FormLayar.PnlDn.BackgroundImage = Image.FromFile(PathResourcesCircle & "\DownIcon.png")
+                FormLayar.PnlUp.BackgroundImage = Image.FromFile(PathResourcesCircle & "\UpIcon.png")
+                FormLayar.PnlTop.BackgroundImage = Image.FromFile(PathResourcesCircle & "\TopIcon.png")
+                FormLayar.PnlDel.BackgroundImage = Image.FromFile(PathResourcesCircle & "\DeleteItemIcon.png")
+                FormLayar.PnlClear.BackgroundImage = Image.FromFile(PathResourcesCircle & "\DeleteAllIcon.png")
             Catch
             End Try
 

@@ -1,4 +1,4 @@
-Partial Class _l0023l_
+Partial Class FormLayar
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents BGWPreview As System.ComponentModel.BackgroundWorker

@@ -1,4 +1,4 @@
-Partial Public Class _l0023l_
+Partial Public Class FormLayar
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()>
@@ -1199,7 +1199,7 @@ Partial Public Class _l0023l_
         '
         Me.TmrBlinkBlink.Interval = 300
         '
-        '_l0023l_
+        'FormLayar
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -1221,7 +1221,7 @@ Partial Public Class _l0023l_
         Me.Controls.Add(Me.PanelAtas)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "_l0023l_"
+        Me.Name = "FormLayar"
         Me.Opacity = 0R
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

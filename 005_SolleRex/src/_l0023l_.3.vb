@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
 
-Partial Public Class _l0023l_
+Partial Public Class FormLayar
     Inherits System.Windows.Forms.Form
     Friend Sub AturTampilan()
         ' The form is made fully transparent; nothing in this method sets Opacity back.

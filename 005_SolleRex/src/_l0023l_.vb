@@ -2,7 +2,7 @@ Imports Protokolku
 Imports System.Threading
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Public Class _l0023l_
+Partial Public Class FormLayar
     Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
