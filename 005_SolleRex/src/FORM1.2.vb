@@ -1,4 +1,4 @@
-Partial Public Class _l0022l_
+Partial Public Class FormGrid
     Inherits System.Windows.Forms.Form
 
 

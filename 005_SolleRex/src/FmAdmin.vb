@@ -5,7 +5,7 @@ Public Class FmAdmin
     Private Sub FmAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Opacity = 0
-        Me.Bounds = _l0022l_.Bounds
+        Me.Bounds = FormGrid.Bounds
         ' Dividing with / gives a Double, which is rounded when assigned to Integer. For a
         ' 1366x768 screen that is 683x461, since 460.8 rounds to 461.
         FmAdmin2.Width = Me.Width * 50 / 100
@@ -217,20 +217,20 @@ Public Class FmAdmin
     Private Sub FmAdmin_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' The idle timer restarts unless VALHALLA_MODE and VALHALLA_SS are both true.
         If VALHALLA_MODE = False Or VALHALLA_SS = False Then
-            _l0022l_.TmrIdle.Start()
+            FormGrid.TmrIdle.Start()
         End If
 
         ' Closing the panel brings back classic mode or the kiosk screen. When row 31 is not "1",
         ' FmTutupKiosk is closed instead.
         If Oke86ClassicMode Then
             If Not FmOke86ClassicMode.Visible Then
-                FmOke86ClassicMode.Show(_l0022l_)
+                FmOke86ClassicMode.Show(FormGrid)
             End If
 
         Else
             If ElementAtOrDefault(TabelOption.AsEnumerable(), 31)(1).ToString = "1" Then
                 If Not FmKiosk.Visible Then
-                    FmKiosk.Show(_l0022l_)
+                    FmKiosk.Show(FormGrid)
                 End If
             Else
                 If FmTutupKiosk.Visible Then

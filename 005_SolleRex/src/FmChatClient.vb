@@ -1,7 +1,7 @@
 Imports SolleRex.Modul
 
 ''' <summary>
-''' Chat panel laid over _l0022l_'s playlist; shows DtPesanChat with newest messages on top.
+''' Chat panel laid over FormGrid's playlist; shows DtPesanChat with newest messages on top.
 ''' </summary>
 Public Class FmChatClient
     Dim ListTblKbdKitik As List(Of Button)
@@ -10,11 +10,11 @@ Public Class FmChatClient
     Dim _pesan_yang_dikirim As String = ""
     Dim tResponServer As String = ""
     Private Sub FmChatClient_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Bounds copy _l0022l_'s playlist panels, so that form must already be laid out.
-        Me.Left = _l0022l_.Left + _l0022l_.PanelTabelPlayList.Left
-        Me.Width = _l0022l_.PanelTabelPlayList.Width
-        Me.Top = _l0022l_.PanelTombolPlayList.Top
-        Me.Height = _l0022l_.PanelTabelPlayList.Bottom - Me.Top
+        ' Bounds copy FormGrid's playlist panels, so that form must already be laid out.
+        Me.Left = FormGrid.Left + FormGrid.PanelTabelPlayList.Left
+        Me.Width = FormGrid.PanelTabelPlayList.Width
+        Me.Top = FormGrid.PanelTombolPlayList.Top
+        Me.Height = FormGrid.PanelTabelPlayList.Bottom - Me.Top
         PanelChat.Left = 10
         PanelChat.Width = Me.Width - 20
         PanelChat.Height = Me.Height - PanelChat.Top - 10

@@ -14,20 +14,20 @@ Public Class FmCirclePopUpJdl
         ModeJudul = False
         ModePenyanyi = False
         Close()
-        _l0022l_.FilterTabelLagu()
+        FormGrid.FilterTabelLagu()
     End Sub
 
     Private Sub BtnTitle_Click(sender As Object, e As EventArgs) Handles BtnTitle.Click
         ModeJudul = True
         ModePenyanyi = False
         Close()
-        _l0022l_.FilterTabelLagu()
+        FormGrid.FilterTabelLagu()
     End Sub
 
     Private Sub BtnArtist_Click(sender As Object, e As EventArgs) Handles BtnArtist.Click
         ModeJudul = False
         ModePenyanyi = True
         Close()
-        _l0022l_.FilterTabelLagu()
+        FormGrid.FilterTabelLagu()
     End Sub
 End Class

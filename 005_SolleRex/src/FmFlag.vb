@@ -278,7 +278,7 @@ Public Class FmFlag
                     FormLayar.LabelTag.Text = LLblMenu(indx).Text
                 End If
             End If
-            _l0022l_.FilterTabelLagu()
+            FormGrid.FilterTabelLagu()
         End If
         ' The menu closes even when the index is out of range and nothing was applied.
         Nutup()

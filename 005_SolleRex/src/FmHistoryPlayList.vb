@@ -1,9 +1,9 @@
 Public Class FmHistoryPlayList
     Private Sub FmHistoryPlayList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Width = _l0022l_.Width
-        Me.Height = _l0022l_.Height
+        Me.Width = FormGrid.Width
+        Me.Height = FormGrid.Height
         Me.Left = 0
-        Me.Top = _l0022l_.Top
+        Me.Top = FormGrid.Top
 
         BtnClose.Top = 5
         BtnClose.Left = 5
@@ -15,7 +15,7 @@ Public Class FmHistoryPlayList
         DGVPlaylist.Left = 5
         DGVPlaylist.Top = BtnClose.Bottom + 5
         ' Leaves a strip as wide as the main form's playlist panel on the right for the buttons.
-        DGVPlaylist.Width = Me.Width - _l0022l_.PanelTabelPlayList.Width - 15
+        DGVPlaylist.Width = Me.Width - FormGrid.PanelTabelPlayList.Width - 15
         DGVPlaylist.Height = Me.Height - DGVPlaylist.Top - 25
         DGVPlaylist.DataSource = TabelHistoryPlayList
 
@@ -43,7 +43,7 @@ Public Class FmHistoryPlayList
 
         ' Its back colour equals the form's TransparencyKey, so this area is see-through over the
         ' main form's playlist panel.
-        PanelTransparant.Bounds = _l0022l_.PanelTabelPlayList.Bounds
+        PanelTransparant.Bounds = FormGrid.PanelTabelPlayList.Bounds
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click

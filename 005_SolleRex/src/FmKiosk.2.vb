@@ -15,8 +15,8 @@ Partial Public Class FmKiosk
         If Not Modul.KioskLevel.ToLower.Equals("k") Then
             If FmTutupKiosk.Visible = False Then
                 ' FmTutupKiosk is the default form instance, so the visibility check above sees
-                ' this same form. Owning it by _l0022l_ keeps it above the main form.
-                FmTutupKiosk.Show(My.Forms._l0022l_)
+                ' this same form. Owning it by FormGrid keeps it above the main form.
+                FmTutupKiosk.Show(My.Forms.FormGrid)
             End If
         End If
     End Sub

@@ -13,9 +13,9 @@ Partial Public Class FmKiosk
         ' below.
         Me.Opacity = 0
 
-        ' Covers the same area as _l0022l_, with PanelUtama centred inside it. The licence notice
+        ' Covers the same area as FormGrid, with PanelUtama centred inside it. The licence notice
         ' takes these bounds, so it is checked after them.
-        Me.Bounds = _l0022l_.Bounds
+        Me.Bounds = FormGrid.Bounds
         CekLisensiKiosk()
         PanelUtama.Left = (Me.Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Me.Height - PanelUtama.Height) / 2
@@ -348,7 +348,7 @@ Partial Public Class FmKiosk
             Exit Sub
         End If
         KioskNggoDanciNdarat = True
-        _l0022l_.TampilkanMenuAdmin()
+        FormGrid.TampilkanMenuAdmin()
         If FmTimerKiosk.Visible Then FmTimerKiosk.Close()
         If FmKonfirmasi.Visible Then FmKonfirmasi.Close()
         Me.Close()
@@ -462,26 +462,26 @@ Partial Public Class FmKiosk
     End Sub
 
     ''' <summary>
-    ''' Any pointer movement or typing on this screen resets _l0022l_.JmlhIdleB1 to 0.
+    ''' Any pointer movement or typing on this screen resets FormGrid.JmlhIdleB1 to 0.
     ''' </summary>
     Private Sub FmKIOSK_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, Panel3.MouseMove, tbPassword.MouseMove, Panel2.MouseMove, nupHargaPermenit.MouseMove, nupBelakangKomaPermenit.MouseMove, Panel4.MouseMove, Panel1.MouseMove, nupBelakangKomaPaket.MouseMove, nupWaktu.MouseMove, nupHarga.MouseMove
-        _l0022l_.JmlhIdleB1 = 0
+        FormGrid.JmlhIdleB1 = 0
     End Sub
 
     Private Sub BtnAdmin_MouseMove(sender As Object, e As MouseEventArgs) Handles btnUnlimited.MouseMove, btnShutDown.MouseMove, btnExit.MouseMove, btnAdmin.MouseMove, btnPaket.MouseMove, dgvTimeTable.MouseMove
-        _l0022l_.JmlhIdleB1 = 0
+        FormGrid.JmlhIdleB1 = 0
     End Sub
 
     Private Sub Label1_MouseMove(sender As Object, e As MouseEventArgs) Handles lblDefault.MouseMove, Label6.MouseMove, Label3.MouseMove, lblKoma2.MouseMove, lblKoma1.MouseMove, Label1.MouseMove
-        _l0022l_.JmlhIdleB1 = 0
+        FormGrid.JmlhIdleB1 = 0
     End Sub
 
     Private Sub TbPassword_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbPassword.TextChanged
-        _l0022l_.JmlhIdleB1 = 0
+        FormGrid.JmlhIdleB1 = 0
     End Sub
 
     Private Sub DgvTimeTable_CellMouseMove(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvTimeTable.CellMouseMove
-        _l0022l_.JmlhIdleB1 = 0
+        FormGrid.JmlhIdleB1 = 0
     End Sub
 
     Private Sub NupCounter_GotFocus(sender As System.Object, e As System.EventArgs) Handles nupPaketCounter.GotFocus

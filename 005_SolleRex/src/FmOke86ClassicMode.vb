@@ -8,7 +8,7 @@ Public Class FmOke86ClassicMode
     ''' </summary>
     Private Sub FmOke86ClassicMode_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Opacity = 0
-        Me.Bounds = _l0022l_.Bounds
+        Me.Bounds = FormGrid.Bounds
         Dim bgpath As String = Application.StartupPath & "\JaldaLia\tools\resources\oke86\bg_01.png"
         If IO.File.Exists(bgpath) Then
             Try
@@ -58,34 +58,34 @@ Public Class FmOke86ClassicMode
     ''' </summary>
     Friend Sub ProsesKbod(ByVal tidx As Integer)
         If tidx = 175 Then
-            _l0022l_.VolUP()
+            FormGrid.VolUP()
             FmShortCut.SetShorcutView(1)
         ElseIf tidx = 173 Then
-            _l0022l_.SetMute()
+            FormGrid.SetMute()
             FmShortCut.SetShorcutView(1)
         ElseIf tidx = 174 Then
-            _l0022l_.VolMin()
+            FormGrid.VolMin()
             FmShortCut.SetShorcutView(1)
         ElseIf tidx = 179 Then
-            _l0022l_.SetPlayPause()
+            FormGrid.SetPlayPause()
             FmShortCut.SetShorcutView(3)
         ElseIf tidx = 176 Then
             _l0015l_.NextVideo()
             FmShortCut.SetShorcutView(4)
         ElseIf tidx = 177 Then
-            _l0022l_.SetRewind()
+            FormGrid.SetRewind()
             FmShortCut.SetShorcutView(2)
         ElseIf tidx = 181 Then
-            _l0022l_.SetPitchPlus()
+            FormGrid.SetPitchPlus()
             FmShortCut.SetShorcutView(5)
         ElseIf tidx = 180 Then
-            _l0022l_.SetPitch0()
+            FormGrid.SetPitch0()
             FmShortCut.SetShorcutView(5)
         ElseIf tidx = 113 Then
-            _l0022l_.SetPitchMin()
+            FormGrid.SetPitchMin()
             FmShortCut.SetShorcutView(5)
         ElseIf tidx = 93 Then
-            _l0022l_.SwitchVokal()
+            FormGrid.SwitchVokal()
             FmShortCut.SetShorcutView(6)
         End If
 

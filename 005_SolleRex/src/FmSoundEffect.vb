@@ -4,8 +4,8 @@ Public Class FmSoundEffect
     Dim seDir As String
 
     Private Sub FmSoundEffect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Bounds = _l0022l_.Bounds
-        PnlSoundEffect.Bounds = _l0022l_.PnlCtrlCircle.Bounds
+        Bounds = FormGrid.Bounds
+        PnlSoundEffect.Bounds = FormGrid.PnlCtrlCircle.Bounds
         PnlSoundEffect.BackgroundImage = My.Resources.tabel_lagu_border
         ' Passed to the player as -wid so its output goes into this form.
         HndlPreview = Handle
@@ -125,7 +125,7 @@ Public Class FmSoundEffect
 
     Private Sub FmSoundEffect_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         ' Moving over the overlay counts as activity, so the player's idle count and time restart.
-        _l0022l_.JmlhIdleB1 = 0
+        FormGrid.JmlhIdleB1 = 0
         WIdle = Now
     End Sub
 End Class

@@ -14,7 +14,7 @@ Public Class FmSpinner
             End If
             LabelInfo.Visible = True
         Else
-            Bounds = _l0022l_.Bounds
+            Bounds = FormGrid.Bounds
             LabelInfo.Visible = False
         End If
 

@@ -11,7 +11,7 @@ Public Class FmTambahWaktu
         ' The form starts invisible and is faded in by tmrNongol.
         Opacity = 0
 
-        Bounds = _l0022l_.Bounds
+        Bounds = FormGrid.Bounds
 
         PanelUtama.Left = (Width - PanelUtama.Width) / 2
         PanelUtama.Top = (Height - PanelUtama.Height) / 2

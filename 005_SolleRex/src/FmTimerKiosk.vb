@@ -208,7 +208,7 @@ Public Class FmTimerKiosk
         Me.Close()
 
         If Not FmKiosk.Visible Then
-            FmKiosk.Show(_l0022l_)
+            FmKiosk.Show(FormGrid)
         End If
     End Sub
 
@@ -255,7 +255,7 @@ Public Class FmTimerKiosk
         Me.Close()
 
         If Not FmKiosk.Visible Then
-            FmKiosk.Show(_l0022l_)
+            FmKiosk.Show(FormGrid)
         End If
     End Sub
 
@@ -297,7 +297,7 @@ Public Class FmTimerKiosk
         Me.Close()
 
         If Not FmKiosk.Visible Then
-            FmKiosk.Show(_l0022l_)
+            FmKiosk.Show(FormGrid)
         End If
     End Sub
 
@@ -331,7 +331,7 @@ Public Class FmTimerKiosk
         Me.Close()
 
         If Not FmKiosk.Visible Then
-            FmKiosk.Show(_l0022l_)
+            FmKiosk.Show(FormGrid)
         End If
     End Sub
 

@@ -2,12 +2,12 @@ Public Class FmTutupFilter
 
     Private Sub FmTutupFilter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Opacity = 0
-        ' Covers the song list panel on screen by adding the panel's offset to _l0022l_'s own
+        ' Covers the song list panel on screen by adding the panel's offset to FormGrid's own
         ' position.
-        Me.Left = _l0022l_.Left + _l0022l_.PanelTabelLagu.Left
-        Me.Top = _l0022l_.Top + _l0022l_.PanelTabelLagu.Top
-        Me.Width = _l0022l_.PanelTabelLagu.Width
-        Me.Height = _l0022l_.PanelTabelLagu.Height
+        Me.Left = FormGrid.Left + FormGrid.PanelTabelLagu.Left
+        Me.Top = FormGrid.Top + FormGrid.PanelTabelLagu.Top
+        Me.Width = FormGrid.PanelTabelLagu.Width
+        Me.Height = FormGrid.PanelTabelLagu.Height
 
         PBMutar.Width = 300
         PBMutar.Height = 300

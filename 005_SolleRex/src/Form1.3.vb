@@ -183,9 +183,9 @@ Partial Public Class FormLayar
         ' was.
         If Rsl = "Circle Multimedia" Then
             If YoutubeEnable Then
-                _l0022l_.BtnCloud.Visible = True
+                FormGrid.BtnCloud.Visible = True
             Else
-                _l0022l_.BtnCloud.Visible = False
+                FormGrid.BtnCloud.Visible = False
             End If
         End If
     End Sub

@@ -144,7 +144,7 @@ Partial Public Class FormLayar
         ' playlist timer below does the reverse.
         If Date.Now.Subtract(WMentok).TotalMilliseconds >= 1000 Then
             TimerMentok.Stop()
-            If _l0022l_.TabelLaguFokus Then
+            If FormGrid.TabelLaguFokus Then
                 PanelTabelLagu.BackgroundImage = TabelFrame_Rsc
             Else
                 PanelTabelLagu.BackgroundImage = Nothing
@@ -160,7 +160,7 @@ Partial Public Class FormLayar
     Private Sub TimerMentokPL_Tick(sender As Object, e As EventArgs) Handles TimerMentokPL.Tick
         If Date.Now.Subtract(WMentokPL).TotalMilliseconds >= 1000 Then
             TimerMentokPL.Stop()
-            If _l0022l_.TabelLaguFokus Then
+            If FormGrid.TabelLaguFokus Then
                 PanelTabelPlayList.BackgroundImage = Nothing
             Else
                 PanelTabelPlayList.BackgroundImage = TabelFrame_Rsc
@@ -175,7 +175,7 @@ Partial Public Class FormLayar
     End Sub
 
     Private Sub TBCari_TextChanged(sender As Object, e As EventArgs) Handles TBCari.TextChanged
-        _l0022l_.FilterTabelLagu()
+        FormGrid.FilterTabelLagu()
     End Sub
 
     Private Sub TimerNambahKuPlayList_Tick(sender As Object, e As EventArgs) Handles TimerNambahKuPlayList.Tick
@@ -186,8 +186,8 @@ Partial Public Class FormLayar
             FormShading.PanelShadingTombol.Visible = False
         Else
             If Rsl = "Northwind Reseller" Then
-                FormShading.PanelShadingTombol.Width = _l0022l_.BtnControl.Width + 10
-                FormShading.PanelShadingTombol.Left = _l0022l_.BtnControl.Left - 5
+                FormShading.PanelShadingTombol.Width = FormGrid.BtnControl.Width + 10
+                FormShading.PanelShadingTombol.Left = FormGrid.BtnControl.Left - 5
             Else
                 FormShading.PanelShadingTombol.Width = BtnPLayList.Width + 10
                 FormShading.PanelShadingTombol.Left = BtnPLayList.Left - 5

@@ -6,7 +6,7 @@ Public Class FormScroll
         If IndeksAwalTabelLagu > 0 Then
             IndeksAwalTabelLagu -= 1
             FormLayar.SetIsiGridViewLagu()
-            _l0022l_.SetPersenScroll()
+            FormGrid.SetPersenScroll()
             ' The first repeat waits 300 ms, so a single press moves one row.
             TmrKudatas.Interval = 300
             TmrKudatas.Start()
@@ -20,7 +20,7 @@ Public Class FormScroll
         If IndeksAwalTabelLagu + 1 < TabelLagu.Rows.Count Then
             IndeksAwalTabelLagu += 1
             FormLayar.SetIsiGridViewLagu()
-            _l0022l_.SetPersenScroll()
+            FormGrid.SetPersenScroll()
             TmrKuteruh.Interval = 300
             TmrKuteruh.Start()
         Else
@@ -36,7 +36,7 @@ Public Class FormScroll
         If IndeksAwalTabelLagu > 0 Then
             IndeksAwalTabelLagu -= 1
             FormLayar.SetIsiGridViewLagu()
-            _l0022l_.SetPersenScroll()
+            FormGrid.SetPersenScroll()
             ' The delay shrinks by 40 ms per step while above 50, so 300, 260, 220 … 60 ends at 20
             ' ms, the fastest repeat.
             If TmrKudatas.Interval > 50 Then
@@ -52,7 +52,7 @@ Public Class FormScroll
         If IndeksAwalTabelLagu + 1 < TabelLagu.Rows.Count Then
             IndeksAwalTabelLagu += 1
             FormLayar.SetIsiGridViewLagu()
-            _l0022l_.SetPersenScroll()
+            FormGrid.SetPersenScroll()
             If TmrKuteruh.Interval > 50 Then
                 Dim TT As Timer = TmrKuteruh
                 TT.Interval = TT.Interval - 40

@@ -345,8 +345,8 @@ Partial Public Class FormSolleRex
             If volmaster >= 0 Then
                 If volmaster <= 100 Then
                     Try
-                        If _l0022l_.AudioAPI.statusSpeaker Then
-                            _l0022l_.AudioAPI.OUT_MasterScalar = CSng(volmaster / 100.0)
+                        If FormGrid.AudioAPI.statusSpeaker Then
+                            FormGrid.AudioAPI.OUT_MasterScalar = CSng(volmaster / 100.0)
                         End If
                     Catch
 

@@ -190,7 +190,7 @@ Public Module Modul
     ''' </summary>
     Public ReadOnly Property IsMute As Boolean
         Get
-            Return If(Application.OpenForms.OfType(Of _l0022l_)().FirstOrDefault(), My.Forms._l0022l_).AudioAPI.OUT_MUTE
+            Return If(Application.OpenForms.OfType(Of FormGrid)().FirstOrDefault(), My.Forms.FormGrid).AudioAPI.OUT_MUTE
         End Get
     End Property
     ' The player window's screen rectangle.

@@ -136,6 +136,6 @@ Public Class _l0004l_
     Private Sub _l0004l__FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' The song screen is rebuilt from the edited table, as after a cron run.
         TakeUrut1000()
-        If _l0022l_.Visible Then _l0022l_.FilterTabelLagu()
+        If FormGrid.Visible Then FormGrid.FilterTabelLagu()
     End Sub
 End Class

@@ -65,7 +65,7 @@ Public Class _l0008l_
     ''' </summary>
     Friend Sub Nongol()
         TimerNgilang.Stop()
-        If Not Visible Then Show(_l0022l_)
+        If Not Visible Then Show(FormGrid)
         TimerNongol.Start()
         TmrSeek.Start()
     End Sub

@@ -220,25 +220,25 @@ Partial Public Class FormSolleRex
             If qeue.Length > 1 Then
                 qeue(1) = HttpUtility.UrlDecode(qeue(1))
                 If qeue(1) = "replay" Then
-                    Me.Invoke(Sub() _l0022l_.SetRewind())
+                    Me.Invoke(Sub() FormGrid.SetRewind())
                 ElseIf qeue(1) = "next" Then
                     Me.Invoke(Sub() _l0015l_.NextVideo())
                 ElseIf qeue(1) = "playpause" Then
                     Me.Invoke(Sub()
-                                  _l0022l_.SetPlayPause()
+                                  FormGrid.SetPlayPause()
                                   FmShortCut.SetShorcutView(3)
                               End Sub)
                 ElseIf qeue(1) = "vokalonoff" Then
-                    Me.Invoke(Sub() _l0022l_.SwitchVokal())
+                    Me.Invoke(Sub() FormGrid.SwitchVokal())
                 ElseIf qeue(1) = "pitchmin" Then
-                    Me.Invoke(Sub() _l0022l_.SetPitchMin())
+                    Me.Invoke(Sub() FormGrid.SetPitchMin())
                 ElseIf qeue(1) = "pitchplus" Then
-                    Me.Invoke(Sub() _l0022l_.SetPitchPlus())
+                    Me.Invoke(Sub() FormGrid.SetPitchPlus())
                 ElseIf qeue(1) = "pitchnol" Then
-                    Me.Invoke(Sub() _l0022l_.SetPitch0())
+                    Me.Invoke(Sub() FormGrid.SetPitch0())
                 ElseIf qeue(1) = "mute" Then
                     Me.Invoke(Sub()
-                                  _l0022l_.SetMute()
+                                  FormGrid.SetMute()
                                   FmShortCut.SetShorcutView(1)
                               End Sub)
                 ElseIf qeue(1).StartsWith("volume") Then
@@ -250,18 +250,18 @@ Partial Public Class FormSolleRex
                         Catch
                         End Try
                         If v >= 0 And v <= 100 Then
-                            Me.Invoke(Sub() _l0022l_.SetVolume(v))
+                            Me.Invoke(Sub() FormGrid.SetVolume(v))
                         End If
                     End If
                 ElseIf qeue(1).StartsWith("seek") Then
                     Dim dqqqw() As String = qeue(1).Split("&")
                     If dqqqw.Length > 1 Then
-                        Me.Invoke(Sub() _l0022l_.SetSeek(dqqqw(1)))
+                        Me.Invoke(Sub() FormGrid.SetSeek(dqqqw(1)))
                     End If
                 ElseIf qeue(1) = "r90" Then
-                    Me.Invoke(Sub() _l0022l_.SetRM90())
+                    Me.Invoke(Sub() FormGrid.SetRM90())
                 ElseIf qeue(1) = "rm90" Then
-                    Me.Invoke(Sub() _l0022l_.SetR90())
+                    Me.Invoke(Sub() FormGrid.SetR90())
                 ElseIf qeue(1) = "shut_down" Then
                     Me.Invoke(Sub()
                                   If Not FmShutDown.Visible Then

@@ -358,7 +358,7 @@ Partial Public Class FormSolleRex
                         If FmRemoveDuplicateEntry.Visible Then FmRemoveDuplicateEntry.Close()
                         _l0004l_.RefreshTabel()
                     Else
-                        _l0022l_.FilterTabelLagu()
+                        FormGrid.FilterTabelLagu()
                     End If
                 End If
             End If

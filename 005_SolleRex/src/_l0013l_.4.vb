@@ -3,7 +3,7 @@
     ''' <summary>
     ''' FormLoading calls this when the intro has run. It goes on from Lanjutkan, which has chosen
     ''' this form's screen and the player's: loads the tables, lays out the song screen's layers on
-    ''' this form's bounds (FormShading shading, FormLayar songs, FormScroll scroll strip, _l0022l_ input on
+    ''' this form's bounds (FormShading shading, FormLayar songs, FormScroll scroll strip, FormGrid input on
     ''' top) and the player, shows them and starts what the edition and the mode need.
     ''' </summary>
     Friend Sub LanjutInit()
@@ -23,15 +23,15 @@
         FormShading.Bounds = Bounds
         FormLayar.Bounds = Bounds
         FormScroll.Bounds = Bounds
-        _l0022l_.Bounds = Bounds
+        FormGrid.Bounds = Bounds
 
         ' FormShading makes its row grids first: FormLayar's layout gives them their bounds. The scroll
-        ' strip and the small keyboard follow the song list, and _l0022l_ copies them all.
+        ' strip and the small keyboard follow the song list, and FormGrid copies them all.
         FormShading.AturTampilan()
         FormLayar.AturTampilan()
         FormLayar.SetKibodKitik()
         FormScroll.AturTampilan()
-        _l0022l_.AturTampilan()
+        FormGrid.AturTampilan()
         FormLayar.InitPreveiewVid()
         _l0015l_.AturTampilan()
 
@@ -40,19 +40,19 @@
         FormShading.Show(_l0015l_)
         FormLayar.Show(FormShading)
         FormScroll.Show(FormLayar)
-        _l0022l_.Show(FormScroll)
+        FormGrid.Show(FormScroll)
         ' With a screen of its own for the player, _l0011l_ is the song screen's backdrop; the
         ' player fades it in with itself.
         If JumlahLayar > 1 And Not Force1Screen Then
             _l0011l_.Show()
         End If
-        _l0022l_.Opacity = 1
-        _l0022l_.SetDataKelihatan()
+        FormGrid.Opacity = 1
+        FormGrid.SetDataKelihatan()
 
         _l0015l_.TimerRende.Start()
         ' As FmAdmin restarts it: not while the Valhalla clone view takes the idle screen.
         If VALHALLA_MODE = False Or VALHALLA_SS = False Then
-            _l0022l_.TmrIdle.Start()
+            FormGrid.TmrIdle.Start()
         End If
 
         If Rsl = "VIPKARAOKE" Then

@@ -123,7 +123,7 @@ Public Class _l0015l_
                             PITCH = 0
                             R90 = False
                             RM90 = False
-                            _l0022l_.SetRBtnView()
+                            FormGrid.SetRBtnView()
                             If FmSpinner.Visible Then
                                 FmSpinner.Close()
                             End If
@@ -217,7 +217,7 @@ Public Class _l0015l_
                         End If
                         FormLayar.BtnPlay.Tag = "0"
                         Try
-                            _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPlayCircle.png")
+                            FormGrid.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPlayCircle.png")
                         Catch
                         End Try
 
@@ -229,7 +229,7 @@ Public Class _l0015l_
                         End If
                         FormLayar.BtnPlay.Tag = "1"
                         Try
-                            _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
+                            FormGrid.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
                         Catch
                         End Try
                     End If
@@ -571,7 +571,7 @@ Public Class _l0015l_
         End If
         Dim waktu As DateTime = Now
         Dim Dt As TimeSpan
-        If _l0022l_.LagiSetDataKelihatan Then Return
+        If FormGrid.LagiSetDataKelihatan Then Return
         Do While PlayerRunning And Opacity > 0.1
             Dim now1 As DateTime = Now
             Dt = now1.Subtract(waktu)
@@ -898,7 +898,7 @@ Public Class _l0015l_
                 Me.Invoke(Sub()
                               Try
                                   FormLayar.LabelVidLength.Text = TimeSpan.FromSeconds(VIDEO_LENGTH).ToString
-                                  _l0022l_.LabelVidLength.Text = TimeSpan.FromSeconds(VIDEO_LENGTH).ToString
+                                  FormGrid.LabelVidLength.Text = TimeSpan.FromSeconds(VIDEO_LENGTH).ToString
                               Catch
                               End Try
 
@@ -950,7 +950,7 @@ Public Class _l0015l_
         End If
         Me.Invoke(Sub()
                       FormLayar.LblPitchVal.Text = PITCH.ToString
-                      _l0022l_.LblPitch.Text = PITCH.ToString
+                      FormGrid.LblPitch.Text = PITCH.ToString
                       FormLayar.BtnPlay.Text = "PAUSE"
 
                       If VALHALLA_MODE Then
@@ -960,7 +960,7 @@ Public Class _l0015l_
                       End If
 
                       Try
-                          _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
+                          FormGrid.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
                       Catch
                       End Try
 
@@ -1096,7 +1096,7 @@ Public Class _l0015l_
             FormLayar.BtnPlay.BackgroundImage = TombolPause_Rsc
         End If
         Try
-            _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
+            FormGrid.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPauseCircle.png")
         Catch
         End Try
     End Sub
@@ -1289,7 +1289,7 @@ Public Class _l0015l_
                               End If
 
                               Try
-                                  _l0022l_.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPlayCircle.png")
+                                  FormGrid.BtnPlayC.BackgroundImage = Image.FromFile(PathResourcesCircle & "\BtnPlayCircle.png")
                               Catch
                               End Try
 

@@ -5,7 +5,7 @@ Imports System.Timers
 Imports Protokolku 'LIBRARY bikinan sendiri
 
 
-Partial Public Class _l0022l_
+Partial Public Class FormGrid
     Inherits System.Windows.Forms.Form
 
     Sub AturValhallaView()

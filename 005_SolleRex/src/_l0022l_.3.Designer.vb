@@ -1,4 +1,4 @@
-Partial Class _l0022l_
+Partial Class FormGrid
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents BtnIP As System.Windows.Forms.Button

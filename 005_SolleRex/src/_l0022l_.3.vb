@@ -11,7 +11,7 @@ Imports Microsoft.Win32
 Imports System.Web
 Imports Protokolku
 
-Partial Public Class _l0022l_
+Partial Public Class FormGrid
 
 #Region "Form And Panel Control"
 

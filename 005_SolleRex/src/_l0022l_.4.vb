@@ -15,7 +15,7 @@ Imports System.Security.Cryptography
 Imports Microsoft.Win32
 Imports Protokolku
 
-Partial Public Class _l0022l_
+Partial Public Class FormGrid
     Inherits System.Windows.Forms.Form
 
     Private Sub PanelPencarian_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelPencarian.MouseDown

@@ -5,7 +5,7 @@ Imports System.Net.Sockets
 Imports System.Threading
 Imports Protokolku
 
-Partial Public Class _l0022l_
+Partial Public Class FormGrid
 
     Inherits System.Windows.Forms.Form
 

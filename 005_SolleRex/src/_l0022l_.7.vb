@@ -13,7 +13,7 @@ Imports Protokolku.Cuk
 Imports System.IO.Ports
 Imports System.Management
 
-Partial Public Class _l0022l_
+Partial Public Class FormGrid
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

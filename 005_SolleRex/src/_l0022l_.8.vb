@@ -1,4 +1,4 @@
-Partial Class _l0022l_
+Partial Class FormGrid
     Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
@@ -405,7 +405,7 @@ Partial Class _l0022l_
 
     End Sub
 
-    Private Sub _l0022l__MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
+    Private Sub FormGrid_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
         SetDataKelihatan()
     End Sub
 

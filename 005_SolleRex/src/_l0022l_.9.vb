@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Text.RegularExpressions
 Imports System.Web
 
-Partial Public Class _l0022l_
+Partial Public Class FormGrid
     Inherits System.Windows.Forms.Form
 
     Private BtnScrollDiDown As Boolean = False
@@ -473,7 +473,7 @@ Partial Public Class _l0022l_
     ''' <summary>
     ''' The input layer closes only with the program.
     ''' </summary>
-    Private Sub _l0022l__FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormGrid_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Not Tuhu2Ndarat And e.CloseReason <> CloseReason.ApplicationExitCall And e.CloseReason <> CloseReason.FormOwnerClosing Then
             e.Cancel = True
             Exit Sub
@@ -481,7 +481,7 @@ Partial Public Class _l0022l_
         TmrIdle.Stop()
     End Sub
 
-    Private Sub _l0022l__MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub FormGrid_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         WIdle = Now
         JmlhIdleB1 = 0
     End Sub

@@ -1,4 +1,4 @@
-Partial Class _l0022l_
+Partial Class FormGrid
     Inherits System.Windows.Forms.Form
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -7,7 +7,7 @@ Partial Class _l0022l_
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(_l0022l_))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormGrid))
         Me.PanelTabelPlayList = New System.Windows.Forms.Panel()
         Me.PanelTabelLagu = New System.Windows.Forms.Panel()
         Me.PanelTombol = New System.Windows.Forms.Panel()
@@ -742,7 +742,7 @@ Partial Class _l0022l_
         Me.PnlLblSearchVhl.Size = New System.Drawing.Size(37, 25)
         Me.PnlLblSearchVhl.TabIndex = 43
         '
-        '_l0022l_
+        'FormGrid
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -769,7 +769,7 @@ Partial Class _l0022l_
         Me.DoubleBuffered = True
         Me.ForeColor = System.Drawing.Color.White
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "_l0022l_"
+        Me.Name = "FormGrid"
         Me.Opacity = 0R
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

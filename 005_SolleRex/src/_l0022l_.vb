@@ -4,7 +4,7 @@ Imports System.Threading
 Imports System.Management
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Class _l0022l_
+Partial Class FormGrid
     Inherits System.Windows.Forms.Form
 
     Friend AudioAPI As New SimplifiedAudioAPI

@@ -119,7 +119,7 @@ Partial Public Class FormLayar
             LabelTag.Text = "MelreRix"
             PanelTabelLagu.Height = Me.Height * 53 / 100
             PanelControl.Visible = False
-            My.Forms._l0022l_.PanelControl.Visible = False
+            My.Forms.FormGrid.PanelControl.Visible = False
             If JumlahLayar > 1 And Not Force1Screen Then
                 PnlNowPlayCircle.Visible = True
             Else

@@ -24,7 +24,7 @@ End Class
 
 ' SolleRex's song screen as X sees it (xwininfo, from x11-utils) and clicks sent to it (xdotool).
 ' Under Mono/X11 there is no TransparencyKey, so the stacked see-through layers hide each other and
-' the pointer hits the top one. The input layer _l0022l_ still takes the mouse events sent straight
+' the pointer hits the top one. The input layer FormGrid still takes the mouse events sent straight
 ' to its panels: empty windows lying exactly over the panels of the layer that shows the texts.
 Friend Module Layar
     Function Keluaran(exe As String, argumen As String) As String
