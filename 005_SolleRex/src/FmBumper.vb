@@ -13,7 +13,7 @@ Public Class FmBumper
         Me.Opacity = 0
         persen_pos = 0
         SudahLoad = False
-        Me.Bounds = _l0015l_.Bounds
+        Me.Bounds = FmMusikLTC.Bounds
         VidBumper = New Process
         VidBumper.StartInfo.FileName = PathPlayer
         VidBumper.StartInfo.UseShellExecute = False
@@ -49,8 +49,8 @@ Public Class FmBumper
         ' SudahLoad limits this to once, the first tick after the position passes 90.
         If persen_pos > 90 AndAlso Not SudahLoad Then
             SudahLoad = True
-            If Not _l0015l_.BGWPlayVideo.IsBusy Then
-                _l0015l_.BGWPlayVideo.RunWorkerAsync()
+            If Not FmMusikLTC.BGWPlayVideo.IsBusy Then
+                FmMusikLTC.BGWPlayVideo.RunWorkerAsync()
             End If
         End If
     End Sub

@@ -6,10 +6,10 @@ Public Class FmCheckSound
     Private Sub FmCheckSound_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Opacity = 0
         ' Top strip of the player it is shown over, 9% of its height.
-        Left = _l0015l_.Left
-        Top = _l0015l_.Top
-        Width = _l0015l_.Width
-        Height = _l0015l_.Height * 9 / 100
+        Left = FmMusikLTC.Left
+        Top = FmMusikLTC.Top
+        Width = FmMusikLTC.Width
+        Height = FmMusikLTC.Height * 9 / 100
         LblInfo.Font = New Font(Fontku, CSng(Height * 40 / 100), FontStyle.Regular, GraphicsUnit.Pixel)
         TimerNongol.Start()
     End Sub

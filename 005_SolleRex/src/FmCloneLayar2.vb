@@ -11,11 +11,11 @@ Public Class FmCloneLayar2
     End Sub
 
     Private Sub TmrClone_Tick(sender As Object, e As EventArgs) Handles TmrClone.Tick
-        If _l0015l_.Width <= 0 Or _l0015l_.Height <= 0 Then Exit Sub
-        Dim baru As New Bitmap(_l0015l_.Width, _l0015l_.Height)
+        If FmMusikLTC.Width <= 0 Or FmMusikLTC.Height <= 0 Then Exit Sub
+        Dim baru As New Bitmap(FmMusikLTC.Width, FmMusikLTC.Height)
         Try
             Using g As Graphics = Graphics.FromImage(baru)
-                g.CopyFromScreen(_l0015l_.Location, New Point(0, 0), _l0015l_.Size)
+                g.CopyFromScreen(FmMusikLTC.Location, New Point(0, 0), FmMusikLTC.Size)
             End Using
         Catch
             baru.Dispose()

@@ -4,8 +4,8 @@
 ''' </summary>
 Public Class FmDurasiAnda
     Private Sub FmDurasiAnda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Top = _l0015l_.Top
-        Left = _l0015l_.Left + CInt((_l0015l_.Width - Width) / 2)
+        Top = FmMusikLTC.Top
+        Left = FmMusikLTC.Left + CInt((FmMusikLTC.Width - Width) / 2)
         BackgroundImage = My.Resources.PauseBG
     End Sub
 End Class

@@ -79,7 +79,7 @@ Public Class FmHistoryPlayList
             ' Inserted at the top before NextVideo is called, so the chosen song is first in the
             ' queue when playback moves on.
             Modul.TabelPlayList.Rows.InsertAt(Row, 0)
-            _l0015l_.NextVideo()
+            FmMusikLTC.NextVideo()
         End If
     End Sub
 

@@ -9,7 +9,7 @@ Public Class FmIdleVhl
     Private Sub FmIdleVhl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.TopMost = True
         Me.Opacity = 0
-        Me.Bounds = _l0015l_.Bounds
+        Me.Bounds = FmMusikLTC.Bounds
         TmrNongol.Start()
     End Sub
 

@@ -122,7 +122,7 @@ Partial Public Class FmKiosk
             ' This must be set before Close, or FormClosing cancels the close.
             KioskNggoDanciNdarat = True
             If Not FmTimerKiosk.Visible Then
-                FmTimerKiosk.Show(_l0015l_)
+                FmTimerKiosk.Show(FmMusikLTC)
             End If
             Me.Close()
             Exit Sub
@@ -198,7 +198,7 @@ Partial Public Class FmKiosk
 
         ' This must be set before Close, or FormClosing cancels it.
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(_l0015l_)
+        FmTimerKiosk.Show(FmMusikLTC)
 
         Me.Close()
 
@@ -218,7 +218,7 @@ Partial Public Class FmKiosk
         ' If the player is running and not paused, PlayPause is called.
         If PlayerRunning = True Then
             If PlayerPose = False Then
-                _l0015l_.PlayPause()
+                FmMusikLTC.PlayPause()
             End If
         End If
         If CetakReceiptn = True Then
@@ -456,7 +456,7 @@ Partial Public Class FmKiosk
         FmTimerKiosk.ModeKiosk = "TIME COUNT"
 
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(_l0015l_)
+        FmTimerKiosk.Show(FmMusikLTC)
         Me.Close()
 
     End Sub

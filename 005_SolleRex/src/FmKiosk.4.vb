@@ -68,7 +68,7 @@ Partial Public Class FmKiosk
         FmTimerKiosk.ModeKiosk = "SONG PACKAGE"
         FmTimerKiosk.PakaiVoucher = False
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(_l0015l_)
+        FmTimerKiosk.Show(FmMusikLTC)
         Me.Close()
 
     End Sub
@@ -125,7 +125,7 @@ Partial Public Class FmKiosk
         FmTimerKiosk.ModeKiosk = "SONG COUNT"
         FmTimerKiosk.PakaiVoucher = False
         KioskNggoDanciNdarat = True
-        FmTimerKiosk.Show(_l0015l_)
+        FmTimerKiosk.Show(FmMusikLTC)
         Me.Close()
 
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class FmKiosk
                 dR(0)(5) = "USED"
                 T2F(PathDtVoucher, vbTab, DtVoucher)
                 KioskNggoDanciNdarat = True
-                FmTimerKiosk.Show(_l0015l_)
+                FmTimerKiosk.Show(FmMusikLTC)
                 Me.Close()
 
             Else
@@ -263,7 +263,7 @@ Partial Public Class FmKiosk
                 dR(0)(5) = "USED"
                 T2F(PathDtVoucher, vbTab, DtVoucher)
                 KioskNggoDanciNdarat = True
-                FmTimerKiosk.Show(_l0015l_)
+                FmTimerKiosk.Show(FmMusikLTC)
                 Me.Close()
 
             End If

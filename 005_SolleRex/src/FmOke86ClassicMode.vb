@@ -70,7 +70,7 @@ Public Class FmOke86ClassicMode
             FormGrid.SetPlayPause()
             FmShortCut.SetShorcutView(3)
         ElseIf tidx = 176 Then
-            _l0015l_.NextVideo()
+            FmMusikLTC.NextVideo()
             FmShortCut.SetShorcutView(4)
         ElseIf tidx = 177 Then
             FormGrid.SetRewind()

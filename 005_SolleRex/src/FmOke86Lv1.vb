@@ -557,7 +557,7 @@ Public Class FmOke86Lv1
                         listLblPenyanyi(i).ForeColor = Color.Black
                     Else
                         listLblJudul(i).Text = DtDaftar10(i).Item(0).ToString & " - " & DtDaftar10(i).Item(1).ToString
-                        If DtDaftar10(i).Item(2).ToString.ToUpper.Equals(_l0015l_.PathPlay.ToUpper) Then
+                        If DtDaftar10(i).Item(2).ToString.ToUpper.Equals(FmMusikLTC.PathPlay.ToUpper) Then
                             listLblPenyanyi(i).Text = "Playing..."
 
                             listLblJudul(i).ForeColor = Color.Blue

@@ -31,7 +31,7 @@ Public Class FmScore
 
         FmScoreMask.lblSkor.Visible = False
         FmScoreMask.lblInfoSkor.Visible = False
-        Me.Bounds = _l0015l_.Bounds
+        Me.Bounds = FmMusikLTC.Bounds
         ' The mask is owned by this form, and its bounds are copied after Show so both cover the
         ' same area.
         FmScoreMask.Show(Me)

@@ -8,8 +8,8 @@ Public Class FmShortCut
 
     Private Sub FmShortCut_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Opacity = 0
-        Me.Left = _l0015l_.Left + ((_l0015l_.Width - Me.Width) / 2)
-        Me.Top = _l0015l_.Top + ((_l0015l_.Height - Me.Height) / 2)
+        Me.Left = FmMusikLTC.Left + ((FmMusikLTC.Width - Me.Width) / 2)
+        Me.Top = FmMusikLTC.Top + ((FmMusikLTC.Height - Me.Height) / 2)
         Me.PanelUtama.BackgroundImage = My.Resources.PlayBG
         Me.TimerNongol.Start()
     End Sub
@@ -45,7 +45,7 @@ Public Class FmShortCut
         If Me.Visible Then
             Me.Opacity = 0.6
         Else
-            Me.Show(_l0015l_)
+            Me.Show(FmMusikLTC)
         End If
 
         Dim CapCap As String = ""

@@ -3,8 +3,8 @@ Public Class FmSisaWaktu
     Dim ctr_ As Integer = 0
 
     Private Sub FmSisaWaktu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Top = _l0015l_.Top
-        Me.Left = _l0015l_.Left + CInt((_l0015l_.Width - Me.Width) / 2)
+        Me.Top = FmMusikLTC.Top
+        Me.Left = FmMusikLTC.Left + CInt((FmMusikLTC.Width - Me.Width) / 2)
         Me.BackgroundImage = My.Resources.PauseBG
     End Sub
 

@@ -6,7 +6,7 @@ Public Class FmSpinner
         ' Starts invisible so the form doesn't flash before fading in.
         Opacity = 0
         If ModeSpin = "PlayVid" Then
-            Bounds = _l0015l_.Bounds
+            Bounds = FmMusikLTC.Bounds
             If PlayDorreza Then
                 LabelInfo.Text = "...menyiapkan contoh video...mohon ditunggu..."
             Else
@@ -32,7 +32,7 @@ Public Class FmSpinner
     End Sub
     Private Sub TimerLive_Tick(sender As Object, e As EventArgs) Handles TimerLive.Tick
         If ModeSpin = "PlayVid" Then
-            If Not _l0015l_.LagiLoadVideo Then
+            If Not FmMusikLTC.LagiLoadVideo Then
                 TimerLive.Stop()
                 Nutup()
             Else

@@ -116,9 +116,9 @@ Public Class FmTimerKiosk
 
         End If
 
-        ' The strip is centered on _l0015l_. A width of 1024 with a 483-wide strip gives 270.5, which
+        ' The strip is centered on FmMusikLTC. A width of 1024 with a 483-wide strip gives 270.5, which
         ' is rounded on assignment.
-        Me.Left = _l0015l_.Left + ((_l0015l_.Width - Me.Width) / 2)
+        Me.Left = FmMusikLTC.Left + ((FmMusikLTC.Width - Me.Width) / 2)
         Me.Top = 0
 
         TimerReadyNdarat = False

@@ -7,12 +7,12 @@ Public Class FmVipLock
     Private Sub FmVipLock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Opacity = 0
         ' Takes the player's bounds so the lock screen covers exactly the same area.
-        Me.Bounds = _l0015l_.Bounds
+        Me.Bounds = FmMusikLTC.Bounds
         If PlayerRunning Then
             ' PlayPause toggles, so it is called only when the player is not already paused.
             ' Otherwise the song would resume.
             If Not PlayerPose Then
-                _l0015l_.PlayPause()
+                FmMusikLTC.PlayPause()
             End If
         End If
         Dim fplay As String = Application.StartupPath & "\JaldaLia\tools\player\DorrezaLite.exe"

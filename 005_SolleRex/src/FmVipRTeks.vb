@@ -24,10 +24,10 @@ Public Class FmVipRTeks
             Me.Width = FmVipLock.Width
             Me.Top = FmVipLock.Top
         Else
-            Me.Height = _l0015l_.Height * 9 / 100
-            Me.Left = _l0015l_.Left
-            Me.Width = _l0015l_.Width
-            Me.Top = _l0015l_.Top
+            Me.Height = FmMusikLTC.Height * 9 / 100
+            Me.Left = FmMusikLTC.Left
+            Me.Width = FmMusikLTC.Width
+            Me.Top = FmMusikLTC.Top
         End If
         Dim Sty As New Drawing.Font(Fontku, Me.Height * 50 / 100, FontStyle.Regular, GraphicsUnit.Point)
         LabelRT.Font = Sty

@@ -451,10 +451,10 @@ Partial Public Class FormLayar
             Baris(4) = ListGridLagu(IndeksTabelLagu).Channel
             Baris(5) = ListGridLagu(IndeksTabelLagu).AudioTrack
             Baris(6) = ListGridLagu(IndeksTabelLagu).EQ
-            ' The song goes in at the head of the playlist before _l0015l_.NextVideo is called.
+            ' The song goes in at the head of the playlist before FmMusikLTC.NextVideo is called.
             ' The playlist grid is not refreshed here.
             TabelPlayList.Rows.InsertAt(Baris, 0)
-            _l0015l_.NextVideo()
+            FmMusikLTC.NextVideo()
         End If
     End Sub
 

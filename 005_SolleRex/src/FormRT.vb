@@ -1,5 +1,5 @@
 ''' <summary>
-''' Borderless overlay laid over _l0015l_. TmrNongol fades it in, then every 2500 ms TmrLiveRT
+''' Borderless overlay laid over FmMusikLTC. TmrNongol fades it in, then every 2500 ms TmrLiveRT
 ''' picks the label to show from the playback percentage. The form closes itself once PlayerRunning
 ''' is False.
 ''' </summary>
@@ -14,12 +14,12 @@ Public Class FormRT
     Dim WMulai As Date
     Private Sub FormRT_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Opacity = 0
-        Me.Left = _l0015l_.Left
-        Me.Top = _l0015l_.Top
-        Me.Width = _l0015l_.Width
+        Me.Left = FmMusikLTC.Left
+        Me.Top = FmMusikLTC.Top
+        Me.Width = FmMusikLTC.Width
         ' Height is 12% of the main form and the font size is 48% of that in points, e.g. an 800
         ' px main form gives 96 and a 46.08 pt font.
-        Me.Height = (_l0015l_.Height * 12) / 100
+        Me.Height = (FmMusikLTC.Height * 12) / 100
         Dim MyFont As New Font(Fontku, (Me.Height * 48) / 100, FontStyle.Regular, GraphicsUnit.Point) '--> new Font(NamaFont,      SizeFont, StyleFont,               UnitFont)
         LblScroll.Font = MyFont
         ' AutoSize is on, so Height already reflects the new font when centering.
@@ -53,10 +53,10 @@ Public Class FormRT
 
         If DorrezaMode = True Then
             LblScroll.Text = "DORREZA SAMPLE VIDEO : " & JdlNowPlay.ToUpper & " - " & PenyanyiNowPlay.ToUpper
-            Me.Height = (_l0015l_.Height * 50) / 100
+            Me.Height = (FmMusikLTC.Height * 50) / 100
         Else
             LblScroll.Text = TabelOption(3).Item(1).ToString
-            Me.Height = (_l0015l_.Height * 12) / 100
+            Me.Height = (FmMusikLTC.Height * 12) / 100
         End If
 
         LblScroll.Left = 10

@@ -310,7 +310,7 @@ Partial Public Class FormSolleRex
 
             If Modul.JumlahLayar <= 1 Then
                 Me.Bounds = Screen.AllScreens(0).Bounds
-                _l0015l_.Bounds = Me.Bounds
+                FmMusikLTC.Bounds = Me.Bounds
             Else
                 If Modul.Force1Screen Then
                     If (Modul.TabelOption(2)(1).ToString = "0") Then
@@ -318,17 +318,17 @@ Partial Public Class FormSolleRex
                     Else
                         Me.Bounds = Screen.AllScreens(1).Bounds
                     End If
-                    _l0015l_.Bounds = Me.Bounds
+                    FmMusikLTC.Bounds = Me.Bounds
                 Else
                     ' Option 2 set to "0" puts this window on screen 0 and the player on screen 1.
                     ' Any other value swaps them. Index 1 exists here because there is more than
                     ' one screen.
                     If Modul.TabelOption(2)(1).ToString = "0" Then
                         Me.Bounds = Screen.AllScreens(0).Bounds
-                        _l0015l_.Bounds = Screen.AllScreens(1).Bounds
+                        FmMusikLTC.Bounds = Screen.AllScreens(1).Bounds
                     Else
                         Me.Bounds = Screen.AllScreens(1).Bounds
-                        _l0015l_.Bounds = Screen.AllScreens(0).Bounds
+                        FmMusikLTC.Bounds = Screen.AllScreens(0).Bounds
                     End If
                 End If
             End If

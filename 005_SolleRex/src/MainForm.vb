@@ -363,7 +363,7 @@ Partial Public Class FormSolleRex
                 ' In this mode the idle form is shown at most once every 5 seconds.
                 If Now.Subtract(WIdle).TotalSeconds >= 5 Then
                     WIdle = Now()
-                    If Not FmIdleVhl.Visible Then FmIdleVhl.Show(_l0015l_)
+                    If Not FmIdleVhl.Visible Then FmIdleVhl.Show(FmMusikLTC)
                 End If
             End If
         Else

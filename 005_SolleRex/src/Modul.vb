@@ -194,9 +194,9 @@ Public Module Modul
         End Get
     End Property
     ' The player window's screen rectangle.
-    Private ReadOnly Property Player As _l0015l_
+    Private ReadOnly Property Player As FmMusikLTC
         Get
-            Return If(Application.OpenForms.OfType(Of _l0015l_)().FirstOrDefault(), My.Forms._l0015l_)
+            Return If(Application.OpenForms.OfType(Of FmMusikLTC)().FirstOrDefault(), My.Forms.FmMusikLTC)
         End Get
     End Property
     Public ReadOnly Property KiriPlayer As Integer

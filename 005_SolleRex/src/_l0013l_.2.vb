@@ -177,7 +177,7 @@ Partial Public Class FormSolleRex
                 kirim(6) = cariduls(0)(10)
                 TabelPlayList.Rows.InsertAt(kirim, 0)
                 PLBerubah()
-                Me.Invoke(Sub() _l0015l_.NextVideo())
+                Me.Invoke(Sub() FmMusikLTC.NextVideo())
             End If
             SendResponse(clientSocket, "ok", "200 OK", extensions("htm"))
             Exit Sub
@@ -222,7 +222,7 @@ Partial Public Class FormSolleRex
                 If qeue(1) = "replay" Then
                     Me.Invoke(Sub() FormGrid.SetRewind())
                 ElseIf qeue(1) = "next" Then
-                    Me.Invoke(Sub() _l0015l_.NextVideo())
+                    Me.Invoke(Sub() FmMusikLTC.NextVideo())
                 ElseIf qeue(1) = "playpause" Then
                     Me.Invoke(Sub()
                                   FormGrid.SetPlayPause()

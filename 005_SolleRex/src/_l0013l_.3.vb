@@ -71,7 +71,7 @@ Partial Public Class FormSolleRex
                                    FormLayar.SetIsiGridViewPlayList()
                                    ' This differs from top only in calling NextVideo when the
                                    ' player is running.
-                                   If PlayerRunning Then _l0015l_.NextVideo()
+                                   If PlayerRunning Then FmMusikLTC.NextVideo()
                                End Sub)
                         Exit Sub
                     End If
@@ -177,7 +177,7 @@ Partial Public Class FormSolleRex
                 PLBerubah()
                 Invoke(Sub()
                            FormLayar.SetIsiGridViewPlayList()
-                           If PlayerRunning Then _l0015l_.NextVideo()
+                           If PlayerRunning Then FmMusikLTC.NextVideo()
                        End Sub)
             End If
         End If
@@ -203,7 +203,7 @@ Partial Public Class FormSolleRex
             ' PlayerRunning. Every other value appends.
             If sarg(4) = "1" Then
                 TabelPlayList.Rows.InsertAt(nrow, 0)
-                Invoke(Sub() _l0015l_.NextVideo())
+                Invoke(Sub() FmMusikLTC.NextVideo())
             Else
                 TabelPlayList.Rows.Add(nrow)
                 Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
@@ -409,7 +409,7 @@ Partial Public Class FormSolleRex
                 If FmCheckSound.Visible Then FmCheckSound.Close()
             ElseIf dtRoom.Rows.Count = 1 Then
                 If FormLock.Visible Then FormLock.Close()
-                If Not FmCheckSound.Visible Then FmCheckSound.Show(_l0015l_)
+                If Not FmCheckSound.Visible Then FmCheckSound.Show(FmMusikLTC)
             ElseIf dtRoom.Rows.Count > 5 Then
                 If FormLock.Visible Then FormLock.Close()
                 If FmCheckSound.Visible Then FmCheckSound.Close()

@@ -16,7 +16,7 @@
 
         ' PathBG1 is the player's background (option row 0, or the VIP and client-mode files).
         Try
-            _l0015l_.BackgroundImage = Image.FromFile(PathBG1)
+            FmMusikLTC.BackgroundImage = Image.FromFile(PathBG1)
         Catch
         End Try
 
@@ -33,11 +33,11 @@
         FormScroll.AturTampilan()
         FormGrid.AturTampilan()
         FormLayar.InitPreveiewVid()
-        _l0015l_.AturTampilan()
+        FmMusikLTC.AturTampilan()
 
         ' Each layer is owned by the one below it, so they stay in this order.
-        _l0015l_.Show(Me)
-        FormShading.Show(_l0015l_)
+        FmMusikLTC.Show(Me)
+        FormShading.Show(FmMusikLTC)
         FormLayar.Show(FormShading)
         FormScroll.Show(FormLayar)
         FormGrid.Show(FormScroll)
@@ -49,7 +49,7 @@
         FormGrid.Opacity = 1
         FormGrid.SetDataKelihatan()
 
-        _l0015l_.TimerRende.Start()
+        FmMusikLTC.TimerRende.Start()
         ' As FmAdmin restarts it: not while the Valhalla clone view takes the idle screen.
         If VALHALLA_MODE = False Or VALHALLA_SS = False Then
             FormGrid.TmrIdle.Start()

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class _l0015l_
+Partial Class FmMusikLTC
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -66,7 +66,7 @@ Partial Class _l0015l_
         Me.PanelAud2.TabIndex = 3
         Me.PanelAud2.Visible = False
         '
-        '_l0015l_
+        'FmMusikLTC
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -78,7 +78,7 @@ Partial Class _l0015l_
         Me.Controls.Add(Me.PanelVid)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "_l0015l_"
+        Me.Name = "FmMusikLTC"
         Me.Opacity = 0R
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

@@ -6,7 +6,7 @@ Imports System.Management
 Imports System.Text.RegularExpressions
 Imports System.Web
 Imports System.Security.Cryptography
-Public Class _l0015l_
+Public Class FmMusikLTC
 #Region "VideoPlayback"
     Dim WithEvents VidProcess As Process
     Dim AudProcess As Process

@@ -494,7 +494,7 @@ Partial Public Class FormGrid
             If V >= 0 And V <= FormLayar.PnlSBSeek.Width - FormLayar.SBSeek.Width / 2 Then
                 Dim N As Single = 0.0F
                 N = V / (FormLayar.PnlSBSeek.Width - FormLayar.SBSeek.Width / 2)
-                _l0015l_.Set_Time_Pos(N)
+                FmMusikLTC.Set_Time_Pos(N)
             End If
         End If
         If SBBalanceDidown Then
@@ -511,7 +511,7 @@ Partial Public Class FormGrid
         SBBalanceDidown = False
         ' This is stamped on every release, whether or not a seek happened.
         WSeekDown = Now
-        If diNextVideo Then _l0015l_.NextVideo()
+        If diNextVideo Then FmMusikLTC.NextVideo()
     End Sub
 
 End Class

@@ -197,7 +197,7 @@ Partial Class FormGrid
 
         End If
         ' Runs on both branches, after ChannelVal and the thumb have been updated.
-        _l0015l_.SetBalance()
+        FmMusikLTC.SetBalance()
     End Sub
 
     Private Sub BtnSkor_Click(sender As Object, e As EventArgs) Handles BtnSkor.Click
@@ -367,7 +367,7 @@ Partial Class FormGrid
                 ' 190 = 0.5.
                 Dim persen As Single = xPos / (PnlSBSeek.Width - (SBSeek.Width / 2))
 
-                _l0015l_.Set_Time_Pos(persen)
+                FmMusikLTC.Set_Time_Pos(persen)
 
 
             End If
@@ -400,8 +400,8 @@ Partial Class FormGrid
 
     Private Sub PanelTabelPlayList_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles PanelTabelPlayList.MouseDoubleClick
         SetPLTop()
-        _l0015l_.NextVideo()
-        _l0015l_.SudahDipencetTombolPlay = True
+        FmMusikLTC.NextVideo()
+        FmMusikLTC.SudahDipencetTombolPlay = True
 
     End Sub
 
@@ -452,7 +452,7 @@ Partial Class FormGrid
         ' form's thread.
         If _res_CW.Equals("OK") Then
             If Not FmVipRTeks.Visible Then
-                FmVipRTeks.Show(_l0015l_)
+                FmVipRTeks.Show(FmMusikLTC)
             End If
             FmVipRTeks.SetPesan("Memanggil waiter. Mohon ditunggu...")
         End If

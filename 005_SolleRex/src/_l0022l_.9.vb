@@ -16,7 +16,7 @@ Partial Public Class FormGrid
     ''' </summary>
     Friend Sub SetPlayPause()
         If PlayerRunning Then
-            _l0015l_.PlayPause()
+            FmMusikLTC.PlayPause()
             If PlayerPose Then
                 FormLayar.BtnPlay.Text = "PLAY"
                 If VALHALLA_MODE Then
@@ -41,7 +41,7 @@ Partial Public Class FormGrid
                 End Try
             End If
         Else
-            _l0015l_.SudahDipencetTombolPlay = True
+            FmMusikLTC.SudahDipencetTombolPlay = True
         End If
     End Sub
 
@@ -49,14 +49,14 @@ Partial Public Class FormGrid
     ''' Starts the running song again from the beginning.
     ''' </summary>
     Friend Sub SetRewind()
-        _l0015l_.Set_Time_Pos(0)
+        FmMusikLTC.Set_Time_Pos(0)
     End Sub
 
     ''' <summary>
     ''' Seek from the remote; the value is the position in percent.
     ''' </summary>
     Friend Sub SetSeek(_pos As String)
-        _l0015l_.Set_Persen_pos(_pos)
+        FmMusikLTC.Set_Persen_pos(_pos)
     End Sub
 
     ''' <summary>
@@ -81,7 +81,7 @@ Partial Public Class FormGrid
     ''' it).
     ''' </summary>
     Friend Sub SetVokal()
-        _l0015l_.SetBalance()
+        FmMusikLTC.SetBalance()
         If ChannelVal > -100 Then
             FormLayar.BtnVokal.Text = "VOCAL : ON"
         Else
@@ -94,19 +94,19 @@ Partial Public Class FormGrid
     ''' </summary>
     Friend Sub SetPitchMin()
         If PITCH > -7 Then PITCH -= 1
-        _l0015l_.SetPitch()
+        FmMusikLTC.SetPitch()
         TampilPitch()
     End Sub
 
     Friend Sub SetPitchPlus()
         If PITCH < 7 Then PITCH += 1
-        _l0015l_.SetPitch()
+        FmMusikLTC.SetPitch()
         TampilPitch()
     End Sub
 
     Friend Sub SetPitch0()
         PITCH = 0
-        _l0015l_.SetPitch()
+        FmMusikLTC.SetPitch()
         TampilPitch()
     End Sub
 
@@ -123,14 +123,14 @@ Partial Public Class FormGrid
         R90 = Not R90
         If R90 Then RM90 = False
         SetRBtnView()
-        _l0015l_.SetRotasi()
+        FmMusikLTC.SetRotasi()
     End Sub
 
     Friend Sub SetRM90()
         RM90 = Not RM90
         If RM90 Then R90 = False
         SetRBtnView()
-        _l0015l_.SetRotasi()
+        FmMusikLTC.SetRotasi()
     End Sub
 
     ''' <summary>
@@ -464,7 +464,7 @@ Partial Public Class FormGrid
                 End Try
                 If JmlhIdleB2 >= Detik Then
                     JmlhIdleB2 = 0
-                    If Not FmBreak2.Visible Then FmBreak2.Show(_l0015l_)
+                    If Not FmBreak2.Visible Then FmBreak2.Show(FmMusikLTC)
                 End If
             End If
         End If
@@ -697,7 +697,7 @@ Partial Public Class FormGrid
     End Sub
 
     Private Sub BtnNextC_Click(sender As Object, e As EventArgs) Handles BtnNextC.Click
-        _l0015l_.NextVideo()
+        FmMusikLTC.NextVideo()
     End Sub
 
     Private Sub BtnPitchDn_Click(sender As Object, e As EventArgs) Handles BtnPitchDn.Click
