@@ -169,20 +169,20 @@ Public Class FmAdmin
     End Sub
 
     Private Sub BtnDataBase_Click(sender As Object, e As EventArgs) Handles BtnDatabase.Click
-        If _l0004l_.Visible = False Then
+        If FmDatabase.Visible = False Then
             If ElementAtOrDefault(TabelOption.AsEnumerable(), 11)(1).ToString = "1" Then
                 If PanelPassword.Visible = True Then
                     If TBPassword.Text = PassAdmin Then
-                        _l0004l_.Show(Me)
+                        FmDatabase.Show(Me)
                     Else
                         MsgBox("Password tidak sesuai!")
                         TBPassword.Select()
                     End If
                 Else
-                    _l0004l_.Show(Me)
+                    FmDatabase.Show(Me)
                 End If
             Else
-                _l0004l_.Show(Me)
+                FmDatabase.Show(Me)
 
             End If
         End If

@@ -8,7 +8,7 @@ Public Class FmArtistList
     Dim dtCopy As DataTable
     Private Sub FmArtistList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Bounds are set first because every size below is derived from Me.Width and Me.Height.
-        Bounds = _l0004l_.Bounds
+        Bounds = FmDatabase.Bounds
         DtArtistBaru = New DataTable
         DtArtistBaru.Columns.Add("ID")
         DtArtistBaru.Columns.Add("NamaAsli")

@@ -2,8 +2,8 @@ Public Class FmAturKategori
     Private Sub FmAturKategori_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Starts fully transparent so the tick handler can fade the form in.
         Me.Opacity = 0
-        ' Takes the same bounds as _l0004l_, so this screen covers it exactly.
-        Me.Bounds = _l0004l_.Bounds
+        ' Takes the same bounds as FmDatabase, so this screen covers it exactly.
+        Me.Bounds = FmDatabase.Bounds
 
         BtnClose.Left = 5
         BtnClose.Top = 5

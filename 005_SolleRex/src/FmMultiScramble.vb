@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.IO
 Imports System.Text
 ''' <summary>
-''' Protects the files selected in _l0004l_ one at a time on a background worker, while a
+''' Protects the files selected in FmDatabase one at a time on a background worker, while a
 ''' timer animates the label and copies each row's status into the grid.
 ''' </summary>
 Public Class FmMultiScramble
@@ -13,9 +13,9 @@ Public Class FmMultiScramble
     Dim diCancel As Boolean = False
     Dim TempPathScr As String = ""
     Private Sub FmMultiScramble_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Taking the bounds of _l0004l_ before maximizing makes the window open on that
+        ' Taking the bounds of FmDatabase before maximizing makes the window open on that
         ' form's screen.
-        Me.Bounds = _l0004l_.Bounds
+        Me.Bounds = FmDatabase.Bounds
         Me.WindowState = FormWindowState.Maximized
 
         BtnClose.Left = Me.Width - BtnClose.Width - 5
@@ -51,11 +51,11 @@ Public Class FmMultiScramble
         DGVData.Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         DGVData.Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        For i As Integer = 0 To _l0004l_.DGVData.SelectedRows.Count - 1
+        For i As Integer = 0 To FmDatabase.DGVData.SelectedRows.Count - 1
             Dim drx As DataRow = dtScramble.NewRow
             drx(0) = i + 1
             ' Column 4 of each selected row is read as the full file path.
-            drx(2) = _l0004l_.DGVData.SelectedRows(i).Cells(4).Value.ToString
+            drx(2) = FmDatabase.DGVData.SelectedRows(i).Cells(4).Value.ToString
             drx(1) = Path.GetFileNameWithoutExtension(drx(2).ToString)
             drx(3) = ""
             dtScramble.Rows.Add(drx)

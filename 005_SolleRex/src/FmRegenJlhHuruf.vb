@@ -7,7 +7,7 @@ Public Class FmRegenJlhHuruf
     Dim _dari As String = ""
     Dim _sd As String = ""
     Private Sub FmRegenJlhHuruf_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Bounds = _l0004l_.Bounds
+        Me.Bounds = FmDatabase.Bounds
 
         LblProgres.Left = 10
         LblProgres.Width = Me.Width - 20

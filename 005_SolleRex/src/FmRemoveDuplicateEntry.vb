@@ -2,7 +2,7 @@ Public Class FmRemoveDuplicateEntry
     Private Sub FmRemoveDuplicateEntry_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Opacity = 0
         ' Covers the main window exactly.
-        Me.Bounds = _l0004l_.Bounds
+        Me.Bounds = FmDatabase.Bounds
 
         PanelBG.Width = Me.Width
         PanelBG.Left = 0

@@ -9,7 +9,7 @@ Public Class FmRemoveMissingFIle
         Me.Opacity = 0
         ' The form copies the main form's bounds so it covers the main form. The panel takes half
         ' the height and is centred vertically.
-        Me.Bounds = _l0004l_.Bounds
+        Me.Bounds = FmDatabase.Bounds
         PanelBG.Width = Me.Width
         PanelBG.Left = 0
         PanelBG.Height = Me.Height / 2
@@ -82,10 +82,10 @@ Public Class FmRemoveMissingFIle
     Private Sub BGWScanning_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWScanning.RunWorkerCompleted
         ' TabelJaldaLia now refers to a new table, so the view and the grid binding are rebuilt
         ' on it. The old view would still show the old rows.
-        _l0004l_.DVView = New DataView(TabelJaldaLia)
-        _l0004l_.DVView.Sort = "TglUpdate Desc"
-        _l0004l_.DGVData.DataSource = _l0004l_.DVView
-        _l0004l_.FilterData()
+        FmDatabase.DVView = New DataView(TabelJaldaLia)
+        FmDatabase.DVView.Sort = "TglUpdate Desc"
+        FmDatabase.DGVData.DataSource = FmDatabase.DVView
+        FmDatabase.FilterData()
         Me.Close()
     End Sub
 
@@ -492,7 +492,7 @@ Public Class FmRemoveMissingFIle
                 TabelJaldaLia.Merge(dt9)
 
                 TabelJaldaLia.Merge(dt10)
-                _l0004l_.RefreshTabel()
+                FmDatabase.RefreshTabel()
 
             End If
 

@@ -12,7 +12,7 @@ Public Class FormScramble
     ''' </summary>
     Dim HasilScramble As String = "OK"
     Private Sub FormScramble_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Me.Bounds = _l0004l_.Bounds
+        Me.Bounds = FmDatabase.Bounds
 
         PnlScramble.Width = (Me.Width * 70) / 100
         PnlScramble.Left = (Me.Width - PnlScramble.Width) / 2

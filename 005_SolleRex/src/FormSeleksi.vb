@@ -28,7 +28,7 @@ Public Class FormSeleksi
 
         ' The form covers the main window exactly. Its BackColor equals TransparencyKey, so only
         ' PanelProses shows over the main form.
-        Me.Bounds = _l0004l_.Bounds
+        Me.Bounds = FmDatabase.Bounds
 
         PanelProses.Width = Me.Width / 2
         PanelProses.Left = (Me.Width - PanelProses.Width) / 2
@@ -50,7 +50,7 @@ Public Class FormSeleksi
         ListPath.Clear()
 
         ' With nothing selected the form closes before the timer starts, so DoWork never runs.
-        If _l0004l_.DGVData.SelectedRows.Count > 0 Then
+        If FmDatabase.DGVData.SelectedRows.Count > 0 Then
             DiSetop = False
             BanyakBaris = False
             JumlahDiproses = 0
@@ -62,7 +62,7 @@ Public Class FormSeleksi
             DtTemp = DtCopy.Clone
             DtTemp.Rows.Clear()
 
-            JumlahTerpilih = _l0004l_.DGVData.SelectedRows.Count
+            JumlahTerpilih = FmDatabase.DGVData.SelectedRows.Count
 
             LabelProses.Text = NamaProses
             ProgressBarProses.Maximum = JumlahTerpilih
@@ -95,7 +95,7 @@ Public Class FormSeleksi
 
                 ' Cell 4 of each selected grid row is the value matched against column 4 of the
                 ' table and against the Path filter in DoWork.
-                ListPath.Add(_l0004l_.DGVData.SelectedRows(IndeksPreProses).Cells(4).Value.ToString)
+                ListPath.Add(FmDatabase.DGVData.SelectedRows(IndeksPreProses).Cells(4).Value.ToString)
 
                 IndeksPreProses += 1
 
@@ -627,9 +627,9 @@ Public Class FormSeleksi
 
             ' The grid is rebound to a new view over the new table, sorted by TglUpdate
             ' descending, and FilterData then runs against it.
-            _l0004l_.DVView = New DataView(TabelJaldaLia) With {.Sort = "TglUpdate Desc"}
-            _l0004l_.DGVData.DataSource = _l0004l_.DVView
-            _l0004l_.FilterData()
+            FmDatabase.DVView = New DataView(TabelJaldaLia) With {.Sort = "TglUpdate Desc"}
+            FmDatabase.DGVData.DataSource = FmDatabase.DVView
+            FmDatabase.FilterData()
 
         End If
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class _l0004l_
+Partial Class FmDatabase
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -215,7 +215,7 @@ Partial Class _l0004l_
         Me.LblJumlah.TabIndex = 7
         Me.LblJumlah.Text = "0 lagu"
         '
-        '_l0004l_
+        'FmDatabase
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -230,7 +230,7 @@ Partial Class _l0004l_
         Me.Controls.Add(Me.LblFilter)
         Me.Controls.Add(Me.PanelTombol)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "_l0004l_"
+        Me.Name = "FmDatabase"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual

@@ -2,10 +2,10 @@
 ''' Song database screen: shows TabelJaldaLia in DGVData through DVView, filters it, saves it to
 ''' PathTabelJaldaLia, and opens the maintenance forms, which take their Bounds from this form.
 ''' </summary>
-Public Class _l0004l_
+Public Class FmDatabase
     Friend DVView As DataView
 
-    Private Sub _l0004l__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FmDatabase_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Covers the form that opened it (FmAdmin or the main form).
         If Me.Owner IsNot Nothing Then Me.Bounds = Me.Owner.Bounds
 
@@ -133,7 +133,7 @@ Public Class _l0004l_
         Me.Close()
     End Sub
 
-    Private Sub _l0004l__FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FmDatabase_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' The song screen is rebuilt from the edited table, as after a cron run.
         TakeUrut1000()
         If FormGrid.Visible Then FormGrid.FilterTabelLagu()

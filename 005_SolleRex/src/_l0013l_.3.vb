@@ -353,10 +353,10 @@ Partial Public Class FormSolleRex
             If DtTKTV.Columns.Count = TabelJaldaLia.Columns.Count Then
                 TabelJaldaLia = DtTKTV.Copy
                 If T2F(PathTabelJaldaLia, vbTab, TabelJaldaLia) = True Then
-                    If _l0004l_.Visible Then
-                        _l0004l_.BtnRemoveDuplicate.BackColor = Color.Black
+                    If FmDatabase.Visible Then
+                        FmDatabase.BtnRemoveDuplicate.BackColor = Color.Black
                         If FmRemoveDuplicateEntry.Visible Then FmRemoveDuplicateEntry.Close()
-                        _l0004l_.RefreshTabel()
+                        FmDatabase.RefreshTabel()
                     Else
                         FormGrid.FilterTabelLagu()
                     End If

@@ -60,7 +60,7 @@ Partial Public Class FormSolleRex
     Friend Sub LanjutKeFMDB()
         CekToolLain()
         InitDb()
-        _l0004l_.Show(Me)
+        FmDatabase.Show(Me)
     End Sub
 
 

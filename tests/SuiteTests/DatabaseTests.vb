@@ -39,7 +39,7 @@ Public Class KoleksiDatabase
     Implements ICollectionFixture(Of DatabaseJalan)
 End Class
 
-' The database manager (_l0004l_, admin menu DATABASE) and the forms it opens. It stays open from
+' The database manager (FmDatabase, admin menu DATABASE) and the forms it opens. It stays open from
 ' test to test; each test saves the song table it changed, so the file stays the table in memory.
 <Collection("Database")>
 Public Class DatabaseTests
