@@ -4,8 +4,8 @@ Public Class FmBreak2
     Private tEy As Integer = -1
 
     Private Sub FmBreak2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Covers the second screen by copying _l0011l_'s bounds.
-        Me.Bounds = _l0011l_.Bounds
+        ' Covers the second screen by copying FmLayar2's bounds.
+        Me.Bounds = FmLayar2.Bounds
 
         Dim plyr As String = Application.StartupPath & "\" & "JaldaLia" & "\tools" & "\player\DorrezaLite.exe"
         If System.IO.File.Exists(plyr) Then

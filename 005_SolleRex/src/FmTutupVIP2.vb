@@ -1,6 +1,6 @@
 Public Class FmTutupVIP2
     Private Sub FmTutupVIP2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Bounds = _l0011l_.Bounds
+        Me.Bounds = FmLayar2.Bounds
     End Sub
 
     Private Sub FmTutupVIP2_Click(sender As Object, e As EventArgs) Handles Me.Click

@@ -32,7 +32,7 @@ Public Class FmVipLock
         TimerNongol.Start()
 
         If JumlahLayar > 1 And Not Force1Screen AndAlso Not FmTutupVIP2.Visible Then
-            FmTutupVIP2.Show(_l0011l_)
+            FmTutupVIP2.Show(FmLayar2)
         End If
     End Sub
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class _l0011l_
+Partial Class FmLayar2
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -24,7 +24,7 @@ Partial Class _l0011l_
     Private Sub InitializeComponent()
         Me.SuspendLayout()
         '
-        '_l0011l_
+        'FmLayar2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -32,7 +32,7 @@ Partial Class _l0011l_
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "_l0011l_"
+        Me.Name = "FmLayar2"
         Me.Opacity = 0R
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

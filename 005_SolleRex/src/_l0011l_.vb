@@ -4,8 +4,8 @@
 ''' shows through them, on two screens this form does, with the song-table background (option row
 ''' 1). The player fades it in together with itself.
 ''' </summary>
-Public Class _l0011l_
-    Private Sub _l0011l__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+Public Class FmLayar2
+    Private Sub FmLayar2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Opacity = 0
         Bounds = FormSolleRex.Bounds
         Cursor = KURSOR
@@ -20,7 +20,7 @@ Public Class _l0011l_
         End If
     End Sub
 
-    Private Sub _l0011l__Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FmLayar2_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' It stays under the song-screen layers, which are shown before it.
         SendToBack()
     End Sub

@@ -41,10 +41,10 @@
         FormLayar.Show(FormShading)
         FormScroll.Show(FormLayar)
         FormGrid.Show(FormScroll)
-        ' With a screen of its own for the player, _l0011l_ is the song screen's backdrop; the
+        ' With a screen of its own for the player, FmLayar2 is the song screen's backdrop; the
         ' player fades it in with itself.
         If JumlahLayar > 1 And Not Force1Screen Then
-            _l0011l_.Show()
+            FmLayar2.Show()
         End If
         FormGrid.Opacity = 1
         FormGrid.SetDataKelihatan()

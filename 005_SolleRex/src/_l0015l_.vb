@@ -84,7 +84,7 @@ Public Class FmMusikLTC
                 BGWCekIndeksLagu.RunWorkerAsync()
             End If
         End If
-        If JumlahLayar > 1 And Not Force1Screen Then _l0011l_.Show()
+        If JumlahLayar > 1 And Not Force1Screen Then FmLayar2.Show()
         TimerNongol.Start()
     End Sub
     Private Sub TimerRende_Tick(sender As Object, e As EventArgs) Handles TimerRende.Tick
@@ -1410,8 +1410,8 @@ Public Class FmMusikLTC
     Private Sub TimerNongol_Tick(sender As Object, e As EventArgs) Handles TimerNongol.Tick
         If Opacity < 0.9 Then
             If JumlahLayar > 1 And Not Force1Screen Then
-                If _l0011l_.Opacity < 0.9 Then
-                    _l0011l_.Opacity += 0.1
+                If FmLayar2.Opacity < 0.9 Then
+                    FmLayar2.Opacity += 0.1
                 End If
             End If
             Opacity += 0.1
@@ -1419,7 +1419,7 @@ Public Class FmMusikLTC
             TimerNongol.Stop()
             Opacity = 1
             If JumlahLayar > 1 And Not Force1Screen Then
-                _l0011l_.Opacity = 1
+                FmLayar2.Opacity = 1
             End If
         End If
     End Sub
