@@ -516,7 +516,7 @@ Partial Public Class FormLayar
         LagiLoadPreiew = True
         WLoadPreview = Date.Now
         _temp_path_preview = _path
-        _l0008l_.PBLoading.Visible = True
+        FmPreview.PBLoading.Visible = True
         BGWPreview.RunWorkerAsync()
     End Sub
 

@@ -177,20 +177,20 @@ Partial Public Class FormLayar
         If (Rsl = "VIPKARAOKE") And (NAMA_OUTLET.StartsWith("Valhalla")) Then
 
         Else
-            My.Forms._l0008l_.Nongol()
+            My.Forms.FmPreview.Nongol()
         End If
 
-        My.Forms._l0008l_.LblPreview.Visible = False
+        My.Forms.FmPreview.LblPreview.Visible = False
 
         If isYT Then
-            My.Forms._l0008l_.PanelControl.Visible = True
+            My.Forms.FmPreview.PanelControl.Visible = True
             PanelInnerPreview.BackgroundImage = ytbg
-            My.Forms._l0008l_.LblPreview.Visible = False
-            My.Forms._l0008l_.PanelSeekBar.Visible = False
-            My.Forms._l0008l_.BtnPlayPause.Visible = False
+            My.Forms.FmPreview.LblPreview.Visible = False
+            My.Forms.FmPreview.PanelSeekBar.Visible = False
+            My.Forms.FmPreview.BtnPlayPause.Visible = False
             ' Thumbnail and cloud-image previews have no seek bar, so the panel ends just below
             ' the add button.
-            My.Forms._l0008l_.PanelBG2.Height = My.Forms._l0008l_.BtnAddToPlaylist.Bottom + 20
+            My.Forms.FmPreview.PanelBG2.Height = My.Forms.FmPreview.BtnAddToPlaylist.Bottom + 20
 
             LagiLoadPreiew = False
         ElseIf isDorreza Then
@@ -199,41 +199,41 @@ Partial Public Class FormLayar
 
                 previewrun = True
                 PreviewPose = False
-                My.Forms._l0008l_.BtnPlayPause.BackgroundImage = My.Resources.tblpause
+                My.Forms.FmPreview.BtnPlayPause.BackgroundImage = My.Resources.tblpause
 
-                My.Forms._l0008l_.PanelBG2.Height = My.Forms._l0008l_.PanelSeekBar.Bottom + 10
+                My.Forms.FmPreview.PanelBG2.Height = My.Forms.FmPreview.PanelSeekBar.Bottom + 10
 
                 If FileOK Then
-                    My.Forms._l0008l_.PanelControl.Visible = True
-                    My.Forms._l0008l_.PanelSeekBar.Visible = True
-                    My.Forms._l0008l_.BtnPlayPause.Visible = True
+                    My.Forms.FmPreview.PanelControl.Visible = True
+                    My.Forms.FmPreview.PanelSeekBar.Visible = True
+                    My.Forms.FmPreview.BtnPlayPause.Visible = True
 
                     PanelInnerPreview.BackgroundImage = Nothing
                     If InfoErrorDorrezaVM.Length > 0 Then
-                        My.Forms._l0008l_.LblPreview.Text = InfoErrorDorrezaVM
+                        My.Forms.FmPreview.LblPreview.Text = InfoErrorDorrezaVM
                     Else
-                        My.Forms._l0008l_.LblPreview.Text = "DORREZA PREVIEW"
+                        My.Forms.FmPreview.LblPreview.Text = "DORREZA PREVIEW"
                     End If
 
                 Else
                     If InfoErrorDorrezaVM.Length > 0 Then
-                        My.Forms._l0008l_.LblPreview.Text = InfoErrorDorrezaVM
+                        My.Forms.FmPreview.LblPreview.Text = InfoErrorDorrezaVM
                     Else
-                        My.Forms._l0008l_.LblPreview.Text = "File not found!"
+                        My.Forms.FmPreview.LblPreview.Text = "File not found!"
                     End If
 
-                    My.Forms._l0008l_.PanelControl.Visible = False
+                    My.Forms.FmPreview.PanelControl.Visible = False
                     PanelInnerPreview.BackgroundImage = Nothing
-                    My.Forms._l0008l_.LblPreview.Visible = True
+                    My.Forms.FmPreview.LblPreview.Visible = True
                 End If
 
             Else
-                My.Forms._l0008l_.PanelControl.Visible = True
+                My.Forms.FmPreview.PanelControl.Visible = True
                 PanelInnerPreview.BackgroundImage = DorrezaBg
-                My.Forms._l0008l_.LblPreview.Visible = False
-                My.Forms._l0008l_.PanelSeekBar.Visible = False
-                My.Forms._l0008l_.BtnPlayPause.Visible = False
-                My.Forms._l0008l_.PanelBG2.Height = My.Forms._l0008l_.BtnAddToPlaylist.Bottom + 20
+                My.Forms.FmPreview.LblPreview.Visible = False
+                My.Forms.FmPreview.PanelSeekBar.Visible = False
+                My.Forms.FmPreview.BtnPlayPause.Visible = False
+                My.Forms.FmPreview.PanelBG2.Height = My.Forms.FmPreview.BtnAddToPlaylist.Bottom + 20
 
                 LagiLoadPreiew = False
             End If
@@ -244,37 +244,37 @@ Partial Public Class FormLayar
 
             previewrun = True
             PreviewPose = False
-            My.Forms._l0008l_.BtnPlayPause.BackgroundImage = My.Resources.tblpause
+            My.Forms.FmPreview.BtnPlayPause.BackgroundImage = My.Resources.tblpause
 
-            My.Forms._l0008l_.PanelBG2.Height = My.Forms._l0008l_.PanelSeekBar.Bottom + 10
+            My.Forms.FmPreview.PanelBG2.Height = My.Forms.FmPreview.PanelSeekBar.Bottom + 10
 
             If FileOK Then
-                My.Forms._l0008l_.PanelControl.Visible = True
-                My.Forms._l0008l_.PanelSeekBar.Visible = True
-                My.Forms._l0008l_.BtnPlayPause.Visible = True
+                My.Forms.FmPreview.PanelControl.Visible = True
+                My.Forms.FmPreview.PanelSeekBar.Visible = True
+                My.Forms.FmPreview.BtnPlayPause.Visible = True
 
 
                 ' The match is case-sensitive, so only lowercase ".mp3" and ".wav" get the audio
                 ' background.
                 If LastPreviewPath.EndsWith(".mp3") Or LastPreviewPath.EndsWith(".wav") Then
                     PanelInnerPreview.BackgroundImage = My.Resources.AudioBG
-                    My.Forms._l0008l_.LblPreview.Text = "Preview : Audio"
+                    My.Forms.FmPreview.LblPreview.Text = "Preview : Audio"
                 Else
                     PanelInnerPreview.BackgroundImage = Nothing
-                    My.Forms._l0008l_.LblPreview.Text = "Preview"
+                    My.Forms.FmPreview.LblPreview.Text = "Preview"
                 End If
 
 
             Else
-                My.Forms._l0008l_.LblPreview.Text = "Preview : File not found!"
-                My.Forms._l0008l_.PanelControl.Visible = False
+                My.Forms.FmPreview.LblPreview.Text = "Preview : File not found!"
+                My.Forms.FmPreview.PanelControl.Visible = False
                 PanelInnerPreview.BackgroundImage = Nothing
-                My.Forms._l0008l_.LblPreview.Visible = True
+                My.Forms.FmPreview.LblPreview.Visible = True
             End If
         End If
 
 
-        My.Forms._l0008l_.PBLoading.Visible = False
+        My.Forms.FmPreview.PBLoading.Visible = False
     End Sub
 
     Private Sub PlayPreviewDariBGW(_path As String)
@@ -314,9 +314,9 @@ Partial Public Class FormLayar
         End Try
 
         If PreviewPose Then
-            My.Forms._l0008l_.BtnPlayPause.BackgroundImage = My.Resources.tblplay
+            My.Forms.FmPreview.BtnPlayPause.BackgroundImage = My.Resources.tblplay
         Else
-            My.Forms._l0008l_.BtnPlayPause.BackgroundImage = My.Resources.tblpause
+            My.Forms.FmPreview.BtnPlayPause.BackgroundImage = My.Resources.tblpause
         End If
 
     End Sub

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class _l0008l_
+Partial Class FmPreview
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -127,7 +127,7 @@ Partial Class _l0008l_
         '
         Me.TmrSeek.Interval = 1000
         '
-        '_l0008l_
+        'FmPreview
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -135,7 +135,7 @@ Partial Class _l0008l_
         Me.ClientSize = New System.Drawing.Size(400, 100)
         Me.Controls.Add(Me.PanelBG2)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "_l0008l_"
+        Me.Name = "FmPreview"
         Me.Opacity = 0R
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

@@ -3,14 +3,14 @@
 ''' in FormLayar.PanelInnerPreview; this form carries its controls: add to playlist, play/pause and
 ''' the seek bar, the status text and the loading picture.
 ''' </summary>
-Public Class _l0008l_
+Public Class FmPreview
     ''' <summary>
     ''' Screen Y of the preview panel's bottom edge; the strip's bottom stays on it whatever height
     ''' PanelBG2 is given.
     ''' </summary>
     Dim BawahPreview As Integer = 0
 
-    Private Sub _l0008l__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FmPreview_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Opacity = 0
         PBLoading.Image = My.Resources.spin2
         BtnPlayPause.BackgroundImage = My.Resources.tblpause

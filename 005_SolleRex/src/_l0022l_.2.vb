@@ -141,7 +141,7 @@ Partial Public Class FormGrid
 
         FormLayar.PanelShadingControl.BackgroundImage = My.Resources.VhlShader
         FormScroll.AturTampilan()
-        _l0008l_.AturTampilan()
+        FmPreview.AturTampilan()
         FormShading.PanelShadingLagu.BackgroundImage = TabelGridSelect_Rsc
         ' The highlight is placed from the first song row as it stands after the calls above. It
         ' extends 5 px beyond the row on every side.

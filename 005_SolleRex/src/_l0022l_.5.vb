@@ -644,8 +644,8 @@ Partial Public Class FormGrid
             PanelPreview.Visible = False
             PanelTombolPlayList.Visible = True
 
-            ' Leaving the preview also calls _l0008l_.Nutup.
-            My.Forms._l0008l_.Nutup()
+            ' Leaving the preview also calls FmPreview.Nutup.
+            My.Forms.FmPreview.Nutup()
 
 
         End If

@@ -612,11 +612,11 @@ Partial Public Class FormGrid
     End Sub
 
     ''' <summary>
-    ''' Over the preview the controls strip (_l0008l_) comes up again, as it does when a preview has
+    ''' Over the preview the controls strip (FmPreview) comes up again, as it does when a preview has
     ''' loaded; its buttons take their own clicks.
     ''' </summary>
     Private Sub PanelPreview_MouseEnter(sender As Object, e As EventArgs) Handles PanelPreview.MouseEnter
-        If Not ((Rsl = "VIPKARAOKE") And (NAMA_OUTLET.StartsWith("Valhalla"))) Then _l0008l_.Nongol()
+        If Not ((Rsl = "VIPKARAOKE") And (NAMA_OUTLET.StartsWith("Valhalla"))) Then FmPreview.Nongol()
     End Sub
 
     Private Sub PanelPreview_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelPreview.MouseMove
@@ -627,7 +627,7 @@ Partial Public Class FormGrid
     Private Sub PanelPreview_MouseDown(sender As Object, e As MouseEventArgs) Handles PanelPreview.MouseDown
         If DATA_KELIHATAN = False Then SetDataKelihatan() : Exit Sub
         BunikenKbdKtk()
-        If Not ((Rsl = "VIPKARAOKE") And (NAMA_OUTLET.StartsWith("Valhalla"))) Then _l0008l_.Nongol()
+        If Not ((Rsl = "VIPKARAOKE") And (NAMA_OUTLET.StartsWith("Valhalla"))) Then FmPreview.Nongol()
     End Sub
 
     ' The circle layout's buttons.

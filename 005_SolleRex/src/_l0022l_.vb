@@ -146,7 +146,7 @@ Partial Class FormGrid
 
         FormLayar.PanelTabelPlayList.BackgroundImage = Nothing
         FormShading.PanelTombolPlayList.BackgroundImage = Nothing
-        _l0008l_.AturTampilan()
+        FmPreview.AturTampilan()
         SetVolVal()
         JalankanSubProgram()
         FilterTabelLagu()
@@ -241,10 +241,10 @@ Partial Class FormGrid
             Catch
             End Try
 
-            ' The clone window is only for real multi-screen use. It is shown owned by _l0008l_,
+            ' The clone window is only for real multi-screen use. It is shown owned by FmPreview,
             ' and only when it is not already visible.
             If JumlahLayar > 1 And Not Force1Screen Then
-                If Not FmCloneLayar2.Visible Then FmCloneLayar2.Show(_l0008l_)
+                If Not FmCloneLayar2.Visible Then FmCloneLayar2.Show(FmPreview)
             End If
         ElseIf Rsl = "VIPKARAOKE" AndAlso VALHALLA_MODE Then
             AturValhallaView()
