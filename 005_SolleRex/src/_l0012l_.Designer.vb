@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class _l0012l_
+Partial Class FmRegistrasi
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -65,7 +65,7 @@ Partial Class _l0012l_
         'TimerNongol
         '
         '
-        '_l0012l_
+        'FmRegistrasi
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -75,7 +75,7 @@ Partial Class _l0012l_
         Me.Controls.Add(Me.LblInfo)
         Me.Controls.Add(Me.LblJudul)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Name = "_l0012l_"
+        Me.Name = "FmRegistrasi"
         Me.Opacity = 0R
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

@@ -2,13 +2,13 @@
 ''' Registration notice the player shows when the licence check fails. It only informs: closing
 ''' it changes nothing, and playback stays stopped until a valid licence passes the check.
 ''' </summary>
-Public Class _l0012l_
+Public Class FmRegistrasi
     ''' <summary>
     ''' True when the notice comes from the song-index check after the first songs were played.
     ''' </summary>
     Friend _Index As Boolean = False
 
-    Private Sub _l0012l__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FmRegistrasi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Opacity = 0
         If Owner IsNot Nothing Then
             Left = Owner.Left + CInt((Owner.Width - Width) / 2)
@@ -35,7 +35,7 @@ Public Class _l0012l_
         Close()
     End Sub
 
-    Private Sub _l0012l__FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FmRegistrasi_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         _Index = False
     End Sub
 End Class

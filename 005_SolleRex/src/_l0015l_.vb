@@ -869,9 +869,9 @@ Public Class FmMusikLTC
                 LagiCekIndeksLagu = False
                 Return
             End If
-            If Not _l0012l_.Visible Then
-                _l0012l_._Index = True
-                _l0012l_.Show(Me)
+            If Not FmRegistrasi.Visible Then
+                FmRegistrasi._Index = True
+                FmRegistrasi.Show(Me)
             End If
             FormSolleRex.CatatBuena()
         End If
