@@ -5,13 +5,13 @@ set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 R="$(mkdir -p "${1:-/tmp/solerex-run}" && cd "${1:-/tmp/solerex-run}" && pwd)"
 J="$R/JaldaLia"
-cp -r "$ROOT"/005_SolleRex/src/bin/Debug/net48/. "$R/"
+cp -r "$ROOT"/SolleRex/src/bin/Debug/net48/. "$R/"
 mkdir -p "$J"/data "$J"/songs "$J"/tools/{resources/gbr,player,cariyt,font,avisualizer,resp}
 ln -sfn data "$J/Data"
 cp "$ROOT"/stubs/DorrezaLite.exe "$J/tools/player/"
 cp "$ROOT"/stubs/DlStandIn/bin/Debug/net48/_dl.exe "$J/tools/cariyt/_dl.exe"
 cp "$ROOT"/stubs/DlStandIn/bin/Debug/net48/_dl.exe "$J/tools/cariyt/_dl_32.exe"
-cp "$ROOT"/003_CronDorreza20/src/bin/Debug/net48/CronDorreza20.exe "$J/"
+cp "$ROOT"/CronDorreza20/src/bin/Debug/net48/CronDorreza20.exe "$J/"
 # Placeholders: a free font under the expected names, and empty licence data (the check fails).
 cp /usr/share/fonts/truetype/dejavu/DejaVuSans.ttf "$J/tools/font/ROCK.TTF"
 cp /usr/share/fonts/truetype/dejavu/DejaVuSans.ttf "$J/tools/font/ROCKI.TTF"

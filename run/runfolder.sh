@@ -12,18 +12,18 @@ tabel() {
 }
 case $1 in
 icongenerator)
-    bin 001_IconGenerator
+    bin IconGenerator
     mkdir -p "$dir/data" "$dir/tools/ffmpeg" "$dir/ICON_CAPTURE" "$dir/media"
     cp "$root/stubs/ffmpeg.exe" "$dir/tools/ffmpeg/"
     ffmpeg -loglevel error -f lavfi -i testsrc=duration=8:size=320x240:rate=10 -y "$dir/media/klip.mp4"
     ffmpeg -loglevel error -f lavfi -i sine=duration=3 -y "$dir/media/lagu.mp3"
     tabel "$dir/media/klip.mp4" "$dir/media/lagu.mp3" > "$dir/data/JaldaLia10.db" ;;
 sollerexupdater)
-    bin 002_sollerexupdater
+    bin sollerexupdater
     dotnet build -v q "$root/stubs/SolleRexStandIn" -p:Version=1.0.0 -o "$dir"
     dotnet build -v q "$root/stubs/SolleRexStandIn" -p:Version=1.1.0 -o "$dir/JaldaLia/tools/cariyt" ;;
 crondorreza20)
-    bin 003_CronDorreza20
+    bin CronDorreza20
     mkdir -p "$dir/data" "$dir/tools/resp"
     { tabel 'D:\lagu\satu.mp4' 'D:\lagu\dua.mp4' 'D:\lagu\satu.mp4'; printf '\npendek\tbaris'; } > "$dir/data/JaldaLia10.db" ;;
 *) echo "usage: $0 icongenerator|sollerexupdater|crondorreza20 DIR" >&2; exit 1 ;;

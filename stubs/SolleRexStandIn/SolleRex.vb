@@ -1,4 +1,4 @@
-' Stand-in for SolleRex.exe (005_SolleRex) in a run folder of sollerexupdater: a program that
+' Stand-in for SolleRex.exe (SolleRex) in a run folder of sollerexupdater: a program that
 ' starts and ends at once. run/runfolder.sh builds it at two file versions, the older one as
 ' SolleRex.exe and the newer one as JaldaLia\tools\cariyt\SolleRex.exe.
 Module SolleRex

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 
 Public Class CronDorreza20Tests
-    Private ReadOnly Folder As String = FolderBaru("003_CronDorreza20", "data", Path.Combine("tools", "resp"))
+    Private ReadOnly Folder As String = FolderBaru("CronDorreza20", "data", Path.Combine("tools", "resp"))
 
     Private Function TulisTabel() As String()
         Dim tabel As String = TabelLagu("D:\lagu\satu.mp4", "D:\lagu\dua.mp4", "D:\lagu\satu.mp4") & Environment.NewLine & "pendek" & vbTab & "baris"

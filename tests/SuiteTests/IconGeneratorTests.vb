@@ -4,7 +4,7 @@ Imports Xunit
 Public Class IconGeneratorTests
     <Fact>
     Sub VideoDapatJpgDanAudioDapatAudioFilePng()
-        Dim folder As String = FolderBaru("001_IconGenerator", "data", "ICON_CAPTURE", Path.Combine("tools", "ffmpeg"))
+        Dim folder As String = FolderBaru("IconGenerator", "data", "ICON_CAPTURE", Path.Combine("tools", "ffmpeg"))
         File.Copy(Stub("ffmpeg.exe"), Path.Combine(folder, "tools", "ffmpeg", "ffmpeg.exe"))
         Dim video As String = Path.Combine(folder, "klip.mp4"), audio As String = Path.Combine(folder, "lagu.mp3")
         File.WriteAllBytes(audio, New Byte(99) {})

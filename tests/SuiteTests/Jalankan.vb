@@ -8,7 +8,7 @@ Friend Module Jalankan
     Friend ReadOnly Akar As String = FolderTes.Parent.Parent.Parent.Parent.Parent.FullName
     Private ReadOnly Konfigurasi As String = FolderTes.Parent.Name
 
-    ' A new temp folder holding bin/<Configuration>/net48 of the part, e.g. "003_CronDorreza20".
+    ' A new temp folder holding bin/<Configuration>/net48 of the part, e.g. "CronDorreza20".
     Function FolderBaru(bagian As String, ParamArray subFolder As String()) As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "ktv_" & Guid.NewGuid.ToString("N"))
         Dim asal As String = Path.Combine(Akar, bagian, "src", "bin", Konfigurasi, "net48")

@@ -21,7 +21,7 @@ Public Class SollerexUpdaterTests
     <InlineData("1.2.0", True)>
     <InlineData("0.9.5", False)>
     Sub SolleRexDigantiHanyaOlehVersiLebihBaru(versiUpdate As String, diganti As Boolean)
-        Dim folder As String = FolderBaru("002_sollerexupdater")
+        Dim folder As String = FolderBaru("sollerexupdater")
         Dim cariyt As String = Directory.CreateDirectory(Path.Combine(folder, "JaldaLia", "tools", "cariyt")).FullName
         BuatExe(folder, "1.0.3")
         BuatExe(cariyt, versiUpdate)
