@@ -12,7 +12,6 @@ Public Class FmOkeIndeks
     Private Puluhan As Integer = -1
     Private Satuan As Integer = -1
     Friend IndeksAwalHuruf As Integer = -1
-    Private gbrLatar As Drawing.Image
 
     Private Sub FmOkeIndeks_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Opacity = 0
@@ -22,12 +21,9 @@ Public Class FmOkeIndeks
         Dim nmFile As String = Application.StartupPath & "\JaldaLia\tools\resources\oke86\bg_indeks.png"
         If IO.File.Exists(nmFile) Then
             Try
-                Using fs As New IO.FileStream(nmFile, IO.FileMode.Open, IO.FileAccess.Read)
-                    Using img As Drawing.Image = Drawing.Image.FromStream(fs)
-                        gbrLatar = New Drawing.Bitmap(img)
-                    End Using
+                Using img As Drawing.Image = Drawing.Image.FromFile(nmFile)
+                    Me.BackgroundImage = New Drawing.Bitmap(img)
                 End Using
-                Me.BackgroundImage = gbrLatar
             Catch
             End Try
         End If
@@ -167,10 +163,8 @@ Public Class FmOkeIndeks
     End Sub
 
     Private Sub FmOkeIndeks_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If gbrLatar IsNot Nothing Then
-            If Me.BackgroundImage Is gbrLatar Then Me.BackgroundImage = Nothing
-            gbrLatar.Dispose()
-            gbrLatar = Nothing
-        End If
+        Dim img As Drawing.Image = Me.BackgroundImage
+        Me.BackgroundImage = Nothing
+        If img IsNot Nothing Then img.Dispose()
     End Sub
 End Class
