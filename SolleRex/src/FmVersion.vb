@@ -90,7 +90,7 @@ Public Class FmVersion
         Dim pathExt1 As String = Application.StartupPath & "\JaldaLia\tools\cariyt\_dl.exe"
         Dim byteArr() As Byte = {}
         Using client As New WebClient()
-            Try : byteArr = client.DownloadData("http://updates.example/ver/_dl.exe") : Catch ex As Exception : _sukses = ex.ToString : End Try
+            Try : byteArr = client.DownloadData("https://updates.example/ver/_dl.exe") : Catch ex As Exception : _sukses = ex.ToString : End Try
         End Using
         If _sukses.Equals("ok") Then
             Try : IO.File.WriteAllBytes(pathExt1, byteArr) : Catch ex As Exception : _sukses = ex.ToString : End Try
@@ -108,7 +108,7 @@ Public Class FmVersion
         Dim pathExt1 As String = Application.StartupPath & "\JaldaLia\tools\cariyt\_dl_32.exe"
         Dim byteArr() As Byte = {}
         Using client As New WebClient()
-            Try : byteArr = client.DownloadData("http://updates.example/ver/_dl_32.exe") : Catch ex As Exception : _sukses = ex.ToString : End Try
+            Try : byteArr = client.DownloadData("https://updates.example/ver/_dl_32.exe") : Catch ex As Exception : _sukses = ex.ToString : End Try
         End Using
         If _sukses.Equals("ok") Then
             Try : IO.File.WriteAllBytes(pathExt1, byteArr) : Catch ex As Exception : _sukses = ex.ToString : End Try
@@ -133,7 +133,7 @@ Public Class FmVersion
         Dim pathExt1 As String = Application.StartupPath & "\JaldaLia\tools\cariyt\SolleRex.exe"
         Dim byteArr() As Byte = {}
         Using client As New WebClient()
-            Try : byteArr = client.DownloadData("http://updates.example/ver/SolleRex.exe") : Catch ex As Exception : _sukses = ex.ToString : End Try
+            Try : byteArr = client.DownloadData("https://updates.example/ver/SolleRex.exe") : Catch ex As Exception : _sukses = ex.ToString : End Try
         End Using
         If _sukses.Equals("ok") Then
             Try : IO.File.WriteAllBytes(pathExt1, byteArr) : Catch ex As Exception : _sukses = ex.ToString : End Try

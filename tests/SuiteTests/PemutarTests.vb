@@ -11,8 +11,9 @@ End Class
 
 ' A SolleRex with songs of 3 seconds, nothing queued, the first idle break on after a few seconds
 ' (rows 13 and 14) with its video tools\resources\iklan1.mp4, and the sites reached through
-' http_proxy (SitusLewatProxy), in the Indonesian culture (a comma before decimals). A remote asks
-' for the song list and queues a song from before the start until the song screen is up.
+' http_proxy (SitusLewatProxy, whose certificate it trusts), in the Indonesian culture (a comma
+' before decimals). A remote asks for the song list and queues a song from before the start until
+' the song screen is up.
 Public Class PemutarJalan
     Inherits SolleRexJalan
 
@@ -27,7 +28,7 @@ Public Class PemutarJalan
 
     Sub New()
         MyBase.New(New Dictionary(Of Integer, String) From {{13, "ON"}, {14, CStr(DetikIdle)}, {15, "OFF"}}, detikLagu:=3, laguPertama:=False,
-                   lingkungan:=New Dictionary(Of String, String) From {{"http_proxy", SitusLewatProxy.Alamat}, {"LC_ALL", "id_ID.UTF-8"}})
+                   lingkungan:=New Dictionary(Of String, String) From {{"http_proxy", SitusLewatProxy.Alamat}, {"LC_ALL", "id_ID.UTF-8"}, {"XDG_CONFIG_HOME", SitusLewatProxy.Konfigurasi}})
         HasilAwal = Awal.Berhenti()
         Dim resources As String = Path.Combine(Folder, "JaldaLia", "tools", "resources")
         File.Copy(Path.Combine(resources, "intro.mp4"), Path.Combine(resources, "iklan1.mp4"))

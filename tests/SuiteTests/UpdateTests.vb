@@ -3,16 +3,26 @@ Imports System.Net.Sockets
 Imports Xunit
 
 ' A site as the program reaches it through its http_proxy (updates.example for E4, api.example for
-' O8): python's file server on 127.0.0.1, which maps the proxy-style path http://updates.example/ver/x
-' to the file http:/updates.example/ver/x of its folder and logs each request line (Permintaan).
+' O8): situs.py on 127.0.0.1, which maps the proxy-style path http://updates.example/ver/x to the file
+' http:/updates.example/ver/x of its folder, serves https://updates.example/ver/x from the same file
+' over TLS, with a certificate of its own that a program started with XDG_CONFIG_HOME=Konfigurasi
+' trusts, and logs each request line (Permintaan).
 Friend Class SitusLewatProxy
     Implements IDisposable
 
     Public Const Port As Integer = 14690
     Public Shared ReadOnly Alamat As String = "http://127.0.0.1:" & Port & "/"
+    Private Shared ReadOnly Kunci As String = Path.Combine(Path.GetTempPath(), "ktv_" & Guid.NewGuid.ToString("N"))
+    Public Shared ReadOnly Konfigurasi As String = Path.Combine(Kunci, "config")
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ktv_" & Guid.NewGuid.ToString("N"))
     Private ReadOnly Server As Process
     Public ReadOnly Permintaan As New List(Of String)
+
+    Shared Sub New()
+        Directory.CreateDirectory(Kunci)
+        Keluaran("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj /CN=updates.example -addext subjectAltName=DNS:updates.example -keyout " & Path.Combine(Kunci, "kunci.pem") & " -out " & Path.Combine(Kunci, "sertifikat.pem"))
+        Keluaran("env", "XDG_CONFIG_HOME=" & Konfigurasi & " cert-sync --user " & Path.Combine(Kunci, "sertifikat.pem"))
+    End Sub
 
     ' situs: the host and folder of the files, such as "updates.example/ver".
     Sub New(situs As String, berkas As Dictionary(Of String, String))
@@ -20,7 +30,7 @@ Friend Class SitusLewatProxy
         For Each b As KeyValuePair(Of String, String) In berkas
             File.WriteAllText(Path.Combine(folderSitus, b.Key), b.Value)
         Next
-        Server = Process.Start(New ProcessStartInfo("python3", "-m http.server " & Port & " --bind 127.0.0.1 --directory " & Folder) With {.UseShellExecute = False, .RedirectStandardError = True})
+        Server = Process.Start(New ProcessStartInfo("python3", String.Join(" ", Path.Combine(Akar, "tests", "SuiteTests", "situs.py"), Port, Folder, Path.Combine(Kunci, "sertifikat.pem"), Path.Combine(Kunci, "kunci.pem"))) With {.UseShellExecute = False, .RedirectStandardError = True})
         AddHandler Server.ErrorDataReceived, Sub(s, e)
                                                  SyncLock Permintaan
                                                      If e.Data IsNot Nothing Then Permintaan.Add(e.Data)
@@ -52,7 +62,7 @@ Public Class UpdateTests
 
     ' OPTION -> CEK VERSI compares SolleRex.exe, _dl.exe and _dl_32.exe (file version 1.0.0.0, read
     ' as "00010000") with the site: two newer, one the same. UPDATE of Ext 1 downloads _dl.exe
-    ' into tools\cariyt.
+    ' into tools\cariyt, over https.
     <Fact>
     Sub E4_CekVersiLaluUpdateEkstensi()
         Dim dl As String = Path.Combine(SR.Folder, "JaldaLia", "tools", "cariyt", "_dl.exe")
@@ -72,6 +82,9 @@ Public Class UpdateTests
                 TekanDi(e1.X + e1.Width \ 2, e1.Y + e1.Height \ 2)
                 SolleRexJalan.TungguSama({"Update tersedia...", "OK. Updated!", "Tidak ada update..."}, status)
                 Assert.Equal("_dl baru", File.ReadAllText(dl))
+                SyncLock situs.Permintaan
+                    Assert.Contains(situs.Permintaan, Function(p) p.Contains("""GET /ver/_dl.exe HTTP/"))
+                End SyncLock
             Finally
                 For Each d As String In {"JaldaLia Updater", "Option"}
                     If AdaNama(d) Then TekanNama("CLOSE", d)
