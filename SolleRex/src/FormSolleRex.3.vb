@@ -144,17 +144,21 @@ Partial Public Class FormSolleRex
             rx = SafeFilter(rx)
             Dim cariduls() As DataRow = TabelJaldaLia.Select("Path LIKE '" & rx & "'")
             If cariduls.Length > 0 Then
-                Dim kirim As DataRow = TabelPlayList.NewRow
-                kirim(0) = cariduls(0)(0)
-                kirim(1) = cariduls(0)(1)
-                kirim(2) = cariduls(0)(4)
-                kirim(3) = cariduls(0)(9)
-                kirim(4) = cariduls(0)(8)
-                kirim(5) = cariduls(0)(11)
-                kirim(6) = cariduls(0)(10)
-                TabelPlayList.Rows.Add(kirim)
-                PLBerubah()
-                Me.Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
+                ' The playlist is changed on the form's thread, which reads it, one request at a
+                ' time.
+                Me.Invoke(Sub()
+                              Dim kirim As DataRow = TabelPlayList.NewRow
+                              kirim(0) = cariduls(0)(0)
+                              kirim(1) = cariduls(0)(1)
+                              kirim(2) = cariduls(0)(4)
+                              kirim(3) = cariduls(0)(9)
+                              kirim(4) = cariduls(0)(8)
+                              kirim(5) = cariduls(0)(11)
+                              kirim(6) = cariduls(0)(10)
+                              TabelPlayList.Rows.Add(kirim)
+                              PLBerubah()
+                              FormLayar.SetIsiGridViewPlayList()
+                          End Sub)
             End If
             SendResponse(clientSocket, "ok", "200 OK", extensions("htm"))
             Exit Sub
@@ -167,30 +171,32 @@ Partial Public Class FormSolleRex
             rx = SafeFilter(rx)
             Dim cariduls() As DataRow = TabelJaldaLia.Select("Path LIKE '" & rx & "'")
             If cariduls.Length > 0 Then
-                Dim kirim As DataRow = TabelPlayList.NewRow
-                kirim(0) = cariduls(0)(0)
-                kirim(1) = cariduls(0)(1)
-                kirim(2) = cariduls(0)(4)
-                kirim(3) = cariduls(0)(9)
-                kirim(4) = cariduls(0)(8)
-                kirim(5) = cariduls(0)(11)
-                kirim(6) = cariduls(0)(10)
-                TabelPlayList.Rows.InsertAt(kirim, 0)
-                PLBerubah()
-                Me.Invoke(Sub() FmMusikLTC.NextVideo())
+                Me.Invoke(Sub()
+                              Dim kirim As DataRow = TabelPlayList.NewRow
+                              kirim(0) = cariduls(0)(0)
+                              kirim(1) = cariduls(0)(1)
+                              kirim(2) = cariduls(0)(4)
+                              kirim(3) = cariduls(0)(9)
+                              kirim(4) = cariduls(0)(8)
+                              kirim(5) = cariduls(0)(11)
+                              kirim(6) = cariduls(0)(10)
+                              TabelPlayList.Rows.InsertAt(kirim, 0)
+                              PLBerubah()
+                              FmMusikLTC.NextVideo()
+                          End Sub)
             End If
             SendResponse(clientSocket, "ok", "200 OK", extensions("htm"))
             Exit Sub
         ElseIf RequestedUrl.StartsWith("/add_pl_storage.htm") Then
-            NambahDariStorage(RequestedUrl)
+            Me.Invoke(Sub() NambahDariStorage(RequestedUrl))
             SendResponse(clientSocket, "OK", "200 OK", extensions("htm"))
             Exit Sub
         ElseIf RequestedUrl.StartsWith("/add_pl_yt.htm") Then
-            NambahYT(RequestedUrl)
+            Me.Invoke(Sub() NambahYT(RequestedUrl))
             SendResponse(clientSocket, "OK", "200 OK", extensions("htm"))
             Exit Sub
         ElseIf RequestedUrl.StartsWith("/pl_task.htm") Then
-            Pl_Task(RequestedUrl)
+            Me.Invoke(Sub() Pl_Task(RequestedUrl))
             SendResponse(clientSocket, "OK", "200 OK", extensions("htm"))
             Exit Sub
         ElseIf RequestedUrl.StartsWith("/cek_koneksi.htm") Then

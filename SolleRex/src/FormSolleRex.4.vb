@@ -21,8 +21,8 @@ Partial Public Class FormSolleRex
             If sarg(1).StartsWith("clear") = True Then
                 TabelPlayList.Rows.Clear()
                 PLBerubah()
-                ' Invoke runs the grid refresh on the form's thread and waits for it. The table
-                ' itself was already changed on the calling thread.
+                ' The web server calls this on the form's thread, where Invoke runs the grid
+                ' refresh at once.
                 Invoke(Sub() FormLayar.SetIsiGridViewPlayList())
                 Exit Sub
             End If
