@@ -367,13 +367,16 @@ Partial Public Class FormSolleRex
     End Function
     Public Function Stream_Player() As Byte()
         Dim kim() As Byte = {}
-        Using memoryGraphic As Graphics = Graphics.FromImage(Gambar)
-            memoryGraphic.CopyFromScreen(New Point(KiriPlayer, AtasPlayer), New Point(0, 0), New Size(LebarPlayer, TinggiPlayer))
-        End Using
-        Using ms As New System.IO.MemoryStream
-            Gambar.Save(ms, myImageCodecInfo, myEncoderParameters)
-            kim = ms.ToArray
-        End Using
+        ' Every request's thread draws into the one picture, so one at a time.
+        SyncLock Gambar
+            Using memoryGraphic As Graphics = Graphics.FromImage(Gambar)
+                memoryGraphic.CopyFromScreen(New Point(KiriPlayer, AtasPlayer), New Point(0, 0), New Size(LebarPlayer, TinggiPlayer))
+            End Using
+            Using ms As New System.IO.MemoryStream
+                Gambar.Save(ms, myImageCodecInfo, myEncoderParameters)
+                kim = ms.ToArray
+            End Using
+        End SyncLock
         Return kim
     End Function
     Public Function vip_top_mixes() As String
