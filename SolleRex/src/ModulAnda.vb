@@ -99,13 +99,17 @@ Module ModulAnda
                     ' ReadAsync returning 0 means the server closed the connection.
                     Dim bytesRead As Integer = Await stream.ReadAsync(data, 0, data.Length)
                     If bytesRead > 0 Then
-                        ' Bytes accumulate across reads. received is cleared only after a complete
-                        ' message is handled, so a partial frame waits for more data.
+                        ' Bytes accumulate across reads. Each whole frame at the front, by its
+                        ' length field, is taken off and handled, so a partial frame waits for more
+                        ' data and the start of the next one is kept.
                         received.AddRange(data.Take(bytesRead))
-                        If Protokolku.Protokolku.IsMessageComplete(received) Then
+                        While received.Count > 5 AndAlso BitConverter.ToInt32(received.ToArray, 1) >= 0 AndAlso received.Count >= BitConverter.ToInt32(received.ToArray, 1) + 6
+                            Dim pesan() As Byte = received.GetRange(0, BitConverter.ToInt32(received.ToArray, 1) + 6).ToArray
+                            received.RemoveRange(0, pesan.Length)
+                            If Not Protokolku.Protokolku.IsMessageComplete(pesan) Then Continue While
 
-                            Dim Keterangan As String = Protokolku.Protokolku.getKeterangan(received.ToArray)
-                            Dim Bytena() As Byte = Protokolku.Protokolku.getBytena(received.ToArray)
+                            Dim Keterangan As String = Protokolku.Protokolku.getKeterangan(pesan)
+                            Dim Bytena() As Byte = Protokolku.Protokolku.getBytena(pesan)
 
                             ' Commands are matched by prefix of Keterangan, and the first matching
                             ' branch wins.
@@ -160,9 +164,7 @@ Module ModulAnda
                             ElseIf Keterangan.StartsWith("TAMBAHFAV") Then
 
                             End If
-
-                            received.Clear()
-                        End If
+                        End While
                     Else
                         ' Marks the link as dropped so the next KoneksiAnda call builds a new
                         ' client.
