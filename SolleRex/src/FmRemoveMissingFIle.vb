@@ -86,6 +86,8 @@ Public Class FmRemoveMissingFIle
         FmDatabase.DVView.Sort = "TglUpdate Desc"
         FmDatabase.DGVData.DataSource = FmDatabase.DVView
         FmDatabase.FilterData()
+        ' The table is written back, as the multi-worker path does.
+        Call T2F(PathTabelJaldaLia, vbTab, TabelJaldaLia)
         Me.Close()
     End Sub
 

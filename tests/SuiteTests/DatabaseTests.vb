@@ -58,13 +58,13 @@ Public Class DatabaseTests
         Return Function() AdaNama(n & " / " & n & " lagu")
     End Function
 
+    ' The scan saves the table it leaves.
     <Fact>
     Sub I1_RemoveMissingFileMembuangBarisTanpaBerkas()
         Dim harapan As String() = Tabel().Where(Function(b, i) i = 0 OrElse File.Exists(Path.Combine(SR.Folder, Split(b, vbTab)(4)))).ToArray()
         TekanNama("REMOVE MISSING FILE")
         Assert.True(SolleRexJalan.Tunggu(Jumlah(harapan.Length - 1)))
-        Simpan()
-        Assert.Equal(harapan, Tabel())
+        SolleRexJalan.TungguSama(harapan, AddressOf Tabel)
     End Sub
 
     ' CronDorreza20 keeps the first row of each path; its .crn becomes the saved table.
