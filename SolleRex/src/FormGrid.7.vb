@@ -75,14 +75,14 @@ Partial Public Class FormGrid
                 If ModeTag = "AUDIO FILE" Then
                     If ModeTag.Length > 0 Then
                         Dim TFR() As String = RefTag.Split(";")
-                        tTag = " AND ("
+                        tTag = " AND (("
                         For IT = 0 To TFR.Length - 1
                             tTag &= "Kategori" & " LIKE '" & TFR(IT) & "'"
                             If IT < TFR.Length - 1 Then
                                 tTag &= " OR "
                             End If
                         Next
-                        tTag &= ") OR (Path LIKE '%mp3' OR Path LIKE '%wav')"
+                        tTag &= ") OR (Path LIKE '%mp3' OR Path LIKE '%wav'))"
                     Else
                         tTag = " AND (Path LIKE '%mp3' OR Path LIKE '%wav')"
                     End If

@@ -197,10 +197,11 @@ Public Class SolleRexDataLagu
     Private Shared Function Tabel() As String
         Dim baru As String = Now.AddDays(-3).ToString("yyyy-MM-dd HH:mm:ss")
         Dim baris As New List(Of String) From {String.Join(vbTab, "Judul", "Penyanyi", "Bahasa", "Kategori", "Path", "TglUpdate", "FavCount", "Sumber", "Channel", "Gain", "EQ", "AudioTrack", "PakaiAudioTrack", "Reserve1", "Reserve2", "Icon")}
-        For Each l As String() In {({"Kimchi Cinta", "Bintang Korea", "KOREA", "POP", "kopi", "2024-01-02 10:00:00", "0012"}),
-                                   ({"Love Song", "Western Star", "ENGLISH", "POP", "rayuan", baru, "0005"}),
-                                   ({"Dangdut Lama", "Ratu Koplo", "INDONESIA", "DANGDUT", "bengawan", "2024-01-01 10:00:00", "0000"})}
-            baris.Add(String.Join(vbTab, l(0), l(1), l(2), l(3), "JaldaLia\songs\" & l(4) & ".mp4", l(5), l(6), "", "-1", "100", "", "", "0", "0", "0", ""))
+        For Each l As String() In {({"Kimchi Cinta", "Bintang Korea", "KOREA", "POP", "kopi.mp4", "2024-01-02 10:00:00", "0012"}),
+                                   ({"Love Song", "Western Star", "ENGLISH", "POP", "rayuan.mp4", baru, "0005"}),
+                                   ({"Dangdut Lama", "Ratu Koplo", "INDONESIA", "DANGDUT", "bengawan.mp4", "2024-01-01 10:00:00", "0000"}),
+                                   ({"Lagu Audio", "Penyanyi Audio", "INDONESIA", "POP", "audio.mp3", "2023-12-31 10:00:00", "0000"})}
+            baris.Add(String.Join(vbTab, l(0), l(1), l(2), l(3), "JaldaLia\songs\" & l(4), l(5), l(6), "", "-1", "100", "", "", "0", "0", "0", ""))
         Next
         Return String.Join(Environment.NewLine, baris)
     End Function
@@ -209,14 +210,15 @@ End Class
 <Collection("SolleRexDataLagu")>
 Public Class LayarLaguDataTests
     ' Newest first.
-    Private Shared ReadOnly SemuaLagu As String() = {"Love Song", "Western Star", "Kimchi Cinta", "Bintang Korea", "Dangdut Lama", "Ratu Koplo"}
+    Private Shared ReadOnly SemuaLagu As String() = {"Love Song", "Western Star", "Kimchi Cinta", "Bintang Korea", "Dangdut Lama", "Ratu Koplo", "Lagu Audio", "Penyanyi Audio"}
 
     Sub New(jalan As SolleRexDataLagu)
     End Sub
 
     ' The flag menu left alone closes itself after 8 s and filters nothing. FAVORITE lists the
     ' songs played at least once, most played first; NEW ENTRY, in its place, the last month's;
-    ' a flag the songs of its language, a tag those of its category.
+    ' a flag the songs of its language, a tag those of its category; Audio File, with a flag, only
+    ' the audio files of that language.
     <Fact>
     Sub F2_FavoritBaruBenderaDanTagMenyaringLagu()
         KlikAtas(TombolAtas.Bendera)
@@ -235,7 +237,10 @@ Public Class LayarLaguDataTests
 
         PilihMenu(TombolAtas.Bendera, "Korea")
         SolleRexJalan.TungguSama({"Kimchi Cinta", "Bintang Korea"}, AddressOf DaftarLagu)
+        PilihMenu(TombolAtas.Tag, "Audio File")
+        SolleRexJalan.TungguSama({}, AddressOf DaftarLagu)
         PilihMenu(TombolAtas.Bendera, "ALL")
+        SolleRexJalan.TungguSama({"Lagu Audio", "Penyanyi Audio"}, AddressOf DaftarLagu)
         PilihMenu(TombolAtas.Tag, "Dangdut")
         SolleRexJalan.TungguSama({"Dangdut Lama", "Ratu Koplo"}, AddressOf DaftarLagu)
         PilihMenu(TombolAtas.Tag, "ALL")
