@@ -36,6 +36,8 @@ Public Class FmMusikLTC
     Dim DARI_DEVICE As Boolean = False
     Dim IP_DEVICE As String = ""
     Dim LOKASI_FILE_DVC As String = ""
+    ' The download of the last device song, which may still run when the next one starts.
+    Dim UnduhDevice As System.Net.WebClient
     Dim RestartRotasi As Boolean = False
     Dim PLAYBACK_SUDAH_START As Boolean = False
     Dim AUDIO_MODE As Boolean = False
@@ -262,17 +264,23 @@ Public Class FmMusikLTC
             Dim TempPath As String = PathPlay
             If DARI_DEVICE Then
                 Dim AVFPath As String = System.Windows.Forms.Application.StartupPath & "\JaldaLia\tools\storage.avf"
+                ' A download left running by a skipped device song still holds the file: it is
+                ' cancelled, and waited for, before the file is used again.
+                If UnduhDevice IsNot Nothing Then
+                    UnduhDevice.CancelAsync()
+                    While UnduhDevice.IsBusy : Thread.Sleep(10) : End While
+                    UnduhDevice.Dispose()
+                End If
                 Try
                     File.WriteAllBytes(AVFPath, New Byte() {0})
                 Catch
                 End Try
                 Dim DURL_YT As New Uri("http://" & IP_DEVICE & ":14611" & LOKASI_FILE_DVC)
-                Using webClient_download As New System.Net.WebClient
-                    Try
-                        webClient_download.DownloadFileAsync(DURL_YT, AVFPath)
-                    Catch
-                    End Try
-                End Using
+                UnduhDevice = New System.Net.WebClient
+                Try
+                    UnduhDevice.DownloadFileAsync(DURL_YT, AVFPath)
+                Catch
+                End Try
                 Dim WaktuTungguDulu As DateTime = Now
                 Dim FileYTLength As Long = 0
                 While Now.Subtract(WaktuTungguDulu).TotalSeconds < 5 AndAlso FileYTLength < 100000

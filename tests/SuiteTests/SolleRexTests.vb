@@ -226,3 +226,58 @@ Public Class ModulTests
         Assert.Equal(lengkap, File.ReadAllText(Path.Combine(folder, "b.db")))
     End Sub
 End Class
+
+' A phone's song (O5) plays from the copy the program downloads to tools\storage.avf: the next one,
+' sent while the download of the one playing still runs, takes its place there. A program of its
+' own, as the main one has played as many songs as run without a licence.
+Public Class PonselTests
+    <Fact>
+    Sub O5_LaguPonselBerikutnyaMenggantikanUnduhanYangBerjalan()
+        Dim folder As String = "/storage/emulated/0/"
+        Using sr As SolleRexJalan = SolleRexJalan.Baru(New Dictionary(Of Integer, String) From {{13, "OFF"}, {15, "OFF"}}, laguPertama:=False),
+              hp As New Ponsel(New Dictionary(Of String, Byte()) From {{folder & "a.mp4", File.ReadAllBytes(sr.Lagu("bengawan"))}, {folder & "b.mp4", File.ReadAllBytes(sr.Lagu("kopi"))}}, folder & "a.mp4")
+            For Each nama As String In {"a.mp4", "b.mp4"}
+                Dim n As Integer = sr.BarisLog().Length
+                Assert.Equal("OK", sr.Web("add_pl_storage.htm?" & nama & "?" & Uri.EscapeDataString(folder & nama) & "?" & New Uri(SolleRexJalan.Alamat).Host & "?1"))
+                Assert.True(SolleRexJalan.Tunggu(Function() sr.BarisLog().Skip(n).Count(Function(b) b.StartsWith("ARGS ") AndAlso b.Contains("storage.avf")) = 2))
+            Next
+            Dim salinan As String = Path.Combine(sr.Folder, "JaldaLia", "tools", "storage.avf")
+            Assert.True(SolleRexJalan.Tunggu(Function() File.ReadAllBytes(salinan).SequenceEqual(File.ReadAllBytes(sr.Lagu("kopi")))))
+        End Using
+    End Sub
+End Class
+
+' A phone the program fetches songs from (port 14611): each file by its path; the one named macet
+' stops after its first 300000 bytes and keeps its connection open.
+Friend Class Ponsel
+    Implements IDisposable
+
+    Private ReadOnly Server As New Net.Sockets.TcpListener(Net.IPAddress.Any, 14611)
+    Private ReadOnly Koneksi As New List(Of Net.Sockets.TcpClient)
+
+    Sub New(berkas As Dictionary(Of String, Byte()), macet As String)
+        Server.Start()
+        Dim utas As New Threading.Thread(Sub()
+                                             Try
+                                                 While True
+                                                     Dim k As Net.Sockets.TcpClient = Server.AcceptTcpClient()
+                                                     Koneksi.Add(k)
+                                                     Dim jalan As String = Uri.UnescapeDataString(Split(New StreamReader(k.GetStream()).ReadLine(), " ")(1))
+                                                     Dim kepala As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: " & berkas(jalan).Length & vbCrLf & vbCrLf)
+                                                     k.GetStream().Write(kepala, 0, kepala.Length)
+                                                     k.GetStream().Write(berkas(jalan), 0, If(jalan = macet, 300000, berkas(jalan).Length))
+                                                     If jalan <> macet Then k.Close()
+                                                 End While
+                                             Catch
+                                             End Try
+                                         End Sub) With {.IsBackground = True}
+        utas.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Server.Stop()
+        For Each k As Net.Sockets.TcpClient In Koneksi
+            k.Close()
+        Next
+    End Sub
+End Class
