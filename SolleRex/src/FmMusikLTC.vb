@@ -974,7 +974,7 @@ Public Class FmMusikLTC
 
                       If Not AR_MONITOR Then
                           If Not AUDIO_MODE Then
-                              Dim ASR_Str As String = VIDEO_WIDTH / VIDEO_HEIGHT
+                              Dim ASR_Str As String = (VIDEO_WIDTH / VIDEO_HEIGHT).ToString(System.Globalization.CultureInfo.InvariantCulture)
                               Try
                                   VidProcess.StandardInput.Write("switch_ratio " & ASR_Str & vbCrLf)
                               Catch
@@ -1076,9 +1076,9 @@ Public Class FmMusikLTC
                 PanelVid.Height = Me.Height * TG_PNL_NO_FS / 100
                 PanelVid.Top = Me.Height - PanelVid.Height - FormLayar.PanelControl.Height
             End If
-            Dim ASR_Str As String = (PanelVid.Width / PanelVid.Height).ToString
+            Dim ASR_Str As String = (PanelVid.Width / PanelVid.Height).ToString(System.Globalization.CultureInfo.InvariantCulture)
             If Not AR_MONITOR Then
-                ASR_Str = VIDEO_WIDTH / VIDEO_HEIGHT
+                ASR_Str = (VIDEO_WIDTH / VIDEO_HEIGHT).ToString(System.Globalization.CultureInfo.InvariantCulture)
             End If
             SetButtonGakPose()
             If AUDIO_MODE Then
@@ -1110,7 +1110,7 @@ Public Class FmMusikLTC
     End Sub
     Friend Sub Switch_ASR_Video()
         If Not PlayerRunning Then Return
-        Dim ASR_Str As String = (PanelVid.Width / PanelVid.Height).ToString
+        Dim ASR_Str As String = (PanelVid.Width / PanelVid.Height).ToString(System.Globalization.CultureInfo.InvariantCulture)
         AR_MONITOR = Not AR_MONITOR
         If AR_MONITOR Then
             FormLayar.BtnASR.BackColor = Color.Transparent
@@ -1118,7 +1118,7 @@ Public Class FmMusikLTC
         Else
             FormLayar.BtnASR.BackColor = Color.Blue
             FormLayar.BtnASR.Text = "A_RASIO VIDEO"
-            ASR_Str = VIDEO_WIDTH / VIDEO_HEIGHT
+            ASR_Str = (VIDEO_WIDTH / VIDEO_HEIGHT).ToString(System.Globalization.CultureInfo.InvariantCulture)
         End If
         If AUDIO_MODE Then
             Try
@@ -1200,7 +1200,7 @@ Public Class FmMusikLTC
         Else
             Dim BalanceVal As Double = ChannelVal / 100
             If Channel = "1" Then BalanceVal = -BalanceVal
-            Dim BalStr As String = BalanceVal.ToString
+            Dim BalStr As String = BalanceVal.ToString(System.Globalization.CultureInfo.InvariantCulture)
             If AUDIO_MODE Then
                 Try
                     VidProcess.StandardInput.Write("pausing_keep_force set_property balance " & BalStr & vbCrLf)
@@ -1224,7 +1224,7 @@ Public Class FmMusikLTC
         If AUDIO_MODE Then
             Dim AudioSpeed As Double = 1.0594630943592953 ^ PITCH
             Try
-                VidProcess.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString & vbCrLf)
+                VidProcess.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf)
             Catch
             End Try
             Return
@@ -1234,11 +1234,11 @@ Public Class FmMusikLTC
 
                 Dim AudioSpeed As Double = 1.0594630943592953 ^ PITCH
                 Try
-                    AudProcess.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString & vbCrLf)
+                    AudProcess.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf)
                 Catch
                 End Try
                 Try
-                    AudProcess2.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString & vbCrLf)
+                    AudProcess2.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf)
                 Catch
                 End Try
                 SetBalance()
@@ -1257,7 +1257,7 @@ Public Class FmMusikLTC
             ElseIf PITCH >= -7 And PITCH <= 7 Then
                 Dim AudioSpeed As Double = 1.0594630943592953 ^ PITCH
                 Try
-                    AudProcess.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString & vbCrLf)
+                    AudProcess.StandardInput.Write("pausing_keep_force set_property speed " & AudioSpeed.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf)
                 Catch
                 End Try
 

@@ -9,7 +9,8 @@ End Class
 ' A SolleRex with the Oke86 classic mode switched on (JaldaLia\Oke86ClassicMode.txt holding "1",
 ' read at start) and twelve songs "Lagu 0" to "Lagu 11" (paths relative to the run folder, Lagu 3
 ' and Lagu 6 by Gesang), one of them playing for ten minutes so that songs queued later stay in the
-' playlist; the artist list holds two Indonesian artists and one English.
+' playlist; the artist list holds two Indonesian artists and one English. It runs in the Indonesian
+' culture, whose decimals have a comma.
 Public Class KlasikJalan
     Inherits SolleRexJalan
 
@@ -19,7 +20,7 @@ Public Class KlasikJalan
                        {IO.Path.Combine("data", "JaldaLia10.db"), Regex.Replace(TabelLagu(Enumerable.Range(0, 12).Select(Function(i) LaguKlasik(i)).ToArray()), "^(Lagu [36])\tPenyanyi", "$1" & vbTab & "Gesang", RegexOptions.Multiline)},
                        {IO.Path.Combine("data", "daftar_artist.dt"), String.Join(Environment.NewLine, {"ID|NamaAsli|Negara|Sex",
                            "Gesang|Gesang Martohartono|Indonesia|L", "Fahmi Shahab|Fahmi Shahab|Indonesia|L", "Adele|Adele Adkins|Inggris|P"}).Replace("|", vbTab)}},
-                   laguPertama:=False)
+                   laguPertama:=False, lingkungan:=New Dictionary(Of String, String) From {{"LC_ALL", "id_ID.UTF-8"}})
         Try
             Web("nambah_pl.htm?x=" & Uri.EscapeDataString(LaguKlasik(1)))
             If Not Tunggu(Function() BarisLog().Any(Function(b) b.StartsWith("ARGS ") AndAlso b.Contains(" " & LaguKlasik(1) & " "))) Then Throw New TimeoutException("player")
@@ -120,8 +121,8 @@ Public Class KlasikTests
         Assert.True(SolleRexJalan.Tunggu(Function() Not AdaNama("FmOkeNegara")))
     End Sub
 
-    ' F2 (pitch down; Mono/X11 gives the media keys no key code) reaches the player, and the
-    ' short-cut window shows the new pitch (G6).
+    ' F2 (pitch down; Mono/X11 gives the media keys no key code) reaches the player, with its speed
+    ' written as the player reads it, and the short-cut window shows the new pitch (G6).
     <Fact>
     Sub J1_G6_TombolPemutarSampaiKePemutarDanPesannyaTampil()
         KlasikNaik()
