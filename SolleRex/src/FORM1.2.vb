@@ -83,7 +83,9 @@ Partial Public Class FormGrid
 
                         If Rsl = "VIPKARAOKE" Then
                             If My.Computer.Keyboard.CtrlKeyDown Then
-                                TampilkanMenuAdmin()
+                                If Not FmAdmin.Visible Then
+                                    TampilkanMenuAdmin()
+                                End If
                             End If
                         ElseIf ClientMode Then
                             If My.Computer.Keyboard.ShiftKeyDown Then
