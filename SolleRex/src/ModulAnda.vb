@@ -103,8 +103,10 @@ Module ModulAnda
                         ' length field, is taken off and handled, so a partial frame waits for more
                         ' data and the start of the next one is kept.
                         received.AddRange(data.Take(bytesRead))
-                        While received.Count > 5 AndAlso BitConverter.ToInt32(received.ToArray, 1) >= 0 AndAlso received.Count >= BitConverter.ToInt32(received.ToArray, 1) + 6
-                            Dim pesan() As Byte = received.GetRange(0, BitConverter.ToInt32(received.ToArray, 1) + 6).ToArray
+                        While received.Count > 5
+                            Dim panjangPesan As Integer = BitConverter.ToInt32(received.ToArray, 1)
+                            If panjangPesan < 0 OrElse received.Count < panjangPesan + 6 Then Exit While
+                            Dim pesan() As Byte = received.GetRange(0, panjangPesan + 6).ToArray
                             received.RemoveRange(0, pesan.Length)
                             If Not Protokolku.Protokolku.IsMessageComplete(pesan) Then Continue While
 
