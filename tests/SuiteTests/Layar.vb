@@ -27,23 +27,28 @@ End Class
 ' the pointer hits the top one. The input layer FormGrid still takes the mouse events sent straight
 ' to its panels: empty windows lying exactly over the panels of the layer that shows the texts.
 Friend Module Layar
-    Function Keluaran(exe As String, argumen As String) As String
+    ' ulang: a failed run is run again, up to ten times in all.
+    Function Keluaran(exe As String, argumen As String, Optional ulang As Boolean = False) As String
         Dim psi As New ProcessStartInfo(exe, argumen) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Encoding.UTF8}
         ' The names hold UTF-8 text, such as the arrows of the playlist buttons.
         psi.EnvironmentVariables("LANG") = "C.UTF-8"
-        Using p As Process = Process.Start(psi)
-            Dim teks As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return teks
-        End Using
+        For kali As Integer = 1 To 10
+            Using p As Process = Process.Start(psi)
+                Dim teks As String = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If p.ExitCode = 0 OrElse Not ulang Then Return teks
+            End Using
+        Next
+        Throw New InvalidOperationException(exe & " " & argumen)
     End Function
 
     Private ReadOnly PolaBaris As New Regex("^( +)(0x[0-9a-f]+) (?:""(.*)""|\(has no name\)): \(.*\) +(\d+)x(\d+)\+-?\d+\+-?\d+ +\+(-?\d+)\+(-?\d+)$", RegexOptions.Singleline)
 
     ' Every window, from `xwininfo -root -tree`: top-level windows are indented 5, each level 3 more.
+    ' xwininfo stops part-way, and fails, when a window closes while it is read: it is read again.
     Function BacaLayar() As List(Of Jendela)
         Dim baris As New List(Of String)
-        For Each b As String In Keluaran("xwininfo", "-root -tree").Split(ControlChars.Lf)
+        For Each b As String In Keluaran("xwininfo", "-root -tree", ulang:=True).Split(ControlChars.Lf)
             ' A name with line breaks goes on over the next lines.
             If baris.Count = 0 OrElse Regex.IsMatch(b, "^ +(0x|\d+ child)") Then baris.Add(b) Else baris(baris.Count - 1) &= vbLf & b
         Next

@@ -180,19 +180,19 @@ Public Class SolleRexTests
         Assert.Equal({"Kopi Dangdut", "Bengawan Solo"}, SR.JudulPlayList())
         Assert.Equal("OK", SR.Web("pl_task.htm?pl=clear"))
         Assert.Equal("", SR.Web("play_list.htm"))
-        ' Remotes adding at once (their connections opened first, then their requests sent) each get
-        ' their song queued.
+        ' Remotes adding at once (each on a thread of its own, sending as soon as it is connected, as
+        ' the server waits a second for a request) each get their song queued.
         Dim alamat As New Uri(SolleRexJalan.Alamat)
-        Dim remote As Net.Sockets.TcpClient() = Enumerable.Range(0, 32).Select(Function(i) New Net.Sockets.TcpClient(alamat.Host, alamat.Port)).ToArray()
         Dim minta As Byte() = Text.Encoding.ASCII.GetBytes("GET /nambah_pl.htm?x=" & Uri.EscapeDataString(SR.Lagu("kopi")) & " HTTP/1.1" & vbCrLf & vbCrLf)
-        For Each r As Net.Sockets.TcpClient In remote
-            r.GetStream().Write(minta, 0, minta.Length)
-        Next
-        For Each r As Net.Sockets.TcpClient In remote
-            Using baca As New StreamReader(r.GetStream())
-                Assert.EndsWith(vbCrLf & "ok", baca.ReadToEnd())
-            End Using
-            r.Close()
+        Dim remote As Task(Of String)() = Enumerable.Range(0, 32).Select(Function(i) Task.Factory.StartNew(
+            Function()
+                Using r As New Net.Sockets.TcpClient(alamat.Host, alamat.Port), baca As New StreamReader(r.GetStream())
+                    r.GetStream().Write(minta, 0, minta.Length)
+                    Return baca.ReadToEnd()
+                End Using
+            End Function, TaskCreationOptions.LongRunning)).ToArray()
+        For Each r As Task(Of String) In remote
+            Assert.EndsWith(vbCrLf & "ok", r.Result)
         Next
         Assert.Equal(Enumerable.Repeat(SR.Baris("Kopi Dangdut", "Fahmi Shahab", "kopi"), 32), SR.PlayList())
         SR.PlayListBaru()
